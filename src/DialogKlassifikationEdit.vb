@@ -1,0 +1,153 @@
+Imports System.ComponentModel
+
+Public Class DialogKlassifikationEdit
+    ''' <summary>
+    ''' Result of KlassifikationÄndern. When the name and the rank both change, the name values win.
+    ''' </summary>
+    Public Enum EModifiedHierarchie
+        ModifiedNothing = 0
+        ModifiedKlassifikation = 1
+        ModifiedName = 2
+        ModifiedNameundGattung = 3
+    End Enum
+
+    Private sOldKlassifikation As String
+    Private sOldWissenschaftlicherName As String
+
+    Public Sub New()
+
+        ' This call is required by the designer.
+        InitializeComponent()
+
+        Dim ohp As New CustomHelpProvider
+        ohp.HelpNamespace = "Enzyclopady.chm"
+        ohp.SetHelpNavigator(Me, HelpNavigator.TopicId)
+        ohp.SetHelpKeyword(Me, CStr(3341))
+    End Sub
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        If txtWissenschaftlicherName.Text = "" Then
+            Exit Sub
+        End If
+        Me.DialogResult = DialogResult.OK
+    End Sub
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        Me.DialogResult = DialogResult.Cancel
+    End Sub
+    Public Function KlassifikationÄndern(ByVal sClass As String, ByVal sLabel As String, ByRef sNewKlassifikation As String, ByRef iNewKlassifikation As Integer, ByVal oArray As ArrayList) As EModifiedHierarchie
+        Me.Text = GetRessoureString("szDialogKlassifikationEditChange")
+        cbKlassifizierung.DataSource = oArray
+        ' FindString picks the first item starting with sClass, ignoring case. No match gives -1,
+        ' which clears the selection.
+        cbKlassifizierung.SelectedIndex = cbKlassifizierung.FindString(sClass)
+        VorgaengerLabel.Text = sLabel
+        txtWissenschaftlicherName.Text = sNewKlassifikation
+        ' An empty name has no lowercase letters, so it also opens in upper-case mode.
+        If CheckUpper(txtWissenschaftlicherName.Text) Then
+            txtWissenschaftlicherName.CharacterCasing = CharacterCasing.Upper
+            btnChangeChararcter.Text = "AA"
+        Else
+            txtWissenschaftlicherName.CharacterCasing = CharacterCasing.Normal
+            btnChangeChararcter.Text = "Aa"
+        End If
+        txtWissenschaftlicherName.SelectAll()
+        ' These snapshots are what TextChanged and the OK branch compare against.
+        sOldKlassifikation = sClass
+        sOldWissenschaftlicherName = sNewKlassifikation
+        If Me.ShowDialog = Windows.Forms.DialogResult.OK Then
+            ' lNewName is True when the text equals the old name, so Not lNewName means the name
+            ' was edited.
+            Dim lNewName As Boolean = CBool(txtWissenschaftlicherName.Text.Equals(sOldWissenschaftlicherName))
+            Dim lNewKlassifikation As Boolean = CBool((CStr(cbKlassifizierung.SelectedItem)).Equals(sOldKlassifikation))
+            If Not lNewName Then
+                sNewKlassifikation = txtWissenschaftlicherName.Text.Trim
+                ' The rank number is returned with a name change even if the rank itself stayed
+                ' the same.
+                iNewKlassifikation = oOrdnungList.GetKlassifikationNumber(CStr(cbKlassifizierung.SelectedItem))
+                If iNewKlassifikation = 41 Or iNewKlassifikation = 42 Then
+                    Return EModifiedHierarchie.ModifiedNameundGattung
+                Else
+                    Return EModifiedHierarchie.ModifiedName
+                End If
+            ElseIf Not lNewKlassifikation Then
+                iNewKlassifikation = oOrdnungList.GetKlassifikationNumber(CStr(cbKlassifizierung.SelectedItem))
+                Return EModifiedHierarchie.ModifiedKlassifikation
+            Else
+                Return EModifiedHierarchie.ModifiedNothing
+            End If
+        End If
+        ' On cancel the ByRef arguments keep the caller's values.
+        Return EModifiedHierarchie.ModifiedNothing
+    End Function
+    Public Function KlassifikationNeu(ByVal sLabel As String, ByRef sNewKlassifikation As String, ByRef iNewKlassifikation As Integer, ByVal oArray As ArrayList) As Boolean
+        Me.Text = GetRessoureString("szDialogKlassifikationEditNew")
+        cbKlassifizierung.DataSource = oArray
+        ' oArray must hold at least one item or this assignment throws.
+        cbKlassifizierung.SelectedIndex = 0
+        VorgaengerLabel.Text = sLabel
+        txtWissenschaftlicherName.Text = sNewKlassifikation
+        If Me.ShowDialog = Windows.Forms.DialogResult.OK Then
+            sNewKlassifikation = txtWissenschaftlicherName.Text.Trim
+            iNewKlassifikation = oOrdnungList.GetKlassifikationNumber(CStr(cbKlassifizierung.SelectedItem))
+            Return True
+        End If
+        Return False
+    End Function
+
+    Private Sub KlassifikationForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' Focus only takes effect once the form is visible, hence the Shown event.
+        If txtWissenschaftlicherName.CanFocus Then txtWissenschaftlicherName.Focus()
+    End Sub
+
+    Private Sub WissenschaftlicherName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtWissenschaftlicherName.TextChanged
+        Dim sNew As String = ""
+        txtWissenschaftlicherName.Text = txtWissenschaftlicherName.Text.Trim
+        ' The unchanged original name is allowed, so editing an entry does not flag itself as a
+        ' duplicate.
+        If Not (txtWissenschaftlicherName.Text = sOldWissenschaftlicherName) Then
+            If MainForm.SearchDuplicateinTree(txtWissenschaftlicherName.Text, sNew) Then
+                OK_Button.Enabled = False
+            Else
+                OK_Button.Enabled = True
+            End If
+        Else
+            OK_Button.Enabled = True
+        End If
+    End Sub
+    ''' <summary>
+    ''' Returns True when no character is lowercase, e.g. "HOMO" or "". "Homo" gives False.
+    ''' </summary>
+    Private Function CheckUpper(ByVal sText As String) As Boolean
+        Dim ctext() As Char = sText.ToCharArray
+        Dim i As Integer
+        For i = 0 To ctext.Length - 1
+            If Char.IsLower(ctext(i)) Then
+                Return False
+            End If
+        Next
+        Return True
+    End Function
+    Private Sub WissenschaftlicherName_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtWissenschaftlicherName.Validating
+        ' "hOMO" becomes "Homo". A single character is left as typed.
+        If txtWissenschaftlicherName.Text.Length >= 2 Then
+            txtWissenschaftlicherName.Text = txtWissenschaftlicherName.Text.Chars(0).ToString.ToUpper & txtWissenschaftlicherName.Text.Substring(1).ToLower
+        End If
+    End Sub
+
+    Private Sub ChangeChararcter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeChararcter.Click
+        Select Case txtWissenschaftlicherName.CharacterCasing
+            Case CharacterCasing.Normal
+                btnChangeChararcter.Text = "AA"
+                txtWissenschaftlicherName.CharacterCasing = CharacterCasing.Upper
+                txtWissenschaftlicherName.Text = txtWissenschaftlicherName.Text.ToUpper
+            Case CharacterCasing.Upper
+                btnChangeChararcter.Text = "Aa"
+                txtWissenschaftlicherName.CharacterCasing = CharacterCasing.Normal
+                ' A single character stays upper case when switching back to normal.
+                If txtWissenschaftlicherName.Text.Length > 1 Then
+                    txtWissenschaftlicherName.Text = txtWissenschaftlicherName.Text.Chars(0).ToString.ToUpper & txtWissenschaftlicherName.Text.Substring(1).ToLower
+                End If
+        End Select
+    End Sub
+End Class

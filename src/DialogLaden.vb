@@ -1,0 +1,176 @@
+Public Class DialogLaden
+
+    Public Sub New()
+        ' Dieser Aufruf ist für den Designer erforderlich.
+        InitializeComponent()
+
+        ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+        'Online Hilfe
+        Dim oHelpProvider As New CustomHelpProvider
+        oHelpProvider.HelpNamespace = "Enzyclopady.chm"
+        oHelpProvider.SetHelpNavigator(btnExecute, HelpNavigator.TopicId)
+        oHelpProvider.SetHelpKeyword(btnExecute, CStr(2100))
+        oHelpProvider.SetHelpNavigator(btnLöschen, HelpNavigator.TopicId)
+        oHelpProvider.SetHelpKeyword(btnLöschen, CStr(2103))
+    End Sub
+
+    Private Enum EDialog
+        Laden
+        Löschen
+    End Enum
+
+    Private aKlassifiaktion() As String = {"Mammalia", "Reptilia", "Aves", "Amphibia"}
+    Private iLastKlassifikation As Integer = 0
+    Private oDialog As EDialog
+
+    Public Function KlassifikationLaden() As Boolean
+        btnExecute.Text = GetRessoureString("szDialogLadenLoad")
+        Me.Text = GetRessoureString("szDialogLadenLoadKommentar")
+        ' Set before ShowDialog because btnExecute dispatches on this value.
+        oDialog = EDialog.Laden
+        Me.ShowDialog()
+        ' Returns True in every case, whatever the user did.
+        Return True
+    End Function
+    Public Function KlassifikationLöschen() As Boolean
+        btnExecute.Text = GetRessoureString("szDialogLadenDelete")
+        Me.Text = GetRessoureString("szDialogLadenDeleteKommentar")
+        oDialog = EDialog.Löschen
+        Me.ShowDialog()
+        Return True
+
+    End Function
+
+    Private Sub CloseDialog(sender As Object, e As EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub VerteBrataComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbVerteBrata.SelectedIndexChanged
+        Dim szFilePath As String = GetKlassifikationPath() & cbVerteBrata.Text & ".xml"
+
+        If cbVerteBrata.SelectedIndex >= 0 Then
+            If My.Computer.FileSystem.FileExists(szFilePath) = False Then
+                ' Assigning the index raises this handler again and reloads the last class whose
+                ' file was found. No event fires when the index is already that value.
+                cbVerteBrata.SelectedIndex = iLastKlassifikation
+                VertebrataMessage(String.Format(GetRessoureString("szErrorKlassifikationFileNotFound"), vbCr, szFilePath))
+            Else
+                oHierarchie.Load(szFilePath)
+                ' Clearing DataSource first makes the grid rebind to the newly loaded list.
+                dgvKlassifikation.DataSource = Nothing
+                ' Must precede the binding so that only the designer columns appear, bound by
+                ' DataPropertyName.
+                dgvKlassifikation.AutoGenerateColumns = False
+                dgvKlassifikation.DataSource = oHierarchie.ContentList
+                ' Updated only after a successful load, so it always names a class whose file
+                ' existed.
+                iLastKlassifikation = cbVerteBrata.SelectedIndex
+            End If
+        End If
+    End Sub
+
+    Private Sub DialogLaden_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        If cbVerteBrata.SelectedIndex = -1 Then
+            ' Activated fires on every reactivation, so this check keeps the user's choice.
+            cbVerteBrata.SelectedIndex = 0
+        End If
+    End Sub
+
+    Private Sub KlassifikationItemLöschen()
+        Dim oSelectedRows As System.Windows.Forms.DataGridViewSelectedRowCollection = dgvKlassifikation.SelectedRows
+        Dim oID As Integer
+
+        If oSelectedRows.Count = 1 Then
+            ' Cells(0) is the Id column.
+            oID = oSelectedRows(0).Cells(0).Value
+            ' The version that is currently loaded cannot be deleted.
+            If oHierarchie.CurrentKlassifikationID = oID Then
+                VertebrataMessage(GetRessoureString("szDialogLadenDeleteNotAllowed"))
+            Else
+
+                If oHierarchie.Delete(oID) = False Then
+                    VertebrataMessage(GetRessoureString("szDialogLadenDeleteNotSuccessfull"))
+                End If
+                dgvKlassifikation.DataSource = Nothing
+                dgvKlassifikation.DataSource = oHierarchie.ContentList
+            End If
+        End If
+    End Sub
+
+    Private Sub KlassifikationLaden(sender As Object, e As EventArgs) Handles btnExecute.Click
+        Dim oID As Integer
+
+        Select Case oDialog
+            Case EDialog.Laden
+                If dgvKlassifikation.CurrentRow Is Nothing Then
+                    Return
+                End If
+                oID = dgvKlassifikation.CurrentRow.Cells(0).Value
+
+                If oHierarchie.LoadKlassifikation(oID, MainForm.tvVertebrata, MainForm.lblComment.Text) = False Then
+                    VertebrataMessage(GetRessoureString("szDialogLadenLoadNotSuccessfull"))
+                End If
+            Case EDialog.Löschen
+                KlassifikationItemLöschen()
+        End Select
+    End Sub
+
+    Private Sub KlassifikationKommentarÄndern(sender As Object, e As EventArgs) Handles mnuKlassifikationKommentarÄndern.Click
+        Dim oSelectedRows As System.Windows.Forms.DataGridViewSelectedRowCollection = dgvKlassifikation.SelectedRows
+        Dim oID As Integer
+        Dim szStr As String
+        Dim szStrAfter As String
+
+        If oSelectedRows.Count = 1 Then
+            oID = oSelectedRows(0).Cells(0).Value
+            ' Cells(3) is the Kommentar column.
+            szStr = oSelectedRows(0).Cells(3).Value.ToString
+            szStrAfter = InputBox(GetRessoureString("szDialogLadenInputComment"), , szStr)
+            ' InputBox returns an empty string on Cancel, so an empty entry is taken as a cancel
+            ' and a comment can never be cleared. An unchanged text skips the write.
+            If szStrAfter.Length = 0 Or szStrAfter = szStr Then
+                Return
+            End If
+            If oHierarchie.ModifyComment(oID, szStrAfter) = False Then
+                VertebrataMessage(GetRessoureString("szDialogLadenModifyNotSuccessfull"))
+            End If
+            dgvKlassifikation.DataSource = Nothing
+            dgvKlassifikation.DataSource = oHierarchie.ContentList
+        End If
+    End Sub
+
+    Private Sub KlassifikationSelectionChanged(sender As Object, e As EventArgs) Handles dgvKlassifikation.SelectionChanged
+        If dgvKlassifikation.CurrentRow Is Nothing Then
+            Return
+        End If
+        Dim id As Integer = dgvKlassifikation.CurrentRow.Cells(0).Value
+
+        ' A version counts as loaded only when both its ID and its class name match, so the same
+        ' ID under another class stays executable.
+        If oHierarchie.CurrentKlassifikationID = id AndAlso oHierarchie.CurrentKlassifikationName = cbVerteBrata.Text Then
+            btnExecute.Enabled = False
+        Else
+            btnExecute.Enabled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Double-click always loads, even when the dialog was opened for deleting.
+    ''' </summary>
+    Private Sub KlassifikationLadenMouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvKlassifikation.MouseDoubleClick
+        Dim oSelectedRows As System.Windows.Forms.DataGridViewSelectedRowCollection = dgvKlassifikation.SelectedRows
+        Dim oID As Integer
+
+        If oSelectedRows.Count = 1 Then
+            oID = oSelectedRows(0).Cells(0).Value
+
+            If oHierarchie.LoadKlassifikation(oID, MainForm.tvVertebrata, MainForm.lblComment.Text) = False Then
+                VertebrataMessage(GetRessoureString("szDialogLadenLoadNotSuccessfull"))
+            End If
+        End If
+    End Sub
+
+    Private Sub DialogLaden_Load(sender As Object, e As EventArgs) Handles Me.Load
+        cbVerteBrata.DataSource = aKlassifiaktion
+    End Sub
+End Class

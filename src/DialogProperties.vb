@@ -1,0 +1,50 @@
+Public Class DialogProperties
+
+    Sub New()
+        Me.InitializeComponent()
+        Dim helpProvider = New VertebrataApp.CustomHelpProvider()
+        helpProvider.HelpNamespace = "Enzyclopady.chm"
+        helpProvider.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.TopicId)
+        ' The keyword is the topic ID as text, matching the TopicId navigator.
+        helpProvider.SetHelpKeyword(Me, CStr(3346))
+    End Sub
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Close()
+    End Sub
+
+    Public Sub XML_Propeties(ByRef aNodes As TreeNodeCollection)
+
+
+
+        ' HierarchieShortName must not be Nothing, or ToUpper throws.
+        lblKlasse.Text = oHierarchie.HierarchieShortName.ToUpper
+        lblCreationDate.Text = oHierarchie.CurrentKlassifikationCreationDate
+        lblModifikationDate.Text = oHierarchie.CurrentKlassifikationModifikationDate
+        lblKommentar.Text = oHierarchie.CurrentKlassifikationComment
+
+        ' Each label gets the count for its own rank code; the codes are grouped by tens per rank
+        ' level.
+        lblKlasse1.Text = GetTagCounts(10, aNodes)
+        lblUnterklasse.Text = GetTagCounts(11, aNodes)
+        lblTeilklasse.Text = GetTagCounts(12, aNodes)
+        lblÜberordnung.Text = GetTagCounts(20, aNodes)
+        lblOrdnung.Text = GetTagCounts(21, aNodes)
+        lblUnterordnung.Text = GetTagCounts(22, aNodes)
+        lblTeilordnung.Text = GetTagCounts(23, aNodes)
+        lblKleinordnung.Text = GetTagCounts(24, aNodes)
+
+        lblÜberfamilie.Text = GetTagCounts(30, aNodes)
+        lblFamilie.Text = GetTagCounts(31, aNodes)
+        lblUnterfamilie.Text = GetTagCounts(32, aNodes)
+
+        lblGattungsgruppe.Text = GetTagCounts(40, aNodes)
+        lblGattung.Text = GetTagCounts(41, aNodes)
+        lblUntergattung.Text = GetTagCounts(42, aNodes)
+
+        ' Labels are filled first because ShowDialog blocks until the dialog closes.
+        ShowDialog()
+
+    End Sub
+
+End Class

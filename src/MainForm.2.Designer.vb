@@ -1,0 +1,67 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Mainmenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents DateiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnmeldenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AbmeldenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Globaler_TabControl As System.Windows.Forms.TabControl
+    Friend WithEvents tabEinteilung As System.Windows.Forms.TabPage
+    Friend WithEvents Artensystematik As System.Windows.Forms.TabPage
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tabControlGlobal As System.Windows.Forms.TabControl
+    Friend WithEvents tabGliederung As System.Windows.Forms.TabPage
+    Friend WithEvents tabDaten As System.Windows.Forms.TabPage
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtEnglischerName As System.Windows.Forms.TextBox
+    Friend WithEvents txtKlassifikation As System.Windows.Forms.TextBox
+    Friend WithEvents txtDeutscherName As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents KommentarGroupbox As System.Windows.Forms.GroupBox
+    Friend WithEvents txtKommentar As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnmeldenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AbmeldenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DateiToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnmeldenStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Abmelden1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DruckenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeitenansichtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BeendenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BearbeitenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents toolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HilfeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InhaltToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IndexToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SuchenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents InfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripProgressBar2 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents mnuKlassifikationSubMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuKlassifikationLaden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents DateiToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnmeldenToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AbmeldenToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKlassifikation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblGlobalStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSystemBeenden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKlassifikationSpeichern As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KnotenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuKlassifikationLöschen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents KnotenMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuKnotenNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKnotenAusschneiden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKnotenInsert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKnotenDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuKnotenUndo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuKnotenSortieren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKnotenEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuKnotenWebaufruf As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuKnotenEigenschaften As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtFortpflanzung As System.Windows.Forms.TextBox
+    Friend WithEvents oOrdnungAnhangViewGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents mnuOrdnungAnhang As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuOrdnungAnhangEinfügen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOrdnungAnhangLöschen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOrdnungAnhangPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOrdnungAnhangAuschecken As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents mnuKlassifikationDrucken As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tabAbbildung As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents picAbbildung As System.Windows.Forms.PictureBox
+    Friend WithEvents mnuOrdnungSchliessen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemOptionen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuKlassifikationSchliessen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuArtenContextDatensatzEinfügen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuArtenDatenbankSchliessen As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ButtonImages As System.Windows.Forms.ImageList
+    Friend WithEvents mnuArtenContextDatensatzAlleMarkieren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator43 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator44 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator46 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOrdnungExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOrdnungImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGoogle As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,49 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnOrdnungPreview As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents lblOrdnungFilter As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents txtOrdnungFilterbox As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents btnArtenDatenbankLaden As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnArtenDatenbankSpeichern As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnArtenDatenbankSchliessen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator33 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnArtenAddRecord As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuOrdnungLöschen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnOrdnungDeleteRecord As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cbOrdnungFilter As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents mnuArtenDatensatzAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuArtenDatensatzLöschen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents jjsjs As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VertebrataOrdnung As VertrebrataOrdnung
+    Friend WithEvents VertebrataBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents mnuFlickr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPictureDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents munRichTextBox As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuRTFUndo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRTFRedo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuRTFCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRTFCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRTFPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRTFLöschen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rbCopyrightPicture As System.Windows.Forms.RichTextBox
+    Friend WithEvents rbReferenzen As System.Windows.Forms.RichTextBox
+    Friend WithEvents mnuSystemSaveAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuArtenDatensatzImportieren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuArtenDatensatzExportieren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuArtenContextImportieren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuArtenContextExportieren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator39 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuArtenContextWeb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuArtenContextWebGoogle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuArtenContextWebFlickr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
