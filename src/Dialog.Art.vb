@@ -183,4 +183,250 @@ Partial Public Class DialogArt
 
     End Sub
 
+    ''' <summary>
+    ''' Die Felder des Editors und die Spalten der Artentabelle, die sie zeigen.
+    ''' </summary>
+    Private Function GetArtenFelder() As Dictionary(Of Control, String)
+        Return New Dictionary(Of Control, String) From {
+            {txtArtenGattung, szLateinNameGattung}, {txtArtenArt, szLateinNameArt},
+            {txtArtenDeutscherName, szDeutscherName}, {txtArtenEnglischerName, szEnglischerName},
+            {txtArtenErstbeschreiber, szBeschreiber}, {txtArtenTypusFundort, szTypusFundort},
+            {txtArtenUnterart, szUnterarten}, {txtArtenKommentar, szKommentar},
+            {txtArtenMerkmale, szMerkmale}, {txtArtenBeschreibung, szBeschreibung},
+            {txtArtenVerbreitung, szVerbreitung}, {txtArtenStatus, szStatus},
+            {txtArtenNahrung, szNahrung}, {txtArtenHabitat, szHabitat},
+            {txtArtenFortpflanzung, szFortpflanzung}, {txtArtenLebensweise, szLebensweise},
+            {rbArtenReferenzen, szReferenz}, {txtArtenSynonyme, szSynonyme},
+            {txtArtenIUCN, szIUCNId}, {txtArtenLastedit, szLastEdit},
+            {rbArtenCopyrightBild, szCopyrightBild}, {rbArtenCopyrightKarte, szCopyrightKarte}}
+    End Function
+
+    Private drvArten As DataRowView
+    ''' <summary>
+    ''' Die Körpermaße, die TableLayoutPanel1 zeigt: eine Gruppe der Vorlage mit Einheit, Min und Max je Maß;
+    ''' Nothing ohne Körpermaße.
+    ''' </summary>
+    Private xAbmessung As XElement
+
+    ''' <summary>
+    ''' Gattung_Art, der Name von Bild und Anhang der Art im Anhang-Ordner der Arten.
+    ''' </summary>
+    Private Function GetGattungArt() As String
+        Return txtArtenGattung.Text & "_" & txtArtenArt.Text
+    End Function
+
+    ''' <summary>
+    ''' Zeigt den Datensatz im Editor; OK schreibt alle Felder zurück, Abbrechen lässt ihn, wie er war.
+    ''' </summary>
+    Public Sub DatensatzÄndernNew(ByVal drvRecord As DataRowView)
+        drvArten = drvRecord
+        For Each oFeld As KeyValuePair(Of Control, String) In GetArtenFelder()
+            oFeld.Key.Text = drvArten(oFeld.Value).ToString
+        Next
+        GetNewPictureName = Nothing
+        GetNewVerbreitungskarteName = Nothing
+        GetNewAnhangName = GetArtenAnhangPath & GetGattungArt() & szExtensionZIP
+        picAbbildung.Image = Nothing
+        If System.IO.File.Exists(GetArtenAnhangPath & GetGattungArt() & szExtensionJPG) Then picAbbildung.Image = GetImageFromFile(GetArtenAnhangPath & GetGattungArt() & szExtensionJPG)
+        picVerbreitung.Image = GetBildAusBytes(drvArten(VertrebrataOrdnung.szVerbreitungskarte))
+        dgvArtenAnhangView.DataSource = Nothing
+        If System.IO.File.Exists(GetNewAnhangName) Then dgvArtenAnhangView.DataSource = GetZipList(GetNewAnhangName)
+        SetAbmessung(drvArten(szAbmessung).ToString)
+        If Me.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
+        drvArten.BeginEdit()
+        For Each oFeld As KeyValuePair(Of Control, String) In GetArtenFelder()
+            drvArten(oFeld.Value) = oFeld.Key.Text
+        Next
+        drvArten(szAbmessung) = GetAbmessung()
+        If GetNewVerbreitungskarteName = String.Empty AndAlso GetNewVerbreitungskarteName IsNot Nothing Then
+            drvArten(VertrebrataOrdnung.szVerbreitungskarte) = DBNull.Value
+        ElseIf GetNewVerbreitungskarteName IsNot Nothing Then
+            drvArten(VertrebrataOrdnung.szVerbreitungskarte) = System.IO.File.ReadAllBytes(GetNewVerbreitungskarteName)
+        End If
+        If GetNewPictureName = String.Empty AndAlso GetNewPictureName IsNot Nothing Then
+            System.IO.File.Delete(GetArtenAnhangPath & GetGattungArt() & szExtensionJPG)
+        ElseIf GetNewPictureName IsNot Nothing Then
+            System.IO.File.Copy(GetNewPictureName, GetArtenAnhangPath & GetGattungArt() & szExtensionJPG, True)
+        End If
+        drvArten(szLastEdit) = SystemTime()
+        drvArten.EndEdit()
+        bArtenDatenbankModified = True
+    End Sub
+
+    Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+    End Sub
+
+    Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+    End Sub
+
+#Region "Abbildung und Verbreitungskarte"
+    Private Sub LoadFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadFile.Click
+        Dim sFile As String = String.Empty
+        If Not GetPictureFileName(sFile) Then Exit Sub
+        Try
+            SetArtenBild(GetImageFromFile(sFile))
+        Catch ex As Exception
+            VertebrataMessage(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub PasteClipboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPasteClipboard.Click
+        Dim oImage As Image = Nothing
+        If mnuPicture.SourceControl Is picAbbildung Then
+            If GetImageFromClipBoard(oImage) Then SetArtenBild(oImage)
+        ElseIf GetJPGFromClipBoard(oImage) Then
+            SetArtenBild(oImage)
+        End If
+    End Sub
+
+    Private Sub DeletePicture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDeletePicture.Click
+        SetArtenBild(Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Merkt das neue Bild (oder die Karte) als JPEG-Datei im Temp-Ordner vor; ein leerer Name löscht es bei OK.
+    ''' </summary>
+    Private Sub SetArtenBild(ByVal oImage As Image)
+        Dim sVorgemerkt As String = String.Empty
+        If oImage IsNot Nothing Then
+            sVorgemerkt = System.IO.Path.GetTempFileName
+            oImage.Save(sVorgemerkt, System.Drawing.Imaging.ImageFormat.Jpeg)
+        End If
+        If mnuPicture.SourceControl Is picVerbreitung Then
+            GetNewVerbreitungskarteName = sVorgemerkt
+            picVerbreitung.Image = oImage
+        Else
+            GetNewPictureName = sVorgemerkt
+            picAbbildung.Image = oImage
+        End If
+    End Sub
+#End Region
+
+#Region "Körpermaße"
+    ''' <summary>
+    ''' Liest ABMESSUNG (die Gruppe als XML) in die Auswahl und die Tabelle; leer heißt keine Körpermaße.
+    ''' </summary>
+    Private Sub SetAbmessung(ByVal sAbmessung As String)
+        Dim xGruppe As XElement = Nothing
+        If sAbmessung <> String.Empty Then xGruppe = XElement.Parse(sAbmessung)
+        If xGruppe Is Nothing Then
+            comAbmessung.SelectedIndex = 0
+        Else
+            comAbmessung.SelectedIndex = Math.Max(0, oAbmessungDatasource.FindIndex(Function(oAbmessung) oAbmessung.Abmessung = xGruppe.Name.LocalName))
+        End If
+        ZeigeAbmessung(xGruppe)
+    End Sub
+
+    ''' <summary>
+    ''' Die Gruppe mit den Min- und Max-Werten der Tabelle als XML; leer ohne Körpermaße.
+    ''' </summary>
+    Private Function GetAbmessung() As String
+        If xAbmessung Is Nothing Then Return String.Empty
+        For Each oBox As TextBox In TableLayoutPanel1.Controls.OfType(Of TextBox)()
+            CType(oBox.Tag, XElement).SetAttributeValue(oBox.Name, oBox.Text)
+        Next
+        Return xAbmessung.ToString(SaveOptions.DisableFormatting)
+    End Function
+
+    ''' <summary>
+    ''' Eine Zeile je Maß der Gruppe: Name und Einheit, ein Feld für Min und eines für Max.
+    ''' </summary>
+    Private Sub ZeigeAbmessung(ByVal xGruppe As XElement)
+        xAbmessung = xGruppe
+        TableLayoutPanel1.Controls.Clear()
+        lblAbmessungGruppierung.Text = String.Empty
+        If xGruppe Is Nothing Then Exit Sub
+        lblAbmessungGruppierung.Text = GetRessoureString("szPrintGruppe" & xGruppe.Name.LocalName)
+        Dim iZeile As Integer = 0
+        For Each xMass As XElement In xGruppe.Elements
+            TableLayoutPanel1.Controls.Add(New Label With {.Text = xMass.Name.LocalName.Replace("_", " ") & " (" & xMass.@Einheit & ")", .AutoSize = True}, 0, iZeile)
+            TableLayoutPanel1.Controls.Add(New TextBox With {.Name = "Min", .Text = xMass.@Min, .Tag = xMass}, 1, iZeile)
+            TableLayoutPanel1.Controls.Add(New TextBox With {.Name = "Max", .Text = xMass.@Max, .Tag = xMass}, 2, iZeile)
+            iZeile += 1
+        Next
+    End Sub
+
+    Private Sub Abmessung_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles comAbmessung.SelectedIndexChanged
+        Dim oAbmessung As TAbmessung = TryCast(comAbmessung.ComboBox.SelectedItem, TAbmessung)
+        If oAbmessung Is Nothing OrElse oAbmessung.Abmessung = szNoAbmessung Then
+            ZeigeAbmessung(Nothing)
+        Else
+            ZeigeAbmessung(New XElement(oXMLAbmessung.Element(oAbmessung.Abmessung)))
+        End If
+    End Sub
+
+    Private Sub DeleteAbmessung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteAbmessung.Click
+        comAbmessung.SelectedIndex = 0
+        ZeigeAbmessung(Nothing)
+    End Sub
+#End Region
+
+#Region "Anlagen"
+    Private Sub AnhangAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnlageInsert.Click, mnuAnhangAdd.Click
+        AnhangEinfügen(GetNewAnhangName, dgvArtenAnhangView)
+    End Sub
+
+    Private Sub AnhangDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnlageLöschen.Click, mnuAnhangDelete.Click
+        AnhangLöschen(GetNewAnhangName, dgvArtenAnhangView)
+    End Sub
+
+    Private Sub AnhangPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnlagePreview.Click, mnuAnhangPreview.Click
+        AnhangPreview(GetNewAnhangName, dgvArtenAnhangView)
+    End Sub
+
+    Private Sub AnhangExtract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnlageAuschecken.Click, mnuAnhangExtract.Click
+        AnhangAuschecken(GetNewAnhangName, dgvArtenAnhangView)
+    End Sub
+
+    Private Sub AnlageZipFileLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnlageZipFileLöschen.Click
+        AnhangZipLöschen(GetNewAnhangName, dgvArtenAnhangView)
+    End Sub
+#End Region
+
+    ''' <summary>
+    ''' Die IUCN-Seite der Art zur Id in txtArtenIUCN; ohne Id eine Meldung.
+    ''' </summary>
+    Private Sub IUCNSeite(ByVal sUrl As String)
+        If txtArtenIUCN.Text.Trim = String.Empty Then
+            VertebrataMessage(GetRessoureString("szErrorKeineIUCNId"))
+        Else
+            StarteProzess(sUrl & Uri.EscapeDataString(txtArtenIUCN.Text.Trim))
+        End If
+    End Sub
+
+    Private Sub IUCNNormal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIUCNNormal.Click
+        IUCNSeite("https://www.iucnredlist.org/details/")
+    End Sub
+
+    Private Sub IUCNMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIUCNMap.Click
+        IUCNSeite("https://maps.iucnredlist.org/map.html?id=")
+    End Sub
+
+    ''' <summary>
+    ''' Die Seite der Art mit den Werten, die jetzt im Editor stehen, samt vorgemerktem Bild und Karte.
+    ''' </summary>
+    Private Sub Preview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreview.Click
+        Dim oFelder As Dictionary(Of Control, String) = GetArtenFelder()
+        Dim GetFeld As Func(Of String, String) = Function(sFeld)
+                                                     If sFeld = szAbmessung Then Return GetAbmessung()
+                                                     If oFelder.ContainsValue(sFeld) Then Return oFelder.First(Function(oFeld) oFeld.Value = sFeld).Key.Text
+                                                     Return drvArten(sFeld).ToString
+                                                 End Function
+        Dim sBild As String = If(GetNewPictureName, GetArtenAnhangPath & GetGattungArt() & szExtensionJPG)
+        Dim oKarte As Object = drvArten(VertrebrataOrdnung.szVerbreitungskarte)
+        If GetNewVerbreitungskarteName IsNot Nothing Then oKarte = GetJPGBytes(picVerbreitung.Image)
+        ArtenSeiteAnzeigen(GetFeld, sBild, oKarte)
+    End Sub
+
+    Private Sub RichText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+        Handles mnuRTFUndo.Click, mnuRTFRedo.Click, mnuRTFCut.Click, mnuRTFCopy.Click, mnuRTFPaste.Click, mnuRTFLöschen.Click, mnuSelectAll.Click
+        RichTextBefehl(sender)
+    End Sub
+
+    Private Sub RichText_LinkClicked(ByVal sender As Object, ByVal e As LinkClickedEventArgs) Handles rbArtenCopyrightBild.LinkClicked, rbArtenCopyrightKarte.LinkClicked, rbArtenReferenzen.LinkClicked
+        StarteProzess(e.LinkText)
+    End Sub
+
 End Class

@@ -46,7 +46,7 @@ Public Class DialogLaden
     End Sub
 
     Private Sub VerteBrataComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbVerteBrata.SelectedIndexChanged
-        Dim szFilePath As String = GetKlassifikationPath() & cbVerteBrata.Text & ".xml"
+        Dim szFilePath As String = GetKlassifikationPath & cbVerteBrata.Text & ".xml"
 
         If cbVerteBrata.SelectedIndex >= 0 Then
             If My.Computer.FileSystem.FileExists(szFilePath) = False Then

@@ -45,38 +45,14 @@ Partial Public Class MainForm
             sBildbreite = "0"
         End If
 
-        Dim sRecord As String = ""
-        Dim sOverviewTitle As String = GetRessoureString("szPrintÜbersicht")
-        Dim ndTblOverview As XElement = <table style="table-layout: fixed; width: 455px" class="ty">
-                                            <colgroup>
-                                                <col style="width: 120px"></col>
-                                                <col style="width: 280px"></col>
-                                            </colgroup>
-                                            <tr>
-                                                <th class="ty-y3hf" colspan="2"><%= sOverviewTitle %></th>
-                                            </tr>
-                                        </table>
-
+        Dim GetFeld As Func(Of String, String) = Function(sFeld) GetOrdnungField(sHierarchie, sFeld)
         Dim ltOverview As New LtPrintTable
         ltOverview.Add(New TPrintTable("HIERARCHIE", GetRessoureString("szPrintFieldHierarchie")))
         ltOverview.Add(New TPrintTable("ENGLISCHERNAME", GetRessoureString("szPrintFieldEnglischerName")))
         ltOverview.Add(New TPrintTable("DEUTSCHERNAME", GetRessoureString("szPrintFieldDeutscherName")))
         ltOverview.Add(New TPrintTable("BESCHREIBER", GetRessoureString("szPrintFieldBeschreiber")))
         ltOverview.Add(New TPrintTable("LASTEDIT", GetRessoureString("szPrintFieldDatum")))
-
-        For Each tOverview As TPrintTable In ltOverview
-            ' Overview rows are emitted even when the field is empty, unlike the contents sections
-            ' below.
-            sRecord = GetOrdnungField(sHierarchie, tOverview.DBItem).ToString
-
-            Dim xElementRow As XElement =
-               <tr>
-                   <td class="ty-2xgv"><%= tOverview.LOCString %></td>
-                   <td class="ty-6bvk"><%= sRecord %></td>
-               </tr>
-            ndTblOverview.Add(xElementRow)
-
-        Next tOverview
+        Dim ndTblOverview As XElement = ModuleGlobal.GetOverviewHTMLTable(ltOverview, GetFeld)
 
         Dim sHeaderTitle As String = GetRessoureString("szGlobalDatenbankNameKlassifikation") & _
                                                     " (" & lblComment.Text & ")"
@@ -120,19 +96,8 @@ Partial Public Class MainForm
                </table>
 
 
-        Dim ndTblContents As New XElement("table")
-        Dim ndTblInhalte As New XElement("table")
-        ndTblInhalte.Add(
-        <colgroup>
-            <col style="width: 920px"></col>
-        </colgroup>)
-        Dim sContentTitle As String = GetRessoureString("szPrintAusgabeInhaltsverzeichnis")
-        ndTblContents.Add(
-                    <h2>
-                        <a name=<%= sContentTitle %>></a>
-                        <%= sContentTitle %>
-                    </h2>)
-
+        Dim ndTblContents As XElement = Nothing
+        Dim ndTblInhalte As XElement = Nothing
         Dim ltInhaltsverzeichnis As New LtPrintTable
 
         ltInhaltsverzeichnis.Add(New TPrintTable("KOMMENTAR", GetRessoureString("szPrintFieldKommentar")))
@@ -144,39 +109,7 @@ Partial Public Class MainForm
         ltInhaltsverzeichnis.Add(New TPrintTable("NAHRUNG", GetRessoureString("szPrintFieldNahrung")))
         ltInhaltsverzeichnis.Add(New TPrintTable("REFERENZ", GetRessoureString("szPrintFieldReferenzen")))
         ltInhaltsverzeichnis.Add(New TPrintTable("VERBREITUNG", GetRessoureString("szPrintFieldVerbreitung")))
-
-        For Each tInhaltsverzeichnis As TPrintTable In ltInhaltsverzeichnis
-            sRecord = GetOrdnungField(sHierarchie, tInhaltsverzeichnis.DBItem).ToString
-
-            ' Empty fields get neither a contents entry nor a section; the anchor name and the
-            ' href both use LOCString, so the link "#" & LOCString lands on the matching section.
-            If sRecord <> "" Then
-                ndTblContents.Add(
-                    <li>
-                        <a href=<%= "#" & tInhaltsverzeichnis.LOCString %>>
-                            <span class="toctext">
-                                <%= tInhaltsverzeichnis.LOCString %>
-                            </span>
-                        </a>
-                    </li>)
-
-
-                ndTblInhalte.Add(
-                    <tr>
-                        <td style="font-weight: bold">
-                            <a name=<%= tInhaltsverzeichnis.LOCString %>></a>
-                            <%= tInhaltsverzeichnis.LOCString %>
-                        </td>
-                    </tr>)
-
-                ndTblInhalte.Add(
-                    <tr>
-                        <td class="ty-2xgv" align="justify">
-                            <%= sRecord %>
-                        </td>
-                    </tr>)
-            End If
-        Next tInhaltsverzeichnis
+        ModuleGlobal.BuildInhaltHTML(ltInhaltsverzeichnis, GetFeld, ndTblContents, ndTblInhalte)
 
         ' Verbreitungskarte
 
@@ -186,15 +119,7 @@ Partial Public Class MainForm
         If GetNewVerbreitungskarteName <> "" AndAlso _
             My.Computer.FileSystem.FileExists(GetNewVerbreitungskarteName) Then
             VerbreitungskarteTitle = GetRessoureString("szPrintFieldVerbreitungskarte")
-            ndTblContents.Add(
-            <li>
-                <a href=<%= "#" & VerbreitungskarteTitle %>>
-                    <span class="toctext">
-                        <%= VerbreitungskarteTitle %>
-                    </span>
-                </a>
-            </li>)
-
+            ModuleGlobal.AddContentsEntry(ndTblContents, VerbreitungskarteTitle)
         Else
             VerbreitungskarteTitle = ""
         End If
@@ -207,14 +132,7 @@ Partial Public Class MainForm
         If GetNewAnhangName <> "" AndAlso _
             My.Computer.FileSystem.FileExists(GetNewAnhangName) Then
             AnhangTitle = GetRessoureString("szPrintFieldAnhang")
-            ndTblContents.Add(
-            <li>
-                <a href=<%= "#" & AnhangTitle %>>
-                    <span class="toctext">
-                        <%= AnhangTitle %>
-                    </span>
-                </a>
-            </li>)
+            ModuleGlobal.AddContentsEntry(ndTblContents, AnhangTitle)
         Else
             AnhangTitle = ""
         End If
@@ -391,18 +309,25 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub AlleDatensätzeImportieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuArtenContextImportieren.Click, mnuArtenDatensatzImportieren.Click
+        If ImportDatenbank(oArtenDataTable, GetRessoureString("szDialogTitleArtenImportieren")) Then bArtenDatenbankModified = True
+    End Sub
+    ''' <summary>
+    ''' Liest eine exportierte Datei derselben Tabelle, zeigt ihre Datensätze (die Werte des Primärschlüssels)
+    ''' und führt sie nach Ja in oTable zusammen. True, wenn zusammengeführt wurde.
+    ''' </summary>
+    Private Function ImportDatenbank(ByVal oTable As DataTable, ByVal sTitle As String) As Boolean
         Dim FileDialog As New System.Windows.Forms.OpenFileDialog
         Dim oImportDatenbankDialog As New DialogImportDatabase
         FileDialog.InitialDirectory = GetExportImportPath
         FileDialog.FileName = ".xml"
         FileDialog.Filter = "XML File|*.xml"
-        FileDialog.Title = GetRessoureString("szDialogTitleArtenImportieren")
+        FileDialog.Title = sTitle
 
         ' A cancelled dialog or an empty file name leaves before any file is opened.
-        If FileDialog.ShowDialog <> Windows.Forms.DialogResult.OK OrElse FileDialog.FileName = "" Then Exit Sub
+        If FileDialog.ShowDialog <> Windows.Forms.DialogResult.OK OrElse FileDialog.FileName = "" Then Return False
         ' Clone copies the schema without rows, so the imported XML is read into the same columns
-        ' and table name as the species table.
-        Dim DBTabletoImport As DataTable = oArtenDataTable.Clone
+        ' and table name as the table.
+        Dim DBTabletoImport As DataTable = oTable.Clone
         Dim oImportFile As FileStream = CType(FileDialog.OpenFile(), FileStream)
         Try
             DBTabletoImport.ReadXml(oImportFile)
@@ -411,27 +336,27 @@ Partial Public Class MainForm
                               GetRessoureString("szErrorXMLTableImportCanceled"))
             ' The stream must be closed here because this path exits before the Close at the end.
             oImportFile.Close()
-            Exit Sub
+            Return False
         End Try
         Dim ImportList As New List(Of String)
         ' A file whose table name differs from the species table is rejected as incompatible
         ' without merging anything.
-        If DBTabletoImport.TableName = oArtenDataTable.TableName Then
+        If DBTabletoImport.TableName = oTable.TableName Then
             For Each ImportRow As DataRow In DBTabletoImport.Rows
-                ' Each list entry joins the first two columns, for example genus "Panthera" and
+                ' Each list entry joins the primary key columns, for example genus "Panthera" and
                 ' species "leo" become "Panthera leo".
-                ImportList.Add(ImportRow(DBTabletoImport.Columns.Item(0).ToString) + " " + ImportRow(DBTabletoImport.Columns.Item(1).ToString))
+                ImportList.Add(String.Join(" ", From oColumn As DataColumn In DBTabletoImport.PrimaryKey Select sWert = ImportRow(oColumn).ToString))
             Next ImportRow
-            oImportDatenbankDialog.Text = GetRessoureString("szDialogTitleArtenImportieren")
+            oImportDatenbankDialog.Text = sTitle
             oImportDatenbankDialog.StartDialog(ImportList)
             ' Only a Yes result from the preview dialog imports; any other result cancels.
             If oImportDatenbankDialog.ShowDialog = Windows.Forms.DialogResult.Yes Then
                 Try
                     ' Merge updates rows whose primary key already exists and appends the rest;
                     ' the modified flag is set only when the merge succeeds.
-                    oArtenDataTable.Merge(DBTabletoImport)
+                    oTable.Merge(DBTabletoImport)
                     VertebrataMessage(GetRessoureString("szErrorXMLImportSuccessfully"))
-                    bArtenDatenbankModified = True
+                    ImportDatenbank = True
                 Catch ex As Exception
                     VertebrataMessage(GetRessoureString("szErrorXMLImportNotSuccessfully"))
                 End Try
@@ -443,5 +368,5 @@ Partial Public Class MainForm
                               GetRessoureString("szErrorXMLTableImportCanceled"))
         End If
         oImportFile.Close()
-    End Sub
+    End Function
 End Class

@@ -1,0 +1,307 @@
+Partial Public Class MainForm
+    Inherits System.Windows.Forms.Form
+
+#Region "Einteilung"
+    ''' <summary>
+    ''' True, wenn die Einteilung geöffnet ist: Öffnen aus, Speichern, Schließen, Bearbeiten, Löschen, Filter,
+    ''' Vorschau, Export und Import an; False umgekehrt. Übernehmen und Verwerfen gibt erst Bearbeiten frei.
+    ''' </summary>
+    Private Sub SwitchOrdnungbindingButtons(ByVal bBoolean As Boolean)
+        btnOrdnungDatenbankLaden.Enabled = Not bBoolean
+        mnuOrdnungLaden.Enabled = Not bBoolean
+        For Each oItem As ToolStripItem In New ToolStripItem() {btnOrdnungSpeichern, btnOrdnungDatenbankClose, btnOrdnungDatenbankEditieren,
+                                                                 btnOrdnungDeleteRecord, btnOrdnungPreview, cbOrdnungFilter, lblOrdnungFilter,
+                                                                 txtOrdnungFilterbox, mnuOrdnungSpeichern, mnuOrdnungSchliessen, mnuOrdnungÄndern,
+                                                                 mnuOrdnungLöschen, mnuOrdnungPreview, mnuOrdnungExport, mnuOrdnungImport}
+            oItem.Enabled = bBoolean
+        Next
+        OrdnungFelderReadOnly(True)
+        btnOrdnungDatenbankEditieren.Enabled = bBoolean
+        mnuOrdnungÄndern.Enabled = bBoolean
+    End Sub
+
+    ''' <summary>
+    ''' Die gebundenen Felder sind beim Blättern schreibgeschützt; Bearbeiten gibt sie frei.
+    ''' </summary>
+    Private Sub OrdnungFelderReadOnly(ByVal bReadOnly As Boolean)
+        For Each oBox As TextBoxBase In New TextBoxBase() {txtEnglischerName, txtDeutscherName, txtBeschreiber, txtSynonyme, txtKommentar,
+                                                             txtMerkmale, txtKörperbau, txtFortpflanzung, txtLebensweise, txtNahrung,
+                                                             txtVerbreitung, rbCopyrightPicture, rbCopyrightKarte, rbReferenzen}
+            oBox.ReadOnly = bReadOnly
+        Next
+        btnOrdnungAcceptChanges.Enabled = Not bReadOnly
+        btnOrdnungRejectChanges.Enabled = Not bReadOnly
+        mnuOrdnungÜbernehmen.Enabled = Not bReadOnly
+        mnuOrdnungVerwerfen.Enabled = Not bReadOnly
+        btnOrdnungDatenbankEditieren.Enabled = bReadOnly
+        mnuOrdnungÄndern.Enabled = bReadOnly
+    End Sub
+
+    Private Function GetOrdnungTable() As DataTable
+        Return VertebrataOrdnung.Tables(VertrebrataOrdnung.szTabelle)
+    End Function
+
+    Private Sub OrdnungDatenbankLaden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungDatenbankLaden.Click, mnuOrdnungLaden.Click
+        Dim sFile As String = GetOrdnungPath & szOrdnungFileName & szExtensionXML
+        Try
+            VertebrataOrdnung.Clear()
+            VertebrataOrdnung.ReadXml(sFile)
+            VertebrataOrdnung.AcceptChanges()
+        Catch ex As Exception
+            VertebrataMessage(String.Format(GetRessoureString("szErrorDatenbankLaden"), sFile, vbCr, ex.Message))
+            Exit Sub
+        End Try
+        sOrdnungFilename = sFile
+        bOrdnungDatenbankOpen = True
+        bOrdnungDatenbankModified = False
+        SwitchOrdnungbindingButtons(True)
+        cbOrdnungFilter.SelectedIndex = 0
+        If tvVertebrata.SelectedNode IsNot Nothing Then ZeigeOrdnungDatensatz(tvVertebrata.SelectedNode.Text)
+    End Sub
+
+    Private Sub Vertebrata_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles tvVertebrata.AfterSelect
+        sCurrentKlassifikation = e.Node.Text
+        If bOrdnungDatenbankOpen Then ZeigeOrdnungDatensatz(e.Node.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Stellt VertebrataBindingSource auf den Datensatz der Gruppe; fehlt er, wird er mit bNewOrdnungRecord angelegt.
+    ''' </summary>
+    Private Sub ZeigeOrdnungDatensatz(ByVal sHierarchie As String)
+        If My.Settings.bNewOrdnungRecord AndAlso GetOrdnungTable().Rows.Find(sHierarchie) Is Nothing Then
+            Dim oRow As DataRow = GetOrdnungTable().NewRow
+            oRow(szHierarchie) = sHierarchie
+            oRow(szLastEdit) = SystemTime()
+            GetOrdnungTable().Rows.Add(oRow)
+            bOrdnungDatenbankModified = True
+        End If
+        Dim iPosition As Integer = VertebrataBindingSource.Find(szHierarchie, sHierarchie)
+        If iPosition < 0 Then
+            WriteStatusLeiste(String.Format(GetRessoureString("szOrdnungKeinDatensatz"), sHierarchie))
+        Else
+            VertebrataBindingSource.Position = iPosition
+        End If
+    End Sub
+
+    Private Function OrdnungDatenbankSpeichern() As Boolean
+        Try
+            VertebrataBindingSource.EndEdit()
+            VertebrataOrdnung.WriteXml(sOrdnungFilename, XmlWriteMode.WriteSchema)
+        Catch ex As Exception
+            VertebrataMessage(String.Format(GetRessoureString("szErrorDatenbankSpeichern"), sOrdnungFilename, vbCr, ex.Message))
+            Return False
+        End Try
+        bOrdnungDatenbankModified = False
+        bOrdnungRecordModified = False
+        WriteStatusLeiste(GetRessoureString("szOrdnungStatuszeileSave"))
+        Return True
+    End Function
+
+    Private Sub OrdnungSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungSpeichern.Click, mnuOrdnungSpeichern.Click
+        OrdnungDatenbankSpeichern()
+    End Sub
+
+    Private Sub OrdnungDatenbankClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungDatenbankClose.Click, mnuOrdnungSchliessen.Click
+        If Not FrageSpeichern(bOrdnungDatenbankModified, "szQuestionOrdnungSave", AddressOf OrdnungDatenbankSpeichern) Then Exit Sub
+        VertebrataBindingSource.CancelEdit()
+        VertebrataBindingSource.RemoveFilter()
+        VertebrataOrdnung.Clear()
+        bOrdnungDatenbankOpen = False
+        bOrdnungDatenbankModified = False
+        SwitchOrdnungbindingButtons(False)
+    End Sub
+
+    Private Sub OrdnungEditieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungDatenbankEditieren.Click, mnuOrdnungÄndern.Click
+        If OrdnungDatensatzVorhanden() Then OrdnungFelderReadOnly(False)
+    End Sub
+
+    Private Sub OrdnungAcceptChanges_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungAcceptChanges.Click, mnuOrdnungÜbernehmen.Click
+        Validate()
+        If VertebrataBindingSource.Current IsNot Nothing Then
+            CType(VertebrataBindingSource.Current, DataRowView)(szLastEdit) = SystemTime()
+            VertebrataBindingSource.EndEdit()
+            bOrdnungDatenbankModified = True
+            bOrdnungRecordModified = True
+        End If
+        OrdnungFelderReadOnly(True)
+    End Sub
+
+    Private Sub OrdnungRejectChanges_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungRejectChanges.Click, mnuOrdnungVerwerfen.Click
+        VertebrataBindingSource.CancelEdit()
+        VertebrataBindingSource.ResetCurrentItem()
+        OrdnungFelderReadOnly(True)
+    End Sub
+
+    Private Sub OrdnungDeleteRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungDeleteRecord.Click, mnuOrdnungLöschen.Click
+        If Not OrdnungDatensatzVorhanden() Then Exit Sub
+        If VertebrataMessageYesNo(GetRessoureString("szQuestionRecordDelete")) = DialogResult.Yes Then
+            VertebrataBindingSource.RemoveCurrent()
+            bOrdnungDatenbankModified = True
+        End If
+    End Sub
+
+    Private Sub OrdnungFilter_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbOrdnungFilter.SelectedIndexChanged
+        If cbOrdnungFilter.SelectedIndex <> -1 AndAlso txtOrdnungFilterbox.Text <> String.Empty Then SetOrdnungFilter()
+    End Sub
+
+    Private Sub OrdnungFilter_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtOrdnungFilterbox.KeyDown
+        If e.KeyData = Keys.Enter Then SetOrdnungFilter()
+    End Sub
+
+    ''' <summary>
+    ''' Filtert die Einteilung wie den Artenfilter: Spalte like 'Text', Hochkommas verdoppelt, Platzhalter
+    ''' bleiben; ein abgelehnter Ausdruck hebt den Filter auf.
+    ''' </summary>
+    Private Sub SetOrdnungFilter()
+        Try
+            If txtOrdnungFilterbox.Text = String.Empty OrElse cbOrdnungFilter.SelectedIndex = -1 Then
+                VertebrataBindingSource.RemoveFilter()
+            Else
+                VertebrataBindingSource.Filter = aOrdnungFilterlist(cbOrdnungFilter.SelectedIndex) & " like '" & txtOrdnungFilterbox.Text.Replace("'", "''") & "'"
+            End If
+        Catch ex As Exception
+            VertebrataBindingSource.RemoveFilter()
+        End Try
+        btnOrdnungFilterDelete.Enabled = txtOrdnungFilterbox.Text.Length > 0
+    End Sub
+
+    Private Sub OrdnungFilterDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungFilterDelete.Click
+        VertebrataBindingSource.RemoveFilter()
+        txtOrdnungFilterbox.Text = String.Empty
+        btnOrdnungFilterDelete.Enabled = False
+    End Sub
+
+    Private Sub OrdnungExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOrdnungExport.Click
+        VertebrataBindingSource.EndEdit()
+        ExportTabelle(GetOrdnungTable(), GetRessoureString("szDialogTitleOrdnungExportieren"))
+    End Sub
+
+    Private Sub OrdnungImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOrdnungImport.Click
+        If ImportDatenbank(GetOrdnungTable(), GetRessoureString("szDialogTitleOrdnungImportieren")) Then bOrdnungDatenbankModified = True
+    End Sub
+
+    ''' <summary>
+    ''' Schreibt die Tabelle mit ihrem Schema in eine Datei, die der Import wieder liest.
+    ''' </summary>
+    Private Sub ExportTabelle(ByVal oTable As DataTable, ByVal sTitle As String)
+        Dim oDialog As New SaveFileDialog With {.InitialDirectory = GetExportImportPath, .Filter = szFilterXML, .Title = sTitle}
+        If oDialog.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
+        Try
+            oTable.WriteXml(oDialog.FileName, XmlWriteMode.WriteSchema)
+            WriteStatusLeiste(oDialog.FileName)
+        Catch ex As Exception
+            VertebrataMessage(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+#Region "Einteilung: Bilder, Anhang, Vorschau"
+    Private Function OrdnungDatensatzVorhanden() As Boolean
+        If bOrdnungDatenbankOpen AndAlso VertebrataBindingSource.Current IsNot Nothing Then Return True
+        VertebrataMessage(GetRessoureString("szErrorKeinOrdnungDatensatz"))
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Zum neuen Datensatz: Bild, Karte und Anhänge der Gruppe, und die Dateien für ihre Seite.
+    ''' </summary>
+    Private Sub OrdnungDatensatz_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VertebrataBindingSource.CurrentChanged
+        Dim oRecord As DataRowView = TryCast(VertebrataBindingSource.Current, DataRowView)
+        GetNewPictureName = String.Empty
+        GetNewAnhangName = String.Empty
+        GetNewVerbreitungskarteName = String.Empty
+        picAbbildung.Image = Nothing
+        picVerbreitungskarte.Image = Nothing
+        oOrdnungAnhangViewGrid.DataSource = Nothing
+        If oRecord Is Nothing OrElse IsDBNull(oRecord(szHierarchie)) Then Exit Sub
+        GetNewPictureName = GetOrdnungAnhangPath & oRecord(szHierarchie) & szExtensionJPG
+        GetNewAnhangName = GetOrdnungAnhangPath & oRecord(szHierarchie) & szExtensionZIP
+        If System.IO.File.Exists(GetNewPictureName) Then picAbbildung.Image = GetImageFromFile(GetNewPictureName)
+        picVerbreitungskarte.Image = GetBildAusBytes(oRecord(VertrebrataOrdnung.szVerbreitungskarte))
+        If System.IO.File.Exists(GetNewAnhangName) Then oOrdnungAnhangViewGrid.DataSource = GetZipList(GetNewAnhangName)
+    End Sub
+
+    Private Sub LoadFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadFile.Click
+        Dim sFile As String = String.Empty
+        If Not OrdnungDatensatzVorhanden() OrElse Not GetPictureFileName(sFile) Then Exit Sub
+        Try
+            SetOrdnungBild(GetImageFromFile(sFile))
+        Catch ex As Exception
+            VertebrataMessage(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub LoadClipboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadClipboard.Click
+        Dim oImage As Image = Nothing
+        If Not OrdnungDatensatzVorhanden() Then Exit Sub
+        If mnuPicture.SourceControl Is picAbbildung Then
+            If GetImageFromClipBoard(oImage) Then SetOrdnungBild(oImage)
+        ElseIf GetJPGFromClipBoard(oImage) Then
+            SetOrdnungBild(oImage)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Das Bild als JPEG-Datei der Gruppe, die Karte als JPEG im Datensatz; Nothing löscht sie.
+    ''' </summary>
+    Private Sub SetOrdnungBild(ByVal oImage As Image)
+        If mnuPicture.SourceControl Is picAbbildung Then
+            picAbbildung.Image = Nothing
+            If oImage Is Nothing Then
+                System.IO.File.Delete(GetNewPictureName)
+            Else
+                oImage.Save(GetNewPictureName, System.Drawing.Imaging.ImageFormat.Jpeg)
+            End If
+            picAbbildung.Image = oImage
+        Else
+            CType(VertebrataBindingSource.Current, DataRowView)(VertrebrataOrdnung.szVerbreitungskarte) = GetJPGBytes(oImage)
+            VertebrataBindingSource.EndEdit()
+            picVerbreitungskarte.Image = oImage
+        End If
+        bOrdnungDatenbankModified = True
+    End Sub
+
+    Private Sub PictureDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPictureDelete.Click
+        If OrdnungDatensatzVorhanden() AndAlso VertebrataMessageYesNo(GetRessoureString("szQuestionPictureDelete")) = DialogResult.Yes Then SetOrdnungBild(Nothing)
+    End Sub
+
+    Private Sub OrdnungAnhangEinfügen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungAnlageInsert.Click, mnuOrdnungAnhangEinfügen.Click
+        If OrdnungDatensatzVorhanden() Then AnhangEinfügen(GetNewAnhangName, oOrdnungAnhangViewGrid)
+    End Sub
+
+    Private Sub OrdnungAnhangLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungAnlageLöschen.Click, mnuOrdnungAnhangLöschen.Click
+        If OrdnungDatensatzVorhanden() Then AnhangLöschen(GetNewAnhangName, oOrdnungAnhangViewGrid)
+    End Sub
+
+    Private Sub OrdnungAnhangPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungAnlagePreview.Click, mnuOrdnungAnhangPreview.Click
+        If OrdnungDatensatzVorhanden() Then AnhangPreview(GetNewAnhangName, oOrdnungAnhangViewGrid)
+    End Sub
+
+    Private Sub OrdnungAnhangAuschecken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungAnlageAuschecken.Click, mnuOrdnungAnhangAuschecken.Click
+        If OrdnungDatensatzVorhanden() Then AnhangAuschecken(GetNewAnhangName, oOrdnungAnhangViewGrid)
+    End Sub
+
+    Private Sub OrdnungAnhangZipLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungAnhangZipLöschen.Click
+        If OrdnungDatensatzVorhanden() Then AnhangZipLöschen(GetNewAnhangName, oOrdnungAnhangViewGrid)
+    End Sub
+
+    Private Sub OrdnungPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungPreview.Click, mnuOrdnungPreview.Click
+        If Not OrdnungDatensatzVorhanden() Then Exit Sub
+        Dim oRecord As DataRowView = CType(VertebrataBindingSource.Current, DataRowView)
+        Dim sHierarchie As String = oRecord(szHierarchie).ToString
+        Dim sHtml As String = String.Empty
+        If Not IsDBNull(oRecord(VertrebrataOrdnung.szVerbreitungskarte)) Then GetImageFile(oRecord(VertrebrataOrdnung.szVerbreitungskarte), sHierarchie & "_Karte", GetNewVerbreitungskarteName)
+        If BuildOrdnungHTMLPage(sHierarchie, sHtml) Then SeiteAnzeigen(sHtml, sHierarchie)
+    End Sub
+
+    Private Sub RichText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+        Handles mnuRTFUndo.Click, mnuRTFRedo.Click, mnuRTFCut.Click, mnuRTFCopy.Click, mnuRTFPaste.Click, mnuRTFLöschen.Click, mnuSelectAll.Click
+        RichTextBefehl(sender)
+    End Sub
+
+    Private Sub RichText_LinkClicked(ByVal sender As Object, ByVal e As LinkClickedEventArgs) Handles rbCopyrightPicture.LinkClicked, rbCopyrightKarte.LinkClicked, rbReferenzen.LinkClicked
+        StarteProzess(e.LinkText)
+    End Sub
+#End Region
+
+End Class
