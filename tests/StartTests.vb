@@ -1,0 +1,31 @@
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartCreatesMainFormWithImageListsAndCombos()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start()
+                   Assert.Equal(9, oMain.ImageList1.Images.Count)
+                   Assert.Equal(27, oMain.ButtonImages.Images.Count)
+                   Assert.Equal(3, oMain.cbOrdnungFilter.Items.Count)
+                   Assert.Equal(4, oMain.cbArtenFilter.Items.Count)
+                   Assert.False(oMain.btnArtenDatenbankSpeichern.Enabled)
+                   Assert.True(oMain.btnArtenDatenbankLaden.Enabled)
+                   Assert.Equal("Datei", GetRessoureString("szPrintAnhangDatei"))
+                   Assert.EndsWith("\Klassifikation\", GetKlassifikationPath)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EveryDialogFormCanBeCreated()
+        UI.Run(Sub()
+                   UI.Start()
+                   For Each oForm As Form In New Form() {New DialogArt, New DialogAboutBox, New DialogKlassifikationEdit, New DialogLaden,
+                                                         New DialogOption, New DialogOrdnungSuchen, New DialogProperties, New DialogArtNew,
+                                                         New DialogImportDatabase}
+                       Assert.NotEqual("", oForm.Text)
+                       oForm.Dispose()
+                   Next
+               End Sub)
+    End Sub
+
+End Class

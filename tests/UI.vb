@@ -1,0 +1,140 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs every test on one UI thread (My.Forms' default instances belong to a thread), starts the program's
+''' main window on a copy of the sample database, and answers the modal dialogs a test expects.
+''' </summary>
+Friend Module UI
+
+    Private ReadOnly oAufgaben As New BlockingCollection(Of Action)
+    Private oThread As Thread
+    Private ReadOnly oAntworten As New Queue(Of Action(Of Form))
+    ''' <summary>The text of every modal dialog seen during the test, message boxes first of all.</summary>
+    Public ReadOnly Meldungen As New List(Of String)
+    Public sDatenbank As String
+
+    Public Sub Run(ByVal oTest As Action)
+        SyncLock oAufgaben
+            If oThread Is Nothing Then
+                oThread = New Thread(Sub()
+                                         For Each oAufgabe As Action In oAufgaben.GetConsumingEnumerable
+                                             oAufgabe()
+                                         Next
+                                     End Sub)
+                oThread.SetApartmentState(ApartmentState.STA)
+                oThread.IsBackground = True
+                oThread.Start()
+            End If
+        End SyncLock
+        Dim oFehler As Exception = Nothing
+        Dim oFertig As New ManualResetEventSlim
+        oAufgaben.Add(Sub()
+                          Dim oTimer As New System.Windows.Forms.Timer With {.Interval = 50}
+                          AddHandler oTimer.Tick, AddressOf Beantworten
+                          Try
+                              oTimer.Start()
+                              oTest()
+                          Catch ex As Exception
+                              oFehler = ex
+                          Finally
+                              oTimer.Dispose()
+                              oFertig.Set()
+                          End Try
+                      End Sub)
+        oFertig.Wait()
+        If oFehler IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(oFehler).Throw()
+    End Sub
+
+    ''' <summary>The main window as the program starts it, on a fresh copy of the sample database.</summary>
+    Public Function Start() As MainForm
+        Dim oForms = VertebrataApp.My.MyProject.Forms
+        oForms.MainForm = Nothing
+        oForms.DialogArt = Nothing
+        oForms.DialogLaden = Nothing
+        oForms.DialogOrdnungSuchen = Nothing
+        oForms.DialogKlassifikationEdit = Nothing
+        oForms.DialogOption = Nothing
+        VertebrataApp.My.Settings.Reset()
+        bKlassifikationModified = False
+        bOrdnungDatenbankModified = False
+        bArtenDatenbankModified = False
+        bOrdnungDatenbankOpen = False
+        bArtenDatenbankOpen = False
+        oHierarchie = New Hierarchie
+        sCurrentKlassifikation = String.Empty
+        Meldungen.Clear()
+        oAntworten.Clear()
+        sDatenbank = Path.Combine(Path.GetTempPath, "vt" & Guid.NewGuid.ToString("N"))
+        KopiereOrdner(Path.Combine(Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "Datenbank"), sDatenbank)
+        VertebrataApp.My.Settings.sDatabasePath = sDatenbank
+        Dim oMain As MainForm = oForms.MainForm
+        oMain.Show()
+        Application.DoEvents()
+        Return oMain
+    End Function
+
+    Public Sub KopiereOrdner(ByVal sVon As String, ByVal sNach As String)
+        Directory.CreateDirectory(sNach)
+        For Each sDatei As String In Directory.GetFiles(sVon)
+            File.Copy(sDatei, Path.Combine(sNach, Path.GetFileName(sDatei)))
+        Next
+        For Each sOrdner As String In Directory.GetDirectories(sVon)
+            KopiereOrdner(sOrdner, Path.Combine(sNach, Path.GetFileName(sOrdner)))
+        Next
+    End Sub
+
+    ''' <summary>Queues answers for the next modal dialogs, in the order they will appear.</summary>
+    Public Sub Antworte(ByVal ParamArray aAntworten() As Action(Of Form))
+        For Each oAntwort As Action(Of Form) In aAntworten
+            oAntworten.Enqueue(oAntwort)
+        Next
+    End Sub
+
+    ''' <summary>An answer that closes the dialog (a message box or any form) with this result.</summary>
+    Public Function Mit(ByVal eErgebnis As DialogResult) As Action(Of Form)
+        Return Sub(oForm) oForm.DialogResult = eErgebnis
+    End Function
+
+    ''' <summary>An answer for an input box: types the text and confirms it.</summary>
+    Public Function Eingabe(ByVal sText As String) As Action(Of Form)
+        Return Sub(oForm)
+                   oForm.Controls.OfType(Of TextBox).First.Text = sText
+                   oForm.AcceptButton.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Runs an action while a modal dialog (or the next queued answer) waits, then keeps the loop going.</summary>
+    Private Sub Beantworten(ByVal sender As Object, ByVal e As EventArgs)
+        Dim oModal As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(oForm) oForm.Modal AndAlso oForm.Visible)
+        If oModal Is Nothing Then Exit Sub
+        Dim oFeld As FieldInfo = oModal.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Meldungen.Add(If(oFeld IsNot Nothing, CStr(oFeld.GetValue(oModal)), oModal.Text))
+        If oAntworten.Count > 0 Then
+            oAntworten.Dequeue()(oModal)
+        Else
+            oModal.DialogResult = DialogResult.Cancel
+        End If
+    End Sub
+
+    ''' <summary>Loads a classification version through Klassifikation > Laden, as a user picks it in DialogLaden.</summary>
+    Public Sub Lade(ByVal oMain As MainForm, Optional ByVal sKlasse As String = "Mammalia", Optional ByVal iZeile As Integer = 0)
+        Antworte(Sub(oForm)
+                     Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
+                     oDialog.cbVerteBrata.SelectedItem = sKlasse
+                     oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(iZeile).Cells(0)
+                     oDialog.btnExecute.PerformClick()
+                     oDialog.Close()
+                 End Sub)
+        oMain.mnuKlassifikationLaden.PerformClick()
+    End Sub
+
+    ''' <summary>Adds a node below oParent as the program makes them (rank in Tag, images from the rank).</summary>
+    Public Function Knoten(ByVal oParent As TreeNode, ByVal sName As String, ByVal iRang As Integer) As TreeNode
+        Dim oKnoten As TreeNode = oParent.Nodes.Add(sName, sName, iRang \ 10, iRang \ 10 + 4)
+        oKnoten.Tag = iRang
+        Return oKnoten
+    End Function
+
+End Module
