@@ -169,7 +169,7 @@ Partial Class DialogArt
         'btnPreview
         '
         resources.ApplyResources(Me.btnPreview, "btnPreview")
-        Me.btnPreview.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnPreview.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.btnPreview.Name = "btnPreview"
         '
         'ToolStripSeparator2
@@ -180,13 +180,13 @@ Partial Class DialogArt
         'btnOK
         '
         resources.ApplyResources(Me.btnOK, "btnOK")
-        Me.btnOK.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnOK.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.btnOK.Name = "btnOK"
         '
         'btnCancel
         '
         resources.ApplyResources(Me.btnCancel, "btnCancel")
-        Me.btnCancel.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnCancel.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.btnCancel.Name = "btnCancel"
         '
         'ToolStripSeparator1
@@ -213,7 +213,7 @@ Partial Class DialogArt
         'btnDeleteAbmessung
         '
         resources.ApplyResources(Me.btnDeleteAbmessung, "btnDeleteAbmessung")
-        Me.btnDeleteAbmessung.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnDeleteAbmessung.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.btnDeleteAbmessung.Name = "btnDeleteAbmessung"
         '
         'TabControl1
@@ -771,13 +771,13 @@ Partial Class DialogArt
         'btnAnlageInsert
         '
         resources.ApplyResources(Me.btnAnlageInsert, "btnAnlageInsert")
-        Me.btnAnlageInsert.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnAnlageInsert.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.btnAnlageInsert.Name = "btnAnlageInsert"
         '
         'btnAnlageLöschen
         '
         resources.ApplyResources(Me.btnAnlageLöschen, "btnAnlageLöschen")
-        Me.btnAnlageLöschen.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnAnlageLöschen.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.btnAnlageLöschen.Name = "btnAnlageLöschen"
         '
         'ToolStripSeparator27
@@ -788,13 +788,13 @@ Partial Class DialogArt
         'btnAnlagePreview
         '
         resources.ApplyResources(Me.btnAnlagePreview, "btnAnlagePreview")
-        Me.btnAnlagePreview.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnAnlagePreview.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.btnAnlagePreview.Name = "btnAnlagePreview"
         '
         'btnAnlageAuschecken
         '
         resources.ApplyResources(Me.btnAnlageAuschecken, "btnAnlageAuschecken")
-        Me.btnAnlageAuschecken.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnAnlageAuschecken.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.btnAnlageAuschecken.Name = "btnAnlageAuschecken"
         '
         'ToolStripSeparator4
@@ -805,7 +805,7 @@ Partial Class DialogArt
         'btnAnlageZipFileLöschen
         '
         resources.ApplyResources(Me.btnAnlageZipFileLöschen, "btnAnlageZipFileLöschen")
-        Me.btnAnlageZipFileLöschen.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnAnlageZipFileLöschen.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.btnAnlageZipFileLöschen.Name = "btnAnlageZipFileLöschen"
         '
         'Anlagen_GroupBox

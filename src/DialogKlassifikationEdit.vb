@@ -42,6 +42,10 @@ Public Class DialogKlassifikationEdit
         ' which clears the selection.
         cbKlassifizierung.SelectedIndex = cbKlassifizierung.FindString(sClass)
         VorgaengerLabel.Text = sLabel
+        ' These snapshots are what TextChanged and the OK branch compare against, so they are taken
+        ' before the name is shown.
+        sOldKlassifikation = sClass
+        sOldWissenschaftlicherName = sNewKlassifikation
         txtWissenschaftlicherName.Text = sNewKlassifikation
         ' An empty name has no lowercase letters, so it also opens in upper-case mode.
         If CheckUpper(txtWissenschaftlicherName.Text) Then
@@ -52,9 +56,6 @@ Public Class DialogKlassifikationEdit
             btnChangeChararcter.Text = "Aa"
         End If
         txtWissenschaftlicherName.SelectAll()
-        ' These snapshots are what TextChanged and the OK branch compare against.
-        sOldKlassifikation = sClass
-        sOldWissenschaftlicherName = sNewKlassifikation
         If Me.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' lNewName is True when the text equals the old name, so Not lNewName means the name
             ' was edited.

@@ -662,8 +662,7 @@ Module Global1
     End Function
     ''' <summary>
     ''' Callers pass the later position as startIndex and the one before it as endIndex. Both nodes
-    ''' are removed before either is inserted, so the Insert indexes count positions in a collection
-    ''' that is two nodes shorter.
+    ''' are removed before either is inserted, so the lower position is filled first.
     ''' </summary>
     Private Sub SwapTreeNodes(ByVal nodes As TreeNodeCollection, ByVal startIndex As Integer, ByVal endIndex As Integer)
 
@@ -671,8 +670,8 @@ Module Global1
         Dim node2 As TreeNode = nodes(endIndex)
         nodes.Remove(node1)
         nodes.Remove(node2)
-        nodes.Insert(startIndex, node2)
         nodes.Insert(endIndex, node1)
+        nodes.Insert(startIndex, node2)
 
     End Sub
     ''' <summary>

@@ -197,6 +197,7 @@ Partial Public Class MainForm
             Dim oRow As DataRow = oOrdnungTable.Rows.Find(sAlt)
             If oRow IsNot Nothing Then
                 oRow(szHierarchie) = sNeu
+                VertebrataBindingSource.ResetBindings(False)
                 bOrdnungDatenbankModified = True
             End If
         End If

@@ -216,7 +216,11 @@ Partial Public Class MainForm
         If oRecord Is Nothing OrElse IsDBNull(oRecord(szHierarchie)) Then Exit Sub
         GetNewPictureName = GetOrdnungAnhangPath & oRecord(szHierarchie) & szExtensionJPG
         GetNewAnhangName = GetOrdnungAnhangPath & oRecord(szHierarchie) & szExtensionZIP
-        If System.IO.File.Exists(GetNewPictureName) Then picAbbildung.Image = GetImageFromFile(GetNewPictureName)
+        Try
+            If System.IO.File.Exists(GetNewPictureName) Then picAbbildung.Image = GetImageFromFile(GetNewPictureName)
+        Catch ex As Exception
+            VertebrataMessage(ex.Message)
+        End Try
         picVerbreitungskarte.Image = GetBildAusBytes(oRecord(VertrebrataOrdnung.szVerbreitungskarte))
         If System.IO.File.Exists(GetNewAnhangName) Then oOrdnungAnhangViewGrid.DataSource = GetZipList(GetNewAnhangName)
     End Sub

@@ -1368,7 +1368,7 @@ Partial Class MainForm
         'btnArtenPreview
         '
         resources.ApplyResources(Me.btnArtenPreview, "btnArtenPreview")
-        Me.btnArtenPreview.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnArtenPreview.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.btnArtenPreview.Name = "btnArtenPreview"
         '
         'cbArtenFilter

@@ -11,7 +11,7 @@ Friend Module UI
     Private ReadOnly oAufgaben As New BlockingCollection(Of Action)
     Private oThread As Thread
     Private ReadOnly oAntworten As New Queue(Of Action(Of Form))
-    ''' <summary>The text of every modal dialog seen during the test, message boxes first of all.</summary>
+    ''' <summary>The text of every message box seen during the test.</summary>
     Public ReadOnly Meldungen As New List(Of String)
     Public sDatenbank As String
 
@@ -107,16 +107,63 @@ Friend Module UI
 
     ''' <summary>Runs an action while a modal dialog (or the next queued answer) waits, then keeps the loop going.</summary>
     Private Sub Beantworten(ByVal sender As Object, ByVal e As EventArgs)
-        Dim oModal As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(oForm) oForm.Modal AndAlso oForm.Visible)
+        Dim oModal As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(oForm) oForm.Modal AndAlso oForm.Visible AndAlso Not TypeOf oForm Is WaitDialog)
         If oModal Is Nothing Then Exit Sub
         Dim oFeld As FieldInfo = oModal.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Meldungen.Add(If(oFeld IsNot Nothing, CStr(oFeld.GetValue(oModal)), oModal.Text))
+        If oFeld IsNot Nothing Then Meldungen.Add(CStr(oFeld.GetValue(oModal)))
         If oAntworten.Count > 0 Then
             oAntworten.Dequeue()(oModal)
         Else
             oModal.DialogResult = DialogResult.Cancel
         End If
     End Sub
+
+    ''' <summary>An answer for DialogKlassifikationEdit: the rank (Nothing keeps it) and the name, then OK.</summary>
+    Public Function Knotendialog(ByVal sName As String, ByVal sRang As String) As Action(Of Form)
+        Return Sub(oForm)
+                   Dim oDialog As DialogKlassifikationEdit = CType(oForm, DialogKlassifikationEdit)
+                   If sRang IsNot Nothing Then oDialog.cbKlassifizierung.SelectedItem = sRang
+                   oDialog.txtWissenschaftlicherName.Text = sName
+                   oDialog.OK_Button.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>An answer for a file dialog: the files typed into its name box, then Open or Save.</summary>
+    Public Function Dateien(ByVal ParamArray aDateien() As String) As Action(Of Form)
+        Return Sub(oForm)
+                   oForm.Controls.OfType(Of ComboBox).ElementAt(1).Text = String.Join(" ", aDateien.Select(Function(s) """" & s & """"))
+                   oForm.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>An answer for a folder dialog: the folder chosen, then OK.</summary>
+    Public Function Ordner(ByVal sOrdner As String) As Action(Of Form)
+        Return Sub(oForm)
+                   Dim oTree As TreeView = oForm.Controls.OfType(Of TreeView).First
+                   oTree.GetType.GetProperty("SelectedPath").SetValue(oTree, sOrdner)
+                   oForm.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Writes a small real JPEG picture of one colour.</summary>
+    Public Function Jpeg(ByVal sDatei As String, Optional ByVal oFarbe As Color = Nothing) As String
+        Using oBild As New Bitmap(8, 8), oGraphics As Graphics = Graphics.FromImage(oBild)
+            oGraphics.Clear(If(oFarbe.IsEmpty, Color.Red, oFarbe))
+            oBild.Save(sDatei, Imaging.ImageFormat.Jpeg)
+        End Using
+        Return sDatei
+    End Function
+
+    ''' <summary>Opens both databases through their toolbar buttons.</summary>
+    Public Sub ÖffneDatenbanken(ByVal oMain As MainForm)
+        oMain.btnOrdnungDatenbankLaden.PerformClick()
+        oMain.btnArtenDatenbankLaden.PerformClick()
+    End Sub
+
+    ''' <summary>Adds a species row as ArtenAddRecord does.</summary>
+    Public Function Art(ByVal sGattung As String, ByVal sArt As String, Optional ByVal sDeutsch As String = "") As DataRow
+        Return VertebrataApp.My.MyProject.Forms.MainForm.oArtenDataTable.Rows.Add(sGattung, sArt, sDeutsch)
+    End Function
 
     ''' <summary>Loads a classification version through Klassifikation > Laden, as a user picks it in DialogLaden.</summary>
     Public Sub Lade(ByVal oMain As MainForm, Optional ByVal sKlasse As String = "Mammalia", Optional ByVal iZeile As Integer = 0)
