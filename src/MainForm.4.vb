@@ -11,6 +11,9 @@ Partial Public Class MainForm
         ModifyDirectoryStructure(My.Settings.sDatabasePath)
         SwitchArtenbindingButtons(False)
         SwitchOrdnungbindingButtons(False)
+        ' Mono sizes a tool strip text box by its text; the filter boxes get room to type in.
+        txtOrdnungFilterbox.TextBox.MinimumSize = New Size(80, 0)
+        txtArtenFilter.TextBox.MinimumSize = New Size(80, 0)
         HelpProvider2 = New CustomHelpProvider With {.HelpNamespace = szHelpEnzyclopady}
         HelpProvider2.SetHelpNavigator(BindingNavigator2, HelpNavigator.TopicId)
         HelpProvider2.SetShowHelp(BindingNavigator2, True)

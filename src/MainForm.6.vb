@@ -24,9 +24,7 @@ Partial Public Class MainForm
     ''' Die gebundenen Felder sind beim Blättern schreibgeschützt; Bearbeiten gibt sie frei.
     ''' </summary>
     Private Sub OrdnungFelderReadOnly(ByVal bReadOnly As Boolean)
-        For Each oBox As TextBoxBase In New TextBoxBase() {txtEnglischerName, txtDeutscherName, txtBeschreiber, txtSynonyme, txtKommentar,
-                                                             txtMerkmale, txtKörperbau, txtFortpflanzung, txtLebensweise, txtNahrung,
-                                                             txtVerbreitung, rbCopyrightPicture, rbCopyrightKarte, rbReferenzen}
+        For Each oBox As TextBoxBase In GetOrdnungFelder()
             oBox.ReadOnly = bReadOnly
         Next
         btnOrdnungAcceptChanges.Enabled = Not bReadOnly
@@ -36,6 +34,12 @@ Partial Public Class MainForm
         btnOrdnungDatenbankEditieren.Enabled = bReadOnly
         mnuOrdnungÄndern.Enabled = bReadOnly
     End Sub
+
+    Private Function GetOrdnungFelder() As TextBoxBase()
+        Return New TextBoxBase() {txtEnglischerName, txtDeutscherName, txtBeschreiber, txtSynonyme, txtKommentar,
+                                  txtMerkmale, txtKörperbau, txtFortpflanzung, txtLebensweise, txtNahrung,
+                                  txtVerbreitung, rbCopyrightPicture, rbCopyrightKarte, rbReferenzen}
+    End Function
 
     Private Function GetOrdnungTable() As DataTable
         Return VertebrataOrdnung.Tables(VertrebrataOrdnung.szTabelle)
@@ -116,8 +120,11 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub OrdnungAcceptChanges_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungAcceptChanges.Click, mnuOrdnungÜbernehmen.Click
-        Validate()
         If VertebrataBindingSource.Current IsNot Nothing Then
+            ' The toolbar takes no focus, so the boxes are not validated: their text is written here.
+            For Each oBox As TextBoxBase In GetOrdnungFelder()
+                oBox.DataBindings("Text").WriteValue()
+            Next
             CType(VertebrataBindingSource.Current, DataRowView)(szLastEdit) = SystemTime()
             VertebrataBindingSource.EndEdit()
             bOrdnungDatenbankModified = True
@@ -128,7 +135,7 @@ Partial Public Class MainForm
 
     Private Sub OrdnungRejectChanges_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungRejectChanges.Click, mnuOrdnungVerwerfen.Click
         VertebrataBindingSource.CancelEdit()
-        VertebrataBindingSource.ResetCurrentItem()
+        VertebrataBindingSource.ResetBindings(False)
         OrdnungFelderReadOnly(True)
     End Sub
 

@@ -1,0 +1,149 @@
+Imports System.Reflection
+
+Public Class EinteilungTests
+
+    ''' <summary>Mammalia loaded with two orders, the Einteilung opened, new records made on selection.</summary>
+    Friend Shared Function Geöffnet(Optional ByVal bNeu As Boolean = True) As MainForm
+        Dim oMain As MainForm = UI.Start()
+        UI.Lade(oMain)
+        UI.Knoten(oMain.tvVertebrata.Nodes(0), "Carnivora", 21)
+        UI.Knoten(oMain.tvVertebrata.Nodes(0), "Chiroptera", 21)
+        VertebrataApp.My.Settings.bNewOrdnungRecord = bNeu
+        oMain.btnOrdnungDatenbankLaden.PerformClick()
+        Return oMain
+    End Function
+
+    Friend Shared Sub Wähle(ByVal oMain As MainForm, ByVal sName As String)
+        oMain.tvVertebrata.SelectedNode = oMain.tvVertebrata.Nodes.Find(sName, True).Single
+    End Sub
+
+    Private Shared Sub Filter(ByVal oMain As MainForm, ByVal sText As String)
+        oMain.txtOrdnungFilterbox.Text = sText
+        GetType(MainForm).GetMethod("OrdnungFilter_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(oMain, {oMain.txtOrdnungFilterbox, New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    <Fact>
+    Public Sub ÖffnenSwitchesTheControlsAndTheRecordFollowsTheTree()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet()
+                   Assert.True(bOrdnungDatenbankOpen)
+                   Assert.False(oMain.btnOrdnungDatenbankLaden.Enabled)
+                   Assert.True(oMain.btnOrdnungSpeichern.Enabled AndAlso oMain.mnuOrdnungExport.Enabled)
+                   Wähle(oMain, "Carnivora")
+                   Wähle(oMain, "Chiroptera")
+                   Assert.Equal("Chiroptera", oMain.txtKlassifikation.Text)
+                   Assert.Equal("Chiroptera", sCurrentKlassifikation)
+                   Wähle(oMain, "Carnivora")
+                   Assert.Equal("Carnivora", oMain.txtKlassifikation.Text)
+                   Assert.Equal(2, oMain.VertebrataBindingSource.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WithoutNewRecordsTheStatusBarSaysThereIsNoneAndAMissingFileIsSaid()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet(False)
+                   Wähle(oMain, "Carnivora")
+                   Assert.Equal(0, oMain.VertebrataBindingSource.Count)
+                   Assert.Equal(String.Format(GetRessoureString("szOrdnungKeinDatensatz"), "Carnivora"), oMain.lblGlobalStatus.Text)
+                   oMain.btnOrdnungDatenbankClose.PerformClick()
+                   File.Delete(Path.Combine(UI.sDatenbank, "Ordnung", "Vertebrata_Ordnung.xml"))
+                   oMain.btnOrdnungDatenbankLaden.PerformClick()
+                   Assert.False(bOrdnungDatenbankOpen)
+                   Assert.Contains("Vertebrata_Ordnung.xml", UI.Meldungen.Single)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditAcceptSaveAndTheRecordsLoadBackAfterClosing()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet()
+                   Wähle(oMain, "Carnivora")
+                   Assert.True(oMain.txtDeutscherName.ReadOnly)
+                   oMain.btnOrdnungDatenbankEditieren.PerformClick()
+                   Assert.False(oMain.txtDeutscherName.ReadOnly)
+                   oMain.txtDeutscherName.Text = "Raubtiere"
+                   oMain.btnOrdnungAcceptChanges.PerformClick()
+                   Assert.True(oMain.txtDeutscherName.ReadOnly)
+                   Assert.True(bOrdnungDatenbankModified AndAlso bOrdnungRecordModified)
+                   Assert.NotEqual("", oMain.txtÄnderungsDatum.Text)
+                   oMain.mnuOrdnungSpeichern.PerformClick()
+                   Assert.False(bOrdnungDatenbankModified)
+                   oMain.mnuOrdnungSchliessen.PerformClick()
+                   Assert.False(bOrdnungDatenbankOpen)
+                   VertebrataApp.My.Settings.bNewOrdnungRecord = False
+                   oMain.mnuOrdnungLaden.PerformClick()
+                   Wähle(oMain, "Chiroptera")
+                   Wähle(oMain, "Carnivora")
+                   Assert.Equal("Raubtiere", oMain.txtDeutscherName.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RejectTakesBackTheEdit()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet()
+                   Wähle(oMain, "Carnivora")
+                   oMain.mnuOrdnungÄndern.PerformClick()
+                   oMain.txtDeutscherName.Text = "Raubtiere"
+                   oMain.mnuOrdnungVerwerfen.PerformClick()
+                   Assert.Equal("", oMain.txtDeutscherName.Text)
+                   Assert.True(oMain.txtDeutscherName.ReadOnly)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteRemovesTheCurrentRecordAfterAsking()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet()
+                   Wähle(oMain, "Carnivora")
+                   Wähle(oMain, "Chiroptera")
+                   UI.Antworte(UI.Mit(DialogResult.Yes))
+                   oMain.btnOrdnungDeleteRecord.PerformClick()
+                   Assert.Equal(GetRessoureString("szQuestionRecordDelete"), UI.Meldungen.Single)
+                   Assert.Null(oMain.VertebrataOrdnung.Tables(0).Rows.Find("Chiroptera"))
+                   Assert.Equal(1, oMain.VertebrataBindingSource.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FilterNarrowsTheRecordsAndARejectedExpressionRemovesIt()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet()
+                   Wähle(oMain, "Carnivora")
+                   Wähle(oMain, "Chiroptera")
+                   Filter(oMain, "Car*")
+                   Assert.Equal(1, oMain.VertebrataBindingSource.Count)
+                   Assert.True(oMain.btnOrdnungFilterDelete.Enabled)
+                   oMain.btnOrdnungFilterDelete.PerformClick()
+                   Assert.Equal(2, oMain.VertebrataBindingSource.Count)
+                   Assert.Equal("", oMain.txtOrdnungFilterbox.Text)
+                   Filter(oMain, "O'Brien")
+                   Assert.Equal(0, oMain.VertebrataBindingSource.Count)
+                   Filter(oMain, "[")
+                   Assert.Equal(2, oMain.VertebrataBindingSource.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExportWritesAFileThatImportMergesIntoAnotherCopyAndAnotherTableIsRefused()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet()
+                   Wähle(oMain, "Carnivora")
+                   Wähle(oMain, "Chiroptera")
+                   Dim sExport As String = Path.Combine(Path.GetTempPath, "vt" & Guid.NewGuid.ToString("N") & ".xml")
+                   UI.Antworte(UI.Dateien(sExport))
+                   oMain.mnuOrdnungExport.PerformClick()
+                   oMain = Geöffnet(False)
+                   UI.Antworte(UI.Dateien(sExport), UI.Mit(DialogResult.Yes), UI.Mit(DialogResult.OK))
+                   oMain.mnuOrdnungImport.PerformClick()
+                   Assert.Equal(2, oMain.VertebrataOrdnung.Tables(0).Rows.Count)
+                   Assert.True(bOrdnungDatenbankModified)
+                   UI.Antworte(UI.Dateien(Path.Combine(UI.sDatenbank, "Arten", "Vertebrata_Arten.xml")), UI.Mit(DialogResult.OK))
+                   oMain.mnuOrdnungImport.PerformClick()
+                   Assert.StartsWith(GetRessoureString("szErrorXMLTableIncompatible"), UI.Meldungen.Last)
+                   Assert.Equal(2, oMain.VertebrataOrdnung.Tables(0).Rows.Count)
+               End Sub)
+    End Sub
+
+End Class
