@@ -276,7 +276,7 @@ Partial Public Class DialogArt
         Dim oImage As Image = Nothing
         If mnuPicture.SourceControl Is picAbbildung Then
             If GetImageFromClipBoard(oImage) Then SetArtenBild(oImage)
-        ElseIf GetJPGFromClipBoard(oImage) Then
+        ElseIf GetJPGFromClipBoard(oImage) AndAlso oImage IsNot Nothing Then
             SetArtenBild(oImage)
         End If
     End Sub
@@ -292,7 +292,7 @@ Partial Public Class DialogArt
         Dim sVorgemerkt As String = String.Empty
         If oImage IsNot Nothing Then
             sVorgemerkt = System.IO.Path.GetTempFileName
-            oImage.Save(sVorgemerkt, System.Drawing.Imaging.ImageFormat.Jpeg)
+            System.IO.File.WriteAllBytes(sVorgemerkt, GetJPGBytes(oImage))
         End If
         If mnuPicture.SourceControl Is picVerbreitung Then
             GetNewVerbreitungskarteName = sVorgemerkt

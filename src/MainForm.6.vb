@@ -85,6 +85,8 @@ Partial Public Class MainForm
         Else
             VertebrataBindingSource.Position = iPosition
         End If
+        ' A record added to an empty table does not always raise CurrentChanged.
+        OrdnungDatensatz_CurrentChanged(VertebrataBindingSource, EventArgs.Empty)
     End Sub
 
     Private Function OrdnungDatenbankSpeichern() As Boolean
@@ -247,7 +249,7 @@ Partial Public Class MainForm
         If Not OrdnungDatensatzVorhanden() Then Exit Sub
         If mnuPicture.SourceControl Is picAbbildung Then
             If GetImageFromClipBoard(oImage) Then SetOrdnungBild(oImage)
-        ElseIf GetJPGFromClipBoard(oImage) Then
+        ElseIf GetJPGFromClipBoard(oImage) AndAlso oImage IsNot Nothing Then
             SetOrdnungBild(oImage)
         End If
     End Sub
@@ -261,7 +263,7 @@ Partial Public Class MainForm
             If oImage Is Nothing Then
                 System.IO.File.Delete(GetNewPictureName)
             Else
-                oImage.Save(GetNewPictureName, System.Drawing.Imaging.ImageFormat.Jpeg)
+                System.IO.File.WriteAllBytes(GetNewPictureName, GetJPGBytes(oImage))
             End If
             picAbbildung.Image = oImage
         Else

@@ -112,7 +112,12 @@ Friend Module UI
         Dim oFeld As FieldInfo = oModal.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         If oFeld IsNot Nothing Then Meldungen.Add(CStr(oFeld.GetValue(oModal)))
         If oAntworten.Count > 0 Then
-            oAntworten.Dequeue()(oModal)
+            Try
+                oAntworten.Dequeue()(oModal)
+            Catch ex As Exception
+                Meldungen.Add(ex.ToString)
+                oModal.DialogResult = DialogResult.Cancel
+            End Try
         Else
             oModal.DialogResult = DialogResult.Cancel
         End If
@@ -131,7 +136,7 @@ Friend Module UI
     ''' <summary>An answer for a file dialog: the files typed into its name box, then Open or Save.</summary>
     Public Function Dateien(ByVal ParamArray aDateien() As String) As Action(Of Form)
         Return Sub(oForm)
-                   oForm.Controls.OfType(Of ComboBox).ElementAt(1).Text = String.Join(" ", aDateien.Select(Function(s) """" & s & """"))
+                   oForm.Controls.OfType(Of ComboBox).ElementAt(1).Text = If(aDateien.Length = 1, aDateien(0), String.Join(" ", aDateien.Select(Function(s) """" & s & """")))
                    oForm.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
                End Sub
     End Function
@@ -140,7 +145,7 @@ Friend Module UI
     Public Function Ordner(ByVal sOrdner As String) As Action(Of Form)
         Return Sub(oForm)
                    Dim oTree As TreeView = oForm.Controls.OfType(Of TreeView).First
-                   oTree.GetType.GetProperty("SelectedPath").SetValue(oTree, sOrdner)
+                   CType(oTree.GetType.GetField("parentDialog", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(oTree), FolderBrowserDialog).SelectedPath = sOrdner
                    oForm.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
                End Sub
     End Function
