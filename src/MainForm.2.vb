@@ -252,6 +252,9 @@ Partial Public Class MainForm
                 ' EndEdit can throw, for example on a constraint violation; CancelEdit then
                 ' discards the pending row so no half-filled record stays in the view.
                 drvArten.EndEdit()
+                bArtenDatenbankModified = True
+                ' Mono's grid keeps a row for the pending one as well; the list is shown anew.
+                bsArten.ResetBindings(False)
             Catch ex As Exception
                 drvArten.CancelEdit()
                 VertebrataMessage(ex.Message)
@@ -270,8 +273,10 @@ Partial Public Class MainForm
     Private Sub ArtenDeleteRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
            Handles btnArtenDeleteRecord.Click, mnuArtenContextDatensatzLöschen.Click, mnuArtenDatensatzLöschen.Click
         If VertebrataMessageYesNo(GetRessoureString("szQuestionRecordDelete")) = DialogResult.Yes Then
+            ' Deleting the rows' records: under Mono, removing a bound grid row leaves its record.
             For Each row As DataGridViewRow In dgvArten.SelectedRows
-                dgvArten.Rows.Remove(row)
+                DataGridViewRowToDataRow(row).Delete()
+                bArtenDatenbankModified = True
             Next row
         End If
     End Sub

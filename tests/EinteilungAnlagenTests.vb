@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class EinteilungAnlagenTests
 
     ''' <summary>The Einteilung open on the record of Carnivora.</summary>
@@ -13,27 +11,19 @@ Public Class EinteilungAnlagenTests
         Return Path.Combine(UI.sDatenbank, "Ordnung", "Anhang", sDatei)
     End Function
 
-    ''' <summary>Opens the context menu on the control as a right click does under Mono, and clicks the item.</summary>
-    Friend Shared Sub Menü(ByVal oMenu As ContextMenuStrip, ByVal oControl As Control, ByVal oItem As ToolStripItem)
-        GetType(ContextMenuStrip).GetMethod("SetSourceControl", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(oMenu, {oControl})
-        oMenu.Show(oControl, New Point(1, 1))
-        oItem.PerformClick()
-        oMenu.Close()
-    End Sub
-
     <Fact>
     Public Sub PictureFromAFileIsSavedAndShowsAgainOnTheRecord()
         UI.Run(Sub()
                    Dim oMain As MainForm = Datensatz()
                    UI.Antworte(UI.Dateien(UI.Jpeg(Path.Combine(UI.sDatenbank, "bild.jpg"))))
-                   Menü(oMain.mnuPicture, oMain.picAbbildung, oMain.mnuLoadFile)
+                   UI.Menü(oMain.mnuPicture, oMain.picAbbildung, oMain.mnuLoadFile)
                    Assert.True(File.Exists(Anhang("Carnivora.jpg")))
                    EinteilungTests.Wähle(oMain, "Chiroptera")
                    Assert.Null(oMain.picAbbildung.Image)
                    EinteilungTests.Wähle(oMain, "Carnivora")
                    Assert.NotNull(oMain.picAbbildung.Image)
                    UI.Antworte(UI.Mit(DialogResult.Yes))
-                   Menü(oMain.mnuPicture, oMain.picAbbildung, oMain.mnuPictureDelete)
+                   UI.Menü(oMain.mnuPicture, oMain.picAbbildung, oMain.mnuPictureDelete)
                    Assert.False(File.Exists(Anhang("Carnivora.jpg")))
                    Assert.Null(oMain.picAbbildung.Image)
                End Sub)
@@ -44,17 +34,17 @@ Public Class EinteilungAnlagenTests
         UI.Run(Sub()
                    Dim oMain As MainForm = Datensatz()
                    Clipboard.SetText("kein Bild")
-                   Menü(oMain.mnuPicture, oMain.picVerbreitungskarte, oMain.mnuLoadClipboard)
+                   UI.Menü(oMain.mnuPicture, oMain.picVerbreitungskarte, oMain.mnuLoadClipboard)
                    Assert.Equal(GetRessoureString("szErrorClipBoardNoPicture"), UI.Meldungen.Single)
                    UI.Antworte(UI.Dateien(UI.Jpeg(Path.Combine(UI.sDatenbank, "karte.jpg"))))
-                   Menü(oMain.mnuPicture, oMain.picVerbreitungskarte, oMain.mnuLoadFile)
+                   UI.Menü(oMain.mnuPicture, oMain.picVerbreitungskarte, oMain.mnuLoadFile)
                    Dim oRow As DataRow = oMain.VertebrataOrdnung.Tables(0).Rows.Find("Carnivora")
                    Assert.IsType(Of Byte())(oRow("VERBREITUNGSKARTE"))
                    Assert.NotNull(oMain.picVerbreitungskarte.Image)
                    Assert.False(File.Exists(Anhang("Carnivora.jpg")))
                    Assert.True(bOrdnungDatenbankModified)
                    UI.Antworte(UI.Mit(DialogResult.Yes))
-                   Menü(oMain.mnuPicture, oMain.picVerbreitungskarte, oMain.mnuPictureDelete)
+                   UI.Menü(oMain.mnuPicture, oMain.picVerbreitungskarte, oMain.mnuPictureDelete)
                    Assert.True(IsDBNull(oRow("VERBREITUNGSKARTE")))
                End Sub)
     End Sub
@@ -63,7 +53,7 @@ Public Class EinteilungAnlagenTests
     Public Sub PicturesAndAttachmentsNeedAnOpenRecord()
         UI.Run(Sub()
                    Dim oMain As MainForm = UI.Start()
-                   Menü(oMain.mnuPicture, oMain.picAbbildung, oMain.mnuLoadFile)
+                   UI.Menü(oMain.mnuPicture, oMain.picAbbildung, oMain.mnuLoadFile)
                    oMain.btnOrdnungAnlageInsert.PerformClick()
                    Assert.Equal({GetRessoureString("szErrorKeinOrdnungDatensatz"), GetRessoureString("szErrorKeinOrdnungDatensatz")}, UI.Meldungen)
                End Sub)
@@ -139,14 +129,14 @@ Public Class EinteilungAnlagenTests
                    oMain.btnOrdnungDatenbankEditieren.PerformClick()
                    oMain.tabControlGlobal.SelectedTab = oMain.tabAbbildung
                    oMain.rbCopyrightPicture.Text = "Foto: Muster"
-                   Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuSelectAll)
+                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuSelectAll)
                    Assert.StartsWith("Foto: Muster", oMain.rbCopyrightPicture.SelectedText)
-                   Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuRTFCopy)
-                   Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuRTFLöschen)
+                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuRTFCopy)
+                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuRTFLöschen)
                    Assert.Equal("", oMain.rbCopyrightPicture.Text)
-                   Menü(oMain.munRichTextBox, oMain.rbCopyrightKarte, oMain.mnuRTFPaste)
+                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightKarte, oMain.mnuRTFPaste)
                    Assert.StartsWith("Foto: Muster", oMain.rbCopyrightKarte.Text)
-                   GetType(MainForm).GetMethod("RichText_LinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(oMain, {oMain.rbReferenzen, New LinkClickedEventArgs("https://example.org/quelle")})
+                   UI.Ereignis(oMain, "RichText_LinkClicked", oMain.rbReferenzen, New LinkClickedEventArgs("https://example.org/quelle"))
                    Assert.Equal("https://example.org/quelle", oMain.lblGlobalStatus.Text)
                End Sub)
     End Sub

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class EinteilungTests
 
     ''' <summary>Mammalia loaded with two orders, the Einteilung opened, new records made on selection.</summary>
@@ -19,7 +17,7 @@ Public Class EinteilungTests
 
     Private Shared Sub Filter(ByVal oMain As MainForm, ByVal sText As String)
         oMain.txtOrdnungFilterbox.Text = sText
-        GetType(MainForm).GetMethod("OrdnungFilter_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(oMain, {oMain.txtOrdnungFilterbox, New KeyEventArgs(Keys.Enter)})
+        UI.Ereignis(oMain, "OrdnungFilter_KeyDown", oMain.txtOrdnungFilterbox, New KeyEventArgs(Keys.Enter))
     End Sub
 
     <Fact>

@@ -112,11 +112,17 @@ Friend Module UI
         Dim oFeld As FieldInfo = oModal.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         If oFeld IsNot Nothing Then Meldungen.Add(CStr(oFeld.GetValue(oModal)))
         If oAntworten.Count > 0 Then
+            ' A timer does not tick again while its handler runs: dialogs the answer opens get their own timer.
+            Dim oTimer As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler oTimer.Tick, AddressOf Beantworten
             Try
+                oTimer.Start()
                 oAntworten.Dequeue()(oModal)
             Catch ex As Exception
                 Meldungen.Add(ex.ToString)
                 oModal.DialogResult = DialogResult.Cancel
+            Finally
+                oTimer.Dispose()
             End Try
         Else
             oModal.DialogResult = DialogResult.Cancel
@@ -158,6 +164,37 @@ Friend Module UI
         End Using
         Return sDatei
     End Function
+
+    ''' <summary>An answer for DialogArtNew: the species' Latin, German and English name, then OK.</summary>
+    Public Function ArtNeu(ByVal sArt As String, Optional ByVal sDeutsch As String = "", Optional ByVal sEnglisch As String = "") As Action(Of Form)
+        Return Sub(oForm)
+                   Dim oDialog As DialogArtNew = CType(oForm, DialogArtNew)
+                   oDialog.txtArt.Text = sArt
+                   oDialog.txtDeutsch.Text = sDeutsch
+                   oDialog.txtEnglisch.Text = sEnglisch
+                   oDialog.btnOK.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Selects a row of the species grid as a click does.</summary>
+    Public Sub Zeile(ByVal oMain As MainForm, ByVal iZeile As Integer)
+        oMain.dgvArten.ClearSelection()
+        oMain.dgvArten.CurrentCell = oMain.dgvArten.Rows(iZeile).Cells(0)
+        oMain.dgvArten.Rows(iZeile).Selected = True
+    End Sub
+
+    ''' <summary>Opens the context menu on the control as a right click does under Mono, and clicks the item.</summary>
+    Public Sub Menü(ByVal oMenu As ContextMenuStrip, ByVal oControl As Control, ByVal oItem As ToolStripItem)
+        GetType(ContextMenuStrip).GetMethod("SetSourceControl", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(oMenu, {oControl})
+        oMenu.Show(oControl, New Point(1, 1))
+        oItem.PerformClick()
+        oMenu.Close()
+    End Sub
+
+    ''' <summary>Calls a private event handler of the form, as the control's event does.</summary>
+    Public Sub Ereignis(ByVal oForm As Form, ByVal sHandler As String, ByVal oSender As Object, ByVal e As EventArgs)
+        oForm.GetType.GetMethod(sHandler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(oForm, {oSender, e})
+    End Sub
 
     ''' <summary>Opens both databases through their toolbar buttons.</summary>
     Public Sub ÖffneDatenbanken(ByVal oMain As MainForm)
