@@ -11,6 +11,8 @@ Friend Module UI
     Private ReadOnly oAufgaben As New BlockingCollection(Of Action)
     Private oThread As Thread
     Private ReadOnly oAntworten As New Queue(Of Action(Of Form))
+    ''' <summary>The dialogs whose answer is running; dialogs they open are answered meanwhile.</summary>
+    Private ReadOnly oInArbeit As New List(Of Form)
     ''' <summary>The text of every message box seen during the test.</summary>
     Public ReadOnly Meldungen As New List(Of String)
     Public sDatenbank As String
@@ -107,7 +109,7 @@ Friend Module UI
 
     ''' <summary>Runs an action while a modal dialog (or the next queued answer) waits, then keeps the loop going.</summary>
     Private Sub Beantworten(ByVal sender As Object, ByVal e As EventArgs)
-        Dim oModal As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(oForm) oForm.Modal AndAlso oForm.Visible AndAlso Not TypeOf oForm Is WaitDialog)
+        Dim oModal As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(oForm) oForm.Modal AndAlso oForm.Visible AndAlso Not TypeOf oForm Is WaitDialog AndAlso Not oInArbeit.Contains(oForm))
         If oModal Is Nothing Then Exit Sub
         Dim oFeld As FieldInfo = oModal.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         If oFeld IsNot Nothing Then Meldungen.Add(CStr(oFeld.GetValue(oModal)))
@@ -115,6 +117,7 @@ Friend Module UI
             ' A timer does not tick again while its handler runs: dialogs the answer opens get their own timer.
             Dim oTimer As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler oTimer.Tick, AddressOf Beantworten
+            oInArbeit.Add(oModal)
             Try
                 oTimer.Start()
                 oAntworten.Dequeue()(oModal)
@@ -123,6 +126,7 @@ Friend Module UI
                 oModal.DialogResult = DialogResult.Cancel
             Finally
                 oTimer.Dispose()
+                oInArbeit.Remove(oModal)
             End Try
         Else
             oModal.DialogResult = DialogResult.Cancel
@@ -142,6 +146,13 @@ Friend Module UI
     ''' <summary>An answer for a file dialog: the files typed into its name box, then Open or Save.</summary>
     Public Function Dateien(ByVal ParamArray aDateien() As String) As Action(Of Form)
         Return Sub(oForm)
+                   ' Mono's file dialog makes thumbnails of the pictures in its folder on another thread, and
+                   ' closing it before that thread is done deadlocks: it gets a moment first.
+                   Dim oEnde As Date = Now.AddMilliseconds(500)
+                   Do While Now < oEnde
+                       Application.DoEvents()
+                       Thread.Sleep(10)
+                   Loop
                    oForm.Controls.OfType(Of ComboBox).ElementAt(1).Text = If(aDateien.Length = 1, aDateien(0), String.Join(" ", aDateien.Select(Function(s) """" & s & """")))
                    oForm.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
                End Sub
