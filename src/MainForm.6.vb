@@ -89,17 +89,25 @@ Partial Public Class MainForm
         OrdnungDatensatz_CurrentChanged(VertebrataBindingSource, EventArgs.Empty)
     End Sub
 
-    Private Function OrdnungDatenbankSpeichern() As Boolean
+    ''' <summary>
+    ''' Beendet die Bearbeitung und schreibt die Datenbank mit ihrem Schema; die Statuszeile sagt es.
+    ''' </summary>
+    Private Function DatenbankSpeichern(ByVal oBinding As BindingSource, ByVal oDataSet As DataSet, ByVal sFile As String, ByVal sStatus As String) As Boolean
         Try
-            VertebrataBindingSource.EndEdit()
-            VertebrataOrdnung.WriteXml(sOrdnungFilename, XmlWriteMode.WriteSchema)
+            oBinding.EndEdit()
+            oDataSet.WriteXml(sFile, XmlWriteMode.WriteSchema)
         Catch ex As Exception
-            VertebrataMessage(String.Format(GetRessoureString("szErrorDatenbankSpeichern"), sOrdnungFilename, vbCr, ex.Message))
+            VertebrataMessage(String.Format(GetRessoureString("szErrorDatenbankSpeichern"), sFile, vbCr, ex.Message))
             Return False
         End Try
+        WriteStatusLeiste(GetRessoureString(sStatus))
+        Return True
+    End Function
+
+    Private Function OrdnungDatenbankSpeichern() As Boolean
+        If Not DatenbankSpeichern(VertebrataBindingSource, VertebrataOrdnung, sOrdnungFilename, "szOrdnungStatuszeileSave") Then Return False
         bOrdnungDatenbankModified = False
         bOrdnungRecordModified = False
-        WriteStatusLeiste(GetRessoureString("szOrdnungStatuszeileSave"))
         Return True
     End Function
 

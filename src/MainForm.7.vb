@@ -35,15 +35,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Function ArtenDatenbankSpeichern() As Boolean
-        Try
-            bsArten.EndEdit()
-            oArtenDataSet.WriteXml(sArtenFilename, XmlWriteMode.WriteSchema)
-        Catch ex As Exception
-            VertebrataMessage(String.Format(GetRessoureString("szErrorDatenbankSpeichern"), sArtenFilename, vbCr, ex.Message))
-            Return False
-        End Try
+        If Not DatenbankSpeichern(bsArten, oArtenDataSet, sArtenFilename, "szArtenStatuszeileSave") Then Return False
         bArtenDatenbankModified = False
-        WriteStatusLeiste(GetRessoureString("szArtenStatuszeileSave"))
         Return True
     End Function
 
