@@ -16,6 +16,18 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub TheLogonSettingsOpenBothDatabasesAtStart()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start(Sub()
+                                                        VertebrataApp.My.Settings.bOrdnungDatabaseLogon = True
+                                                        VertebrataApp.My.Settings.bArtenDatabaseLogon = True
+                                                    End Sub)
+                   Assert.True(bOrdnungDatenbankOpen AndAlso bArtenDatenbankOpen)
+                   Assert.False(oMain.btnOrdnungDatenbankLaden.Enabled OrElse oMain.btnArtenDatenbankLaden.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EveryDialogFormCanBeCreated()
         UI.Run(Sub()
                    UI.Start()

@@ -49,8 +49,9 @@ Friend Module UI
         If oFehler IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(oFehler).Throw()
     End Sub
 
-    ''' <summary>The main window as the program starts it, on a fresh copy of the sample database.</summary>
-    Public Function Start() As MainForm
+    ''' <summary>The main window as the program starts it, on a fresh copy of the sample database, with the settings
+    ''' oEinstellungen makes.</summary>
+    Public Function Start(Optional ByVal oEinstellungen As Action = Nothing) As MainForm
         Dim oForms = VertebrataApp.My.MyProject.Forms
         oForms.MainForm = Nothing
         oForms.DialogArt = Nothing
@@ -71,6 +72,7 @@ Friend Module UI
         sDatenbank = Path.Combine(Path.GetTempPath, "vt" & Guid.NewGuid.ToString("N"))
         KopiereOrdner(Path.Combine(Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "Datenbank"), sDatenbank)
         VertebrataApp.My.Settings.sDatabasePath = sDatenbank
+        If oEinstellungen IsNot Nothing Then oEinstellungen()
         Dim oMain As MainForm = oForms.MainForm
         oMain.Show()
         Application.DoEvents()
