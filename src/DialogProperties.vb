@@ -23,8 +23,6 @@ Public Class DialogProperties
         lblModifikationDate.Text = oHierarchie.CurrentKlassifikationModifikationDate
         lblKommentar.Text = oHierarchie.CurrentKlassifikationComment
 
-        ' Each label gets the count for its own rank code; the codes are grouped by tens per rank
-        ' level.
         ' The captions show the rank names in the language nlsKlassifikation chooses.
         For Each oCaption In {New With {.oLabel = Label1, .iRang = 10}, New With {.oLabel = Label21, .iRang = 11}, New With {.oLabel = Label4, .iRang = 12},
                               New With {.oLabel = Label23, .iRang = 20}, New With {.oLabel = Label25, .iRang = 21}, New With {.oLabel = Label24, .iRang = 22},
@@ -33,6 +31,8 @@ Public Class DialogProperties
                               New With {.oLabel = Label34, .iRang = 41}, New With {.oLabel = Label27, .iRang = 42}}
             oCaption.oLabel.Text = oOrdnungList.GetKlassifikationName(oCaption.iRang) & ":"
         Next
+        ' Each label gets the count for its own rank code; the codes are grouped by tens per rank
+        ' level.
         lblKlasse1.Text = GetTagCounts(10, aNodes)
         lblUnterklasse.Text = GetTagCounts(11, aNodes)
         lblTeilklasse.Text = GetTagCounts(12, aNodes)

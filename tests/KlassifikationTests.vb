@@ -122,13 +122,15 @@ Public Class KlassifikationTests
                    Dim oOrdnung As TreeNode = UI.Knoten(oMain.tvVertebrata.Nodes(0), "Carnivora", 21)
                    UI.Knoten(oOrdnung, "Canidae", 31)
                    UI.Knoten(oOrdnung, "Felidae", 31)
-                   Dim sFamilien As String = Nothing
+                   Dim aFamilien As String() = Nothing
                    UI.Antworte(Sub(oForm)
-                                   sFamilien = CType(oForm, DialogProperties).lblFamilie.Text
+                                   aFamilien = {CType(oForm, DialogProperties).Label33.Text, CType(oForm, DialogProperties).lblFamilie.Text}
                                    oForm.Close()
                                End Sub)
+                   nlsKlassifikation = TStatus.Deutsch
                    oMain.mnuKnotenEigenschaften.PerformClick()
-                   Assert.Equal("2", sFamilien)
+                   nlsKlassifikation = TStatus.Latein
+                   Assert.Equal({"Familie:", "2"}, aFamilien)
                End Sub)
     End Sub
 
