@@ -82,11 +82,14 @@ Partial Public Class MainForm
         Dim iPosition As Integer = VertebrataBindingSource.Find(szHierarchie, sHierarchie)
         If iPosition < 0 Then
             WriteStatusLeiste(String.Format(GetRessoureString("szOrdnungKeinDatensatz"), sHierarchie))
+            OrdnungDatensatz_CurrentChanged(VertebrataBindingSource, EventArgs.Empty)
+        ElseIf VertebrataBindingSource.Position = iPosition Then
+            ' The position stays, so CurrentChanged is not raised: a record added to an empty table
+            ' is already current before its pictures and attachments were shown.
+            OrdnungDatensatz_CurrentChanged(VertebrataBindingSource, EventArgs.Empty)
         Else
             VertebrataBindingSource.Position = iPosition
         End If
-        ' A record added to an empty table does not always raise CurrentChanged.
-        OrdnungDatensatz_CurrentChanged(VertebrataBindingSource, EventArgs.Empty)
     End Sub
 
     ''' <summary>
