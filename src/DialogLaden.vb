@@ -28,7 +28,7 @@ Public Class DialogLaden
         Me.Text = GetRessoureString("szDialogLadenLoadKommentar")
         ' Set before ShowDialog because btnExecute dispatches on this value.
         oDialog = EDialog.Laden
-        Me.ShowDialog()
+        ZeigeDialog()
         ' Returns True in every case, whatever the user did.
         Return True
     End Function
@@ -36,10 +36,22 @@ Public Class DialogLaden
         btnExecute.Text = GetRessoureString("szDialogLadenDelete")
         Me.Text = GetRessoureString("szDialogLadenDeleteKommentar")
         oDialog = EDialog.Löschen
-        Me.ShowDialog()
+        ZeigeDialog()
         Return True
 
     End Function
+
+    ''' <summary>
+    ''' Zeigt die Versionen der gewählten Klasse im aktuellen Datenbankordner. Danach hält oHierarchie wieder die
+    ''' Datei der geladenen Klassifikation, in die Speichern und Speichern unter schreiben.
+    ''' </summary>
+    Private Sub ZeigeDialog()
+        VerteBrataComboBox_SelectedIndexChanged(cbVerteBrata, EventArgs.Empty)
+        Me.ShowDialog()
+        If oHierarchie.CurrentKlassifikationName <> String.Empty AndAlso oHierarchie.CurrentKlassifikationName <> oHierarchie.HierarchieShortName Then
+            oHierarchie.Load(GetKlassifikationPath & oHierarchie.CurrentKlassifikationName & szExtensionXML)
+        End If
+    End Sub
 
     Private Sub CloseDialog(sender As Object, e As EventArgs) Handles btnClose.Click
         Me.Close()
@@ -79,6 +91,7 @@ Public Class DialogLaden
     Private Sub KlassifikationItemLöschen()
         Dim oSelectedRows As System.Windows.Forms.DataGridViewSelectedRowCollection = dgvKlassifikation.SelectedRows
         Dim oID As Integer
+        Dim sError As String = String.Empty
 
         If oSelectedRows.Count = 1 Then
             ' Cells(0) is the Id column.
@@ -88,9 +101,14 @@ Public Class DialogLaden
                 VertebrataMessage(GetRessoureString("szDialogLadenDeleteNotAllowed"))
             Else
 
-                If oHierarchie.Delete(oID) = False Then
+                ' The deletion is written into the class's file at once: the loaded classification's file is loaded
+                ' again when the dialog closes.
+                If oHierarchie.Delete(oID) = False OrElse oHierarchie.Save(sError) = False Then
                     VertebrataMessage(GetRessoureString("szDialogLadenDeleteNotSuccessfull"))
                 End If
+                ' The list is the same object: its binding is told of the shorter list, or Mono's grid moves its
+                ' current cell to the old position, past the end.
+                CType(BindingContext(oHierarchie.ContentList), CurrencyManager).Refresh()
                 dgvKlassifikation.DataSource = Nothing
                 dgvKlassifikation.DataSource = oHierarchie.ContentList
             End If
@@ -120,6 +138,7 @@ Public Class DialogLaden
         Dim oID As Integer
         Dim szStr As String
         Dim szStrAfter As String
+        Dim sError As String = String.Empty
 
         If oSelectedRows.Count = 1 Then
             oID = oSelectedRows(0).Cells(0).Value
@@ -131,7 +150,7 @@ Public Class DialogLaden
             If szStrAfter.Length = 0 Or szStrAfter = szStr Then
                 Return
             End If
-            If oHierarchie.ModifyComment(oID, szStrAfter) = False Then
+            If oHierarchie.ModifyComment(oID, szStrAfter) = False OrElse oHierarchie.Save(sError) = False Then
                 VertebrataMessage(GetRessoureString("szDialogLadenModifyNotSuccessfull"))
             End If
             dgvKlassifikation.DataSource = Nothing

@@ -615,9 +615,12 @@ Module Global1
     End Function
     ''' <summary>
     ''' Every path ends in a backslash because file names are appended directly. sBaseDirectory must
-    ''' not end in one.
+    ''' not end in one. A relative folder is taken from the working directory: Mono maps backslashes only in
+    ''' absolute paths.
     ''' </summary>
     Public Sub ModifyDirectoryStructure(ByVal sBaseDirectory As String)
+
+        sBaseDirectory = System.IO.Path.GetFullPath(sBaseDirectory)
 
         GetKlassifikationPath = sBaseDirectory & "\Klassifikation\"
         GetArtenAnhangPath = sBaseDirectory & "\Arten\Anhang\"

@@ -60,6 +60,76 @@ Public Class KlassifikationTests
     End Sub
 
     <Fact>
+    Public Sub LöschenOfTheLastListedVersionKeepsTheProgramOpen()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start()
+                   UI.Lade(oMain)
+                   UI.Antworte(UI.Eingabe("Zweite Version"))
+                   oMain.mnuKlassifikationSpeichernUnter.PerformClick()
+                   UI.Lade(oMain)
+                   Dim iZeilen As Integer = 0
+                   UI.Antworte(Sub(oForm)
+                                   Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
+                                   oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(1).Cells(0)
+                                   oDialog.btnExecute.PerformClick()
+                                   iZeilen = oDialog.dgvKlassifikation.Rows.Count
+                                   oDialog.Close()
+                               End Sub)
+                   oMain.mnuKlassifikationLöschen.PerformClick()
+                   Assert.Equal(1, iZeilen)
+                   Assert.Empty(UI.Meldungen)
+                   oMain.mnuKlassifikationSpeichern.PerformClick()
+                   Assert.Equal({"0001"}, Datei().Elements("Klassifikation").Select(Function(x) x.@Id))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AClassChosenInTheDialogKeepsItsFileAndTheLoadedTreeIsSavedIntoItsOwn()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start()
+                   UI.Lade(oMain)
+                   UI.Knoten(oMain.tvVertebrata.Nodes(0), "Carnivora", 21)
+                   UI.Antworte(Sub(oForm)
+                                   Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
+                                   oDialog.cbVerteBrata.SelectedItem = "Aves"
+                                   oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(0).Cells(0)
+                                   oDialog.mnuKlassifikationKommentarÄndern.PerformClick()
+                                   oDialog.Close()
+                               End Sub, UI.Eingabe("Vogelversion"))
+                   oMain.mnuKlassifikationLöschen.PerformClick()
+                   oMain.mnuKlassifikationSpeichern.PerformClick()
+                   Dim oAves As XElement = XElement.Load(Path.Combine(UI.sDatenbank, "Klassifikation", "Aves.xml")).Element("Klassifikation")
+                   Assert.Equal({"Vogelversion", "Aves"}, {oAves.@Comment, oAves.Elements.Single.Name.LocalName})
+                   Assert.NotNull(Datei().Element("Klassifikation").Element("Mammalia").Element("Carnivora"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LadenListsTheVersionsOfTheDatabaseFolderChosenInTheOptions()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start()
+                   UI.Lade(oMain)
+                   Dim sOrdner As String = UI.sDatenbank & "_b"
+                   UI.KopiereOrdner(UI.sDatenbank, sOrdner)
+                   Dim oDatei As XElement = Datei()
+                   oDatei.Add(New XElement(oDatei.Element("Klassifikation")))
+                   oDatei.Save(Path.Combine(sOrdner, "Klassifikation", "Mammalia.xml"))
+                   UI.Antworte(Sub(oForm)
+                                   CType(oForm, DialogOption).lblDirectory.Text = sOrdner
+                                   CType(oForm, DialogOption).btnOK.PerformClick()
+                               End Sub)
+                   oMain.mnuSystemOptionen.PerformClick()
+                   Dim iZeilen As Integer = 0
+                   UI.Antworte(Sub(oForm)
+                                   iZeilen = CType(oForm, DialogLaden).dgvKlassifikation.Rows.Count
+                                   oForm.Close()
+                               End Sub)
+                   oMain.mnuKlassifikationLaden.PerformClick()
+                   Assert.Equal(2, iZeilen)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SchliessenAsksWhenModifiedAndCancelKeepsTheTree()
         UI.Run(Sub()
                    Dim oMain As MainForm = UI.Start()

@@ -1,9 +1,9 @@
 Public Class StartTests
 
     <Fact>
-    Public Sub StartCreatesMainFormWithImageListsAndCombos()
+    Public Sub StartOnANewUsersSettingsCreatesMainFormAndLädtTheSample()
         UI.Run(Sub()
-                   Dim oMain As MainForm = UI.Start()
+                   Dim oMain As MainForm = UI.Start(AddressOf UI.NeuerBenutzer)
                    Assert.Equal(9, oMain.ImageList1.Images.Count)
                    Assert.Equal(27, oMain.ButtonImages.Images.Count)
                    Assert.Equal(3, oMain.cbOrdnungFilter.Items.Count)
@@ -12,6 +12,8 @@ Public Class StartTests
                    Assert.True(oMain.btnArtenDatenbankLaden.Enabled)
                    Assert.Equal("Datei", GetRessoureString("szPrintAnhangDatei"))
                    Assert.EndsWith("\Klassifikation\", GetKlassifikationPath)
+                   UI.Lade(oMain)
+                   Assert.Equal("Mammalia", oMain.tvVertebrata.Nodes(0).Text)
                End Sub)
     End Sub
 
@@ -24,6 +26,31 @@ Public Class StartTests
                                                     End Sub)
                    Assert.True(bOrdnungDatenbankOpen AndAlso bArtenDatenbankOpen)
                    Assert.False(oMain.btnOrdnungDatenbankLaden.Enabled OrElse oMain.btnArtenDatenbankLaden.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheOptionsSavedOnExitAreInForceAtTheNextStart()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start(AddressOf UI.NeuerBenutzer)
+                   UI.Antworte(Sub(oForm)
+                                   Dim oDialog As DialogOption = CType(oForm, DialogOption)
+                                   oDialog.cbCulture.SelectedItem = TNLS.en
+                                   oDialog.cbKlassifikationLanguage.SelectedItem = TStatus.Deutsch
+                                   oDialog.lblDirectory.Text = UI.sDatenbank
+                                   oDialog.CheckBox1.Checked = True
+                                   oDialog.CheckBox2.Checked = True
+                                   oDialog.btnOK.PerformClick()
+                               End Sub)
+                   oMain.mnuSystemOptionen.PerformClick()
+                   oMain.mnuSystemBeenden.PerformClick()
+                   ' The application framework saves the settings on exit; the next run reads them from the file.
+                   VertebrataApp.My.Settings.Save()
+                   VertebrataApp.My.Settings.Reload()
+                   UI.Neustart()
+                   Assert.Equal({"Load", "Ordnung"}, {GetRessoureString("szDialogLadenLoad"), oOrdnungList.GetKlassifikationName(21)})
+                   Assert.True(bOrdnungDatenbankOpen AndAlso bArtenDatenbankOpen)
+                   Assert.StartsWith(UI.sDatenbank, GetKlassifikationPath)
                End Sub)
     End Sub
 

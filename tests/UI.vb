@@ -52,6 +52,16 @@ Friend Module UI
     ''' <summary>The main window as the program starts it, on a fresh copy of the sample database, with the settings
     ''' oEinstellungen makes.</summary>
     Public Function Start(Optional ByVal oEinstellungen As Action = Nothing) As MainForm
+        VertebrataApp.My.Settings.Reset()
+        sDatenbank = Path.Combine(Path.GetTempPath, "vt" & Guid.NewGuid.ToString("N"))
+        KopiereOrdner(Path.Combine(Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "Datenbank"), sDatenbank)
+        VertebrataApp.My.Settings.sDatabasePath = sDatenbank
+        If oEinstellungen IsNot Nothing Then oEinstellungen()
+        Return Neustart()
+    End Function
+
+    ''' <summary>The main window as a new run of the program opens it, on the settings as they stand.</summary>
+    Public Function Neustart() As MainForm
         Dim oForms = VertebrataApp.My.MyProject.Forms
         oForms.MainForm = Nothing
         oForms.DialogArt = Nothing
@@ -59,7 +69,6 @@ Friend Module UI
         oForms.DialogOrdnungSuchen = Nothing
         oForms.DialogKlassifikationEdit = Nothing
         oForms.DialogOption = Nothing
-        VertebrataApp.My.Settings.Reset()
         bKlassifikationModified = False
         bOrdnungDatenbankModified = False
         bArtenDatenbankModified = False
@@ -69,15 +78,20 @@ Friend Module UI
         sCurrentKlassifikation = String.Empty
         Meldungen.Clear()
         oAntworten.Clear()
-        sDatenbank = Path.Combine(Path.GetTempPath, "vt" & Guid.NewGuid.ToString("N"))
-        KopiereOrdner(Path.Combine(Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "Datenbank"), sDatenbank)
-        VertebrataApp.My.Settings.sDatabasePath = sDatenbank
-        If oEinstellungen IsNot Nothing Then oEinstellungen()
         Dim oMain As MainForm = oForms.MainForm
         oMain.Show()
         Application.DoEvents()
         Return oMain
     End Function
+
+    ''' <summary>The settings of a new user, as the README's first start has them: the runner's user.config is
+    ''' removed and the settings are read anew.</summary>
+    Public Sub NeuerBenutzer()
+        For Each sDatei As String In Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories)
+            If sDatei.Contains(AppDomain.CurrentDomain.FriendlyName & "_") Then File.Delete(sDatei)
+        Next
+        VertebrataApp.My.Settings.Reload()
+    End Sub
 
     Public Sub KopiereOrdner(ByVal sVon As String, ByVal sNach As String)
         Directory.CreateDirectory(sNach)

@@ -14,6 +14,16 @@ Namespace My
             End If
         End Sub
 
+        ''' <summary>
+        ''' Mono schreibt nur die Werte, die in diesem Lauf zugewiesen wurden, und für die übrigen leere: jede
+        ''' Einstellung erhält vor dem Speichern ihren eigenen Wert.
+        ''' </summary>
+        Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each oProperty As Global.System.Configuration.SettingsProperty In Me.Properties
+                Me(oProperty.Name) = Me(oProperty.Name)
+            Next
+        End Sub
+
         Public Shared ReadOnly Property [Default]() As MySettings
             Get
                 If Not addedHandler Then
