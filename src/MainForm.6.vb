@@ -69,7 +69,8 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Stellt VertebrataBindingSource auf den Datensatz der Gruppe; fehlt er, wird er mit bNewOrdnungRecord angelegt.
+    ''' Stellt VertebrataBindingSource auf den Datensatz der Gruppe; fehlt er, wird er mit bNewOrdnungRecord angelegt,
+    ''' sonst zeigen die Felder keinen Datensatz.
     ''' </summary>
     Private Sub ZeigeOrdnungDatensatz(ByVal sHierarchie As String)
         If My.Settings.bNewOrdnungRecord AndAlso GetOrdnungTable().Rows.Find(sHierarchie) Is Nothing Then
@@ -80,6 +81,12 @@ Partial Public Class MainForm
             bOrdnungDatenbankModified = True
         End If
         Dim iPosition As Integer = VertebrataBindingSource.Find(szHierarchie, sHierarchie)
+        ' Without a record of the group another one stays current: its binding is suspended, so the emptied boxes write
+        ' nothing into it; with one, the boxes read it again.
+        If iPosition < 0 Then VertebrataBindingSource.SuspendBinding() Else VertebrataBindingSource.ResumeBinding()
+        For Each oBox As TextBoxBase In GetOrdnungFelder().Concat({txtKlassifikation, txtÄnderungsDatum})
+            If iPosition < 0 Then oBox.Text = String.Empty Else oBox.DataBindings("Text").ReadValue()
+        Next
         If iPosition < 0 Then
             WriteStatusLeiste(String.Format(GetRessoureString("szOrdnungKeinDatensatz"), sHierarchie))
             OrdnungDatensatz_CurrentChanged(VertebrataBindingSource, EventArgs.Empty)
@@ -217,7 +224,7 @@ Partial Public Class MainForm
 
 #Region "Einteilung: Bilder, Anhang, Vorschau"
     Private Function OrdnungDatensatzVorhanden() As Boolean
-        If bOrdnungDatenbankOpen AndAlso VertebrataBindingSource.Current IsNot Nothing Then Return True
+        If bOrdnungDatenbankOpen AndAlso Not VertebrataBindingSource.IsBindingSuspended AndAlso VertebrataBindingSource.Current IsNot Nothing Then Return True
         VertebrataMessage(GetRessoureString("szErrorKeinOrdnungDatensatz"))
         Return False
     End Function
@@ -226,7 +233,7 @@ Partial Public Class MainForm
     ''' Zum neuen Datensatz: Bild, Karte und Anhänge der Gruppe, und die Dateien für ihre Seite.
     ''' </summary>
     Private Sub OrdnungDatensatz_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VertebrataBindingSource.CurrentChanged
-        Dim oRecord As DataRowView = TryCast(VertebrataBindingSource.Current, DataRowView)
+        Dim oRecord As DataRowView = If(VertebrataBindingSource.IsBindingSuspended, Nothing, TryCast(VertebrataBindingSource.Current, DataRowView))
         GetNewPictureName = String.Empty
         GetNewAnhangName = String.Empty
         GetNewVerbreitungskarteName = String.Empty

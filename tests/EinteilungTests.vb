@@ -53,6 +53,20 @@ Public Class EinteilungTests
     End Sub
 
     <Fact>
+    Public Sub AGroupWithoutRecordShowsNoneAndItsCommandsSaySo()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet()
+                   Wähle(oMain, "Carnivora")
+                   VertebrataApp.My.Settings.bNewOrdnungRecord = False
+                   Wähle(oMain, "Mammalia")
+                   Assert.Equal("", oMain.txtKlassifikation.Text)
+                   oMain.btnOrdnungDeleteRecord.PerformClick()
+                   Assert.Equal(GetRessoureString("szErrorKeinOrdnungDatensatz"), UI.Meldungen.Single)
+                   Assert.Equal(1, oMain.VertebrataBindingSource.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EditAcceptSaveAndTheRecordsLoadBackAfterClosing()
         UI.Run(Sub()
                    Dim oMain As MainForm = Geöffnet()
