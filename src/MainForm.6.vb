@@ -65,6 +65,7 @@ Partial Public Class MainForm
 
     Private Sub Vertebrata_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles tvVertebrata.AfterSelect
         sCurrentKlassifikation = e.Node.Text
+        If bOrdnungDatenbankOpen AndAlso btnOrdnungAcceptChanges.Enabled Then OrdnungAcceptChanges_Click(sender, e)
         If bOrdnungDatenbankOpen Then ZeigeOrdnungDatensatz(e.Node.Text)
     End Sub
 

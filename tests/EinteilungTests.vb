@@ -105,6 +105,21 @@ Public Class EinteilungTests
     End Sub
 
     <Fact>
+    Public Sub SelectingAnotherNodeWhileEditingAcceptsTheEdit()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet()
+                   Wähle(oMain, "Carnivora")
+                   oMain.mnuOrdnungSpeichern.PerformClick()
+                   oMain.mnuOrdnungÄndern.PerformClick()
+                   oMain.txtDeutscherName.Text = "Raubtiere"
+                   Wähle(oMain, "Chiroptera")
+                   Assert.True(bOrdnungDatenbankModified)
+                   Assert.True(oMain.txtDeutscherName.ReadOnly)
+                   Assert.Equal("Raubtiere", oMain.VertebrataOrdnung.Tables(0).Rows.Find("Carnivora")("DEUTSCHERNAME"))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DeleteRemovesTheCurrentRecordAfterAsking()
         UI.Run(Sub()
                    Dim oMain As MainForm = Geöffnet()
