@@ -60,7 +60,8 @@ Partial Public Class MainForm
         bOrdnungDatenbankModified = False
         SwitchOrdnungbindingButtons(True)
         cbOrdnungFilter.SelectedIndex = 0
-        If tvVertebrata.SelectedNode IsNot Nothing Then ZeigeOrdnungDatensatz(tvVertebrata.SelectedNode.Text)
+        ' Mono keeps the selected node after the tree is cleared: only a node of the loaded tree counts.
+        If tvVertebrata.SelectedNode IsNot Nothing AndAlso tvVertebrata.SelectedNode.TreeView IsNot Nothing Then ZeigeOrdnungDatensatz(tvVertebrata.SelectedNode.Text)
     End Sub
 
     Private Sub Vertebrata_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles tvVertebrata.AfterSelect

@@ -67,6 +67,19 @@ Public Class EinteilungTests
     End Sub
 
     <Fact>
+    Public Sub ÖffnenAfterClosingTheTreeMakesNoRecordForItsLastNode()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start()
+                   UI.Lade(oMain)
+                   oMain.tvVertebrata.SelectedNode = UI.Knoten(oMain.tvVertebrata.Nodes(0), "Carnivora", 21)
+                   oMain.mnuKlassifikationSchliessen.PerformClick()
+                   VertebrataApp.My.Settings.bNewOrdnungRecord = True
+                   oMain.mnuOrdnungLaden.PerformClick()
+                   Assert.Equal(0, oMain.VertebrataOrdnung.Tables(0).Rows.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EditAcceptSaveAndTheRecordsLoadBackAfterClosing()
         UI.Run(Sub()
                    Dim oMain As MainForm = Geöffnet()
