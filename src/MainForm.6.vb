@@ -323,6 +323,7 @@ Partial Public Class MainForm
         Dim oRecord As DataRowView = CType(VertebrataBindingSource.Current, DataRowView)
         Dim sHierarchie As String = oRecord(szHierarchie).ToString
         Dim sHtml As String = String.Empty
+        GetNewVerbreitungskarteName = String.Empty
         If Not IsDBNull(oRecord(VertrebrataOrdnung.szVerbreitungskarte)) Then GetImageFile(oRecord(VertrebrataOrdnung.szVerbreitungskarte), sHierarchie & "_Karte", GetNewVerbreitungskarteName)
         If BuildOrdnungHTMLPage(sHierarchie, sHtml) Then SeiteAnzeigen(sHtml, sHierarchie)
     End Sub

@@ -123,6 +123,19 @@ Public Class EinteilungAnlagenTests
     End Sub
 
     <Fact>
+    Public Sub PreviewAfterTheMapIsDeletedHasNoMap()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Datensatz()
+                   oMain.VertebrataOrdnung.Tables(0).Rows.Find("Carnivora")("VERBREITUNGSKARTE") = File.ReadAllBytes(UI.Jpeg(Path.Combine(UI.sDatenbank, "karte.jpg")))
+                   oMain.mnuOrdnungPreview.PerformClick()
+                   UI.Antworte(UI.Mit(DialogResult.Yes))
+                   UI.Menü(oMain.mnuPicture, oMain.picVerbreitungskarte, oMain.mnuPictureDelete)
+                   oMain.mnuOrdnungPreview.PerformClick()
+                   Assert.DoesNotContain("Carnivora_Karte.jpg", File.ReadAllText(Path.Combine(Path.GetTempPath, "Carnivora.html")))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RichTextMenuEditsTheBoxThatOpenedItAndLinksOpen()
         UI.Run(Sub()
                    Dim oMain As MainForm = Datensatz()
