@@ -84,12 +84,13 @@ Module ModuleGlobal
     End Sub
 
     ''' <summary>
-    ''' Die Befehle des Menüs munRichTextBox, auf dem Textfeld, das das Menü geöffnet hat.
+    ''' Die Befehle des Menüs munRichTextBox, auf dem Textfeld, das das Menü geöffnet hat; auf einem schreibgeschützten
+    ''' nur Kopieren und Alles markieren.
     ''' </summary>
     Public Sub RichTextBefehl(ByVal sender As Object)
         Dim oItem As ToolStripItem = CType(sender, ToolStripItem)
         Dim oBox As RichTextBox = TryCast(CType(oItem.Owner, ContextMenuStrip).SourceControl, RichTextBox)
-        If oBox Is Nothing Then Exit Sub
+        If oBox Is Nothing OrElse (oBox.ReadOnly AndAlso oItem.Name <> "mnuRTFCopy" AndAlso oItem.Name <> "mnuSelectAll") Then Exit Sub
         Select Case oItem.Name
             Case "mnuRTFUndo" : oBox.Undo()
             Case "mnuRTFRedo" : oBox.Redo()

@@ -136,6 +136,20 @@ Public Class EinteilungAnlagenTests
     End Sub
 
     <Fact>
+    Public Sub RichTextMenuOnAReadOnlyBoxOnlySelectsAndCopies()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Datensatz()
+                   oMain.tabControlGlobal.SelectedTab = oMain.tabAbbildung
+                   oMain.btnOrdnungDatenbankEditieren.PerformClick()
+                   oMain.rbCopyrightPicture.Text = "Foto: Muster"
+                   oMain.btnOrdnungAcceptChanges.PerformClick()
+                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuSelectAll)
+                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuRTFLöschen)
+                   Assert.StartsWith("Foto: Muster", oMain.rbCopyrightPicture.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RichTextMenuEditsTheBoxThatOpenedItAndLinksOpen()
         UI.Run(Sub()
                    Dim oMain As MainForm = Datensatz()
