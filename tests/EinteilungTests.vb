@@ -53,6 +53,33 @@ Public Class EinteilungTests
     End Sub
 
     <Fact>
+    Public Sub AGroupWithoutRecordShowsNoneAndItsCommandsSaySo()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet()
+                   Wähle(oMain, "Carnivora")
+                   VertebrataApp.My.Settings.bNewOrdnungRecord = False
+                   Wähle(oMain, "Mammalia")
+                   Assert.Equal("", oMain.txtKlassifikation.Text)
+                   oMain.btnOrdnungDeleteRecord.PerformClick()
+                   Assert.Equal(GetRessoureString("szErrorKeinOrdnungDatensatz"), UI.Meldungen.Single)
+                   Assert.Equal(1, oMain.VertebrataBindingSource.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ÖffnenAfterClosingTheTreeMakesNoRecordForItsLastNode()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start()
+                   UI.Lade(oMain)
+                   oMain.tvVertebrata.SelectedNode = UI.Knoten(oMain.tvVertebrata.Nodes(0), "Carnivora", 21)
+                   oMain.mnuKlassifikationSchliessen.PerformClick()
+                   VertebrataApp.My.Settings.bNewOrdnungRecord = True
+                   oMain.mnuOrdnungLaden.PerformClick()
+                   Assert.Equal(0, oMain.VertebrataOrdnung.Tables(0).Rows.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EditAcceptSaveAndTheRecordsLoadBackAfterClosing()
         UI.Run(Sub()
                    Dim oMain As MainForm = Geöffnet()
@@ -87,6 +114,21 @@ Public Class EinteilungTests
                    oMain.mnuOrdnungVerwerfen.PerformClick()
                    Assert.Equal("", oMain.txtDeutscherName.Text)
                    Assert.True(oMain.txtDeutscherName.ReadOnly)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SelectingAnotherNodeWhileEditingAcceptsTheEdit()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet()
+                   Wähle(oMain, "Carnivora")
+                   oMain.mnuOrdnungSpeichern.PerformClick()
+                   oMain.mnuOrdnungÄndern.PerformClick()
+                   oMain.txtDeutscherName.Text = "Raubtiere"
+                   Wähle(oMain, "Chiroptera")
+                   Assert.True(bOrdnungDatenbankModified)
+                   Assert.True(oMain.txtDeutscherName.ReadOnly)
+                   Assert.Equal("Raubtiere", oMain.VertebrataOrdnung.Tables(0).Rows.Find("Carnivora")("DEUTSCHERNAME"))
                End Sub)
     End Sub
 
