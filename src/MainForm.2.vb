@@ -307,6 +307,7 @@ Partial Public Class MainForm
         mnuArtenDatensatzImportieren.Enabled = bBoolean
         mnuArtenDatensatzExportieren.Enabled = bBoolean
         mnuArtenContext.Enabled = bBoolean
+        If Not bBoolean Then btnArtenFilterDelete.Enabled = False
     End Sub
 
     Private Sub AlleDatensätzeMarkierenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuArtenContextDatensatzAlleMarkieren.Click

@@ -18,6 +18,7 @@ Partial Public Class MainForm
         OrdnungFelderReadOnly(True)
         btnOrdnungDatenbankEditieren.Enabled = bBoolean
         mnuOrdnungÄndern.Enabled = bBoolean
+        If Not bBoolean Then btnOrdnungFilterDelete.Enabled = False
     End Sub
 
     ''' <summary>

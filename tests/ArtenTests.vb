@@ -130,6 +130,22 @@ Public Class ArtenTests
     End Sub
 
     <Fact>
+    Public Sub FilterDeleteButtonsAreOffWhileTheirDatabaseIsClosed()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start()
+                   Assert.False(oMain.btnArtenFilterDelete.Enabled OrElse oMain.btnOrdnungFilterDelete.Enabled)
+                   UI.ÖffneDatenbanken(oMain)
+                   oMain.txtArtenFilter.Text = "Canis"
+                   UI.Ereignis(oMain, "ArtenFilter_KeyDown", oMain.txtArtenFilter, New KeyEventArgs(Keys.Enter))
+                   oMain.txtOrdnungFilterbox.Text = "Canis"
+                   UI.Ereignis(oMain, "OrdnungFilter_KeyDown", oMain.txtOrdnungFilterbox, New KeyEventArgs(Keys.Enter))
+                   oMain.btnArtenDatenbankSchliessen.PerformClick()
+                   oMain.btnOrdnungDatenbankClose.PerformClick()
+                   Assert.False(oMain.btnArtenFilterDelete.Enabled OrElse oMain.btnOrdnungFilterDelete.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ExportedRowsAreImportedIntoAnotherCopyAndAnotherTableIsRefused()
         UI.Run(Sub()
                    Dim oMain As MainForm = MitArten()
