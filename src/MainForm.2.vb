@@ -175,7 +175,11 @@ Partial Public Class MainForm
                 bsArten.RemoveFilter()
                 ' Doubling single quotes keeps the search text inside the string literal; LIKE
                 ' wildcards typed by the user pass through unchanged.
-                bsArten.Filter = sCurrentArtenFilter & " like '" & txtArtenFilter.Text.Replace("'", "''") & "'"
+                Try
+                    bsArten.Filter = sCurrentArtenFilter & " like '" & txtArtenFilter.Text.Replace("'", "''") & "'"
+                Catch ex As Exception
+                    bsArten.RemoveFilter()
+                End Try
             End If
         End If
 

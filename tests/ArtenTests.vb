@@ -130,6 +130,18 @@ Public Class ArtenTests
     End Sub
 
     <Fact>
+    Public Sub ARefusedFilterIsRemovedWhenTheColumnChanges()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = MitArten()
+                   oMain.cbArtenFilter.SelectedIndex = 1
+                   oMain.txtArtenFilter.Text = "L*we"
+                   UI.Ereignis(oMain, "ArtenFilter_KeyDown", oMain.txtArtenFilter, New KeyEventArgs(Keys.Enter))
+                   oMain.cbArtenFilter.SelectedIndex = 2
+                   Assert.Equal(3, oMain.dgvArten.Rows.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FilterDeleteButtonsAreOffWhileTheirDatabaseIsClosed()
         UI.Run(Sub()
                    Dim oMain As MainForm = UI.Start()
