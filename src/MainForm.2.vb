@@ -175,7 +175,11 @@ Partial Public Class MainForm
                 bsArten.RemoveFilter()
                 ' Doubling single quotes keeps the search text inside the string literal; LIKE
                 ' wildcards typed by the user pass through unchanged.
-                bsArten.Filter = sCurrentArtenFilter & " like '" & txtArtenFilter.Text.Replace("'", "''") & "'"
+                Try
+                    bsArten.Filter = sCurrentArtenFilter & " like '" & txtArtenFilter.Text.Replace("'", "''") & "'"
+                Catch ex As Exception
+                    bsArten.RemoveFilter()
+                End Try
             End If
         End If
 
@@ -307,6 +311,7 @@ Partial Public Class MainForm
         mnuArtenDatensatzImportieren.Enabled = bBoolean
         mnuArtenDatensatzExportieren.Enabled = bBoolean
         mnuArtenContext.Enabled = bBoolean
+        If Not bBoolean Then btnArtenFilterDelete.Enabled = False
     End Sub
 
     Private Sub AlleDatensätzeMarkierenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuArtenContextDatensatzAlleMarkieren.Click

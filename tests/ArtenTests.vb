@@ -130,6 +130,34 @@ Public Class ArtenTests
     End Sub
 
     <Fact>
+    Public Sub ARefusedFilterIsRemovedWhenTheColumnChanges()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = MitArten()
+                   oMain.cbArtenFilter.SelectedIndex = 1
+                   oMain.txtArtenFilter.Text = "L*we"
+                   UI.Ereignis(oMain, "ArtenFilter_KeyDown", oMain.txtArtenFilter, New KeyEventArgs(Keys.Enter))
+                   oMain.cbArtenFilter.SelectedIndex = 2
+                   Assert.Equal(3, oMain.dgvArten.Rows.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FilterDeleteButtonsAreOffWhileTheirDatabaseIsClosed()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start()
+                   Assert.False(oMain.btnArtenFilterDelete.Enabled OrElse oMain.btnOrdnungFilterDelete.Enabled)
+                   UI.ÖffneDatenbanken(oMain)
+                   oMain.txtArtenFilter.Text = "Canis"
+                   UI.Ereignis(oMain, "ArtenFilter_KeyDown", oMain.txtArtenFilter, New KeyEventArgs(Keys.Enter))
+                   oMain.txtOrdnungFilterbox.Text = "Canis"
+                   UI.Ereignis(oMain, "OrdnungFilter_KeyDown", oMain.txtOrdnungFilterbox, New KeyEventArgs(Keys.Enter))
+                   oMain.btnArtenDatenbankSchliessen.PerformClick()
+                   oMain.btnOrdnungDatenbankClose.PerformClick()
+                   Assert.False(oMain.btnArtenFilterDelete.Enabled OrElse oMain.btnOrdnungFilterDelete.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ExportedRowsAreImportedIntoAnotherCopyAndAnotherTableIsRefused()
         UI.Run(Sub()
                    Dim oMain As MainForm = MitArten()
