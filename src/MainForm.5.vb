@@ -97,15 +97,19 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Eine Zeile je Knoten, eingerückt nach seiner Tiefe, mit dem Namen seines Rangs.
+    ''' Eine Zeile je Knoten, eingerückt nach seiner Tiefe, mit dem Namen seines Rangs. Gezeichnet wird in Punkten,
+    ''' die Ränder aus Hundertstel Zoll umgerechnet: Mono meldet für den Drucker die Einheit Display, zeichnet aber
+    ''' in Punkten.
     ''' </summary>
     Private Sub oPrintDocument_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles oPrintDocument.PrintPage
         Dim oFont As New Font("Arial", 10)
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim oRand As New RectangleF(e.MarginBounds.Left * 0.72F, e.MarginBounds.Top * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
         Dim fZeile As Single = oFont.GetHeight(e.Graphics)
-        Dim fY As Single = e.MarginBounds.Top
-        Do While NodeCount < oPrintNodes.Count AndAlso fY + fZeile <= e.MarginBounds.Bottom
+        Dim fY As Single = oRand.Top
+        Do While NodeCount < oPrintNodes.Count AndAlso fY + fZeile <= oRand.Bottom
             Dim oKnoten As TreeNode = oPrintNodes(NodeCount)
-            e.Graphics.DrawString(oOrdnungList.GetKlassifikationName(CInt(oKnoten.Tag)) & ": " & oKnoten.Text, oFont, Brushes.Black, e.MarginBounds.Left + oKnoten.Level * 20, fY)
+            e.Graphics.DrawString(oOrdnungList.GetKlassifikationName(CInt(oKnoten.Tag)) & ": " & oKnoten.Text, oFont, Brushes.Black, oRand.Left + oKnoten.Level * 20 * 0.72F, fY)
             fY += fZeile
             NodeCount += 1
         Loop
