@@ -103,13 +103,15 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub oPrintDocument_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles oPrintDocument.PrintPage
         Dim oFont As New Font("Arial", 10)
+        ' Punkte je Hundertstel Zoll.
+        Const fPunkte As Single = 0.72F
         e.Graphics.PageUnit = GraphicsUnit.Point
-        Dim oRand As New RectangleF(e.MarginBounds.Left * 0.72F, e.MarginBounds.Top * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+        Dim oRand As New RectangleF(e.MarginBounds.Left * fPunkte, e.MarginBounds.Top * fPunkte, e.MarginBounds.Width * fPunkte, e.MarginBounds.Height * fPunkte)
         Dim fZeile As Single = oFont.GetHeight(e.Graphics)
         Dim fY As Single = oRand.Top
         Do While NodeCount < oPrintNodes.Count AndAlso fY + fZeile <= oRand.Bottom
             Dim oKnoten As TreeNode = oPrintNodes(NodeCount)
-            e.Graphics.DrawString(oOrdnungList.GetKlassifikationName(CInt(oKnoten.Tag)) & ": " & oKnoten.Text, oFont, Brushes.Black, oRand.Left + oKnoten.Level * 20 * 0.72F, fY)
+            e.Graphics.DrawString(oOrdnungList.GetKlassifikationName(CInt(oKnoten.Tag)) & ": " & oKnoten.Text, oFont, Brushes.Black, oRand.Left + oKnoten.Level * 20 * fPunkte, fY)
             fY += fZeile
             NodeCount += 1
         Loop
