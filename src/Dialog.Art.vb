@@ -232,7 +232,6 @@ Partial Public Class DialogArt
         dgvArtenAnhangView.DataSource = Nothing
         If System.IO.File.Exists(GetNewAnhangName) Then dgvArtenAnhangView.DataSource = GetZipList(GetNewAnhangName)
         SetAbmessung(drvArten(szAbmessung).ToString)
-        Dim sGattungArtAlt As String = GetGattungArt()
         If Me.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         drvArten.BeginEdit()
         For Each oFeld As KeyValuePair(Of Control, String) In GetArtenFelder()
@@ -244,21 +243,13 @@ Partial Public Class DialogArt
         ElseIf GetNewVerbreitungskarteName IsNot Nothing Then
             drvArten(VertrebrataOrdnung.szVerbreitungskarte) = System.IO.File.ReadAllBytes(GetNewVerbreitungskarteName)
         End If
-        drvArten(szLastEdit) = SystemTime()
-        Try
-            drvArten.EndEdit()
-        Catch ex As ConstraintException
-            drvArten.CancelEdit()
-            VertebrataMessage(String.Format(GetRessoureString("szErrorArtNameExists"), txtArtenArt.Text))
-            Exit Sub
-        End Try
-        RenameAnhangOrPicture(GetArtenAnhangPath, sGattungArtAlt, GetGattungArt(), szExtensionJPG)
-        RenameAnhangOrPicture(GetArtenAnhangPath, sGattungArtAlt, GetGattungArt(), szExtensionZIP)
         If GetNewPictureName = String.Empty AndAlso GetNewPictureName IsNot Nothing Then
             System.IO.File.Delete(GetArtenAnhangPath & GetGattungArt() & szExtensionJPG)
         ElseIf GetNewPictureName IsNot Nothing Then
             System.IO.File.Copy(GetNewPictureName, GetArtenAnhangPath & GetGattungArt() & szExtensionJPG, True)
         End If
+        drvArten(szLastEdit) = SystemTime()
+        drvArten.EndEdit()
         bArtenDatenbankModified = True
     End Sub
 

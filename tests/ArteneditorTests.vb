@@ -54,28 +54,6 @@ Public Class ArteneditorTests
     End Sub
 
     <Fact>
-    Public Sub ARenameToAnotherSpeciesOfTheGenusIsRefusedAndTheRowKept()
-        UI.Run(Sub()
-                   Dim oMain As MainForm = ArtenTests.MitArten()
-                   Editor(oMain, Sub(oEditor) oEditor.txtArtenArt.Text = "aureus")
-                   Assert.Equal(String.Format(GetRessoureString("szErrorArtNameExists"), "aureus"), UI.Meldungen.Single)
-                   Assert.Equal("Wolf's Art", Wolf(oMain)("DEUTSCHERNAME"))
-                   Assert.False(bArtenDatenbankModified)
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ARenamedSpeciesTakesItsPictureAndAttachmentsAlong()
-        UI.Run(Sub()
-                   Dim oMain As MainForm = ArtenTests.MitArten()
-                   CreateNewZip(Anhang("Canis_lupus.zip"), {UI.Jpeg(Anhang("Canis_lupus.jpg"))}, "")
-                   Editor(oMain, Sub(oEditor) oEditor.txtArtenArt.Text = "lupus2")
-                   Assert.True(File.Exists(Anhang("Canis_lupus2.jpg")) AndAlso File.Exists(Anhang("Canis_lupus2.zip")))
-                   Assert.False(File.Exists(Anhang("Canis_lupus.jpg")) OrElse File.Exists(Anhang("Canis_lupus.zip")))
-               End Sub)
-    End Sub
-
-    <Fact>
     Public Sub CancelKeepsNothingOfThePendingPictureAndMeasurements()
         UI.Run(Sub()
                    Dim oMain As MainForm = ArtenTests.MitArten()
