@@ -97,7 +97,7 @@ Public Class DialogLaden
             ' Cells(0) is the Id column.
             oID = oSelectedRows(0).Cells(0).Value
             ' The version that is currently loaded cannot be deleted.
-            If oHierarchie.CurrentKlassifikationID = oID Then
+            If oHierarchie.CurrentKlassifikationID = oID AndAlso oHierarchie.CurrentKlassifikationName = cbVerteBrata.Text Then
                 VertebrataMessage(GetRessoureString("szDialogLadenDeleteNotAllowed"))
             Else
 

@@ -14,6 +14,7 @@ Partial Public Class MainForm
 
 #Region "Klassifikation"
     Private Sub KlassifikationLaden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKlassifikationLaden.Click
+        If Not FrageSpeichern(bKlassifikationModified, "szQuestionKlassifikationSave", AddressOf KlassifikationSpeichern) Then Exit Sub
         Dim iID As Integer = oHierarchie.CurrentKlassifikationID
         Dim sName As String = oHierarchie.CurrentKlassifikationName
         DialogLaden.KlassifikationLaden()
@@ -56,6 +57,8 @@ Partial Public Class MainForm
         If Not FrageSpeichern(bKlassifikationModified, "szQuestionKlassifikationSave", AddressOf KlassifikationSpeichern) Then Exit Sub
         tvVertebrata.Nodes.Clear()
         lblComment.Text = String.Empty
+        ' Danach gilt keine Version als geladen.
+        oHierarchie = New Hierarchie
         bKlassifikationModified = False
         oUndoNodes = Nothing
     End Sub

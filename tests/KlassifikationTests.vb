@@ -84,6 +84,55 @@ Public Class KlassifikationTests
     End Sub
 
     <Fact>
+    Public Sub AnotherClassesVersionWithTheLoadedIdCanBeDeleted()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start()
+                   UI.Lade(oMain)
+                   UI.Antworte(Sub(oForm)
+                                   Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
+                                   oDialog.cbVerteBrata.SelectedItem = "Aves"
+                                   oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(0).Cells(0)
+                                   oDialog.btnExecute.PerformClick()
+                                   oDialog.Close()
+                               End Sub)
+                   oMain.mnuKlassifikationLöschen.PerformClick()
+                   Assert.Empty(UI.Meldungen)
+                   Assert.Empty(XElement.Load(Path.Combine(UI.sDatenbank, "Klassifikation", "Aves.xml")).Elements)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AClosedVersionLoadsAgain()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start()
+                   UI.Lade(oMain)
+                   oMain.mnuKlassifikationSchliessen.PerformClick()
+                   UI.Lade(oMain)
+                   Assert.Equal("Mammalia", oMain.tvVertebrata.Nodes.Cast(Of TreeNode).Single.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LadenAsksBeforeUnsavedChangesAreDropped()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start()
+                   UI.Lade(oMain)
+                   UI.Antworte(UI.Eingabe("Zweite"))
+                   oMain.mnuKlassifikationSpeichernUnter.PerformClick()
+                   UI.Knoten(oMain.tvVertebrata.Nodes(0), "Carnivora", 21)
+                   bKlassifikationModified = True
+                   UI.Antworte(UI.Mit(DialogResult.Cancel))
+                   oMain.mnuKlassifikationLaden.PerformClick()
+                   Assert.Equal({GetRessoureString("szQuestionKlassifikationSave")}, UI.Meldungen)
+                   Assert.Equal("Carnivora", oMain.tvVertebrata.Nodes(0).Nodes(0).Text)
+                   UI.Antworte(UI.Mit(DialogResult.Yes))
+                   UI.Lade(oMain)
+                   Assert.Empty(oMain.tvVertebrata.Nodes(0).Nodes)
+                   Assert.NotNull(Datei().Elements("Klassifikation").Last.Element("Mammalia").Element("Carnivora"))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AClassChosenInTheDialogKeepsItsFileAndTheLoadedTreeIsSavedIntoItsOwn()
         UI.Run(Sub()
                    Dim oMain As MainForm = UI.Start()
