@@ -222,6 +222,7 @@ Partial Public Class DialogArt
         drvArten = drvRecord
         For Each oFeld As KeyValuePair(Of Control, String) In GetArtenFelder()
             oFeld.Key.Text = drvArten(oFeld.Value).ToString
+            CType(oFeld.Key, TextBoxBase).ClearUndo()
         Next
         GetNewPictureName = Nothing
         GetNewVerbreitungskarteName = Nothing

@@ -27,6 +27,7 @@ Partial Public Class MainForm
     Private Sub OrdnungFelderReadOnly(ByVal bReadOnly As Boolean)
         For Each oBox As TextBoxBase In GetOrdnungFelder()
             oBox.ReadOnly = bReadOnly
+            If Not bReadOnly Then oBox.ClearUndo()
         Next
         btnOrdnungAcceptChanges.Enabled = Not bReadOnly
         btnOrdnungRejectChanges.Enabled = Not bReadOnly

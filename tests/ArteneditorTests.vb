@@ -178,4 +178,23 @@ Public Class ArteneditorTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub RichTextUndoInTheEditorTakesBackOnlyWhatWasTypedSinceItOpened()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = ArtenTests.MitArten()
+                   Dim sText As String = Nothing
+                   Editor(oMain, Sub(oEditor)
+                                     oEditor.TabControl1.SelectedTab = oEditor.tabVerbreitung
+                                     oEditor.rbArtenCopyrightKarte.SelectedText = "Karte Ben"
+                                 End Sub)
+                   Editor(oMain, Sub(oEditor)
+                                     oEditor.rbArtenCopyrightKarte.SelectionStart = oEditor.rbArtenCopyrightKarte.TextLength
+                                     oEditor.rbArtenCopyrightKarte.SelectedText = " X"
+                                     UI.Menü(oEditor.munRichTextBox, oEditor.rbArtenCopyrightKarte, oEditor.mnuRTFUndo)
+                                     sText = oEditor.rbArtenCopyrightKarte.Text
+                                 End Sub, False)
+                   Assert.Equal("Karte Ben", sText)
+               End Sub)
+    End Sub
+
 End Class

@@ -133,6 +133,24 @@ Public Class EinteilungTests
     End Sub
 
     <Fact>
+    Public Sub RichTextUndoTakesBackOnlyWhatWasTypedSinceÄndern()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet()
+                   Wähle(oMain, "Carnivora")
+                   oMain.tabControlGlobal.SelectedTab = oMain.tabVerbreitung
+                   oMain.mnuOrdnungÄndern.PerformClick()
+                   oMain.rbCopyrightKarte.SelectedText = "Karte Ben"
+                   oMain.mnuOrdnungÜbernehmen.PerformClick()
+                   oMain.mnuOrdnungÄndern.PerformClick()
+                   oMain.rbCopyrightKarte.SelectedText = " X"
+                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightKarte, oMain.mnuRTFUndo)
+                   Assert.Equal("Karte Ben", oMain.rbCopyrightKarte.Text)
+                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightKarte, oMain.mnuRTFRedo)
+                   Assert.Equal("Karte Ben X", oMain.rbCopyrightKarte.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DeleteRemovesTheCurrentRecordAfterAsking()
         UI.Run(Sub()
                    Dim oMain As MainForm = Geöffnet()
