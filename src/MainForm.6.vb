@@ -84,6 +84,14 @@ Partial Public Class MainForm
             bOrdnungDatenbankModified = True
         End If
         Dim iPosition As Integer = VertebrataBindingSource.Find(szHierarchie, sHierarchie)
+        If iPosition < 0 Then WriteStatusLeiste(String.Format(GetRessoureString("szOrdnungKeinDatensatz"), sHierarchie))
+        ZeigeOrdnungPosition(iPosition)
+    End Sub
+
+    ''' <summary>
+    ''' Zeigt den Datensatz an iPosition der Liste, bei -1 keinen.
+    ''' </summary>
+    Private Sub ZeigeOrdnungPosition(ByVal iPosition As Integer)
         ' Without a record of the group another one stays current: its binding is suspended, so the emptied boxes write
         ' nothing into it; with one, the boxes read it again.
         If iPosition < 0 Then VertebrataBindingSource.SuspendBinding() Else VertebrataBindingSource.ResumeBinding()
@@ -91,11 +99,10 @@ Partial Public Class MainForm
             If iPosition < 0 Then oBox.Text = String.Empty Else oBox.DataBindings("Text").ReadValue()
         Next
         If iPosition < 0 Then
-            WriteStatusLeiste(String.Format(GetRessoureString("szOrdnungKeinDatensatz"), sHierarchie))
             OrdnungDatensatz_CurrentChanged(VertebrataBindingSource, EventArgs.Empty)
         ElseIf VertebrataBindingSource.Position = iPosition Then
-            ' The position stays, so CurrentChanged is not raised: a record added to an empty table
-            ' is already current before its pictures and attachments were shown.
+            ' The position stays, so CurrentChanged is not raised: a record added to an empty table, or the first
+            ' after a filter, is already current before its pictures and attachments were shown.
             OrdnungDatensatz_CurrentChanged(VertebrataBindingSource, EventArgs.Empty)
         Else
             VertebrataBindingSource.Position = iPosition
@@ -129,6 +136,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub OrdnungDatenbankClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungDatenbankClose.Click, mnuOrdnungSchliessen.Click
+        If btnOrdnungAcceptChanges.Enabled Then OrdnungAcceptChanges_Click(sender, e)
         If Not FrageSpeichern(bOrdnungDatenbankModified, "szQuestionOrdnungSave", AddressOf OrdnungDatenbankSpeichern) Then Exit Sub
         VertebrataBindingSource.CancelEdit()
         VertebrataBindingSource.RemoveFilter()
@@ -166,6 +174,7 @@ Partial Public Class MainForm
         If Not OrdnungDatensatzVorhanden() Then Exit Sub
         If VertebrataMessageYesNo(GetRessoureString("szQuestionRecordDelete")) = DialogResult.Yes Then
             VertebrataBindingSource.RemoveCurrent()
+            ZeigeOrdnungPosition(-1)
             bOrdnungDatenbankModified = True
         End If
     End Sub
@@ -183,6 +192,11 @@ Partial Public Class MainForm
     ''' bleiben; ein abgelehnter Ausdruck hebt den Filter auf.
     ''' </summary>
     Private Sub SetOrdnungFilter()
+        If btnOrdnungAcceptChanges.Enabled Then OrdnungAcceptChanges_Click(txtOrdnungFilterbox, EventArgs.Empty)
+        ' Mono leaves the position past a shorter list, the boxes and the navigator on the record before, and that record
+        ' in edit while another takes its place: the edit is ended and the first record made current before, and shown after.
+        VertebrataBindingSource.EndEdit()
+        VertebrataBindingSource.Position = 0
         Try
             If txtOrdnungFilterbox.Text = String.Empty OrElse cbOrdnungFilter.SelectedIndex = -1 Then
                 VertebrataBindingSource.RemoveFilter()
@@ -192,13 +206,18 @@ Partial Public Class MainForm
         Catch ex As Exception
             VertebrataBindingSource.RemoveFilter()
         End Try
+        ZeigeOrdnungPosition(Math.Min(0, VertebrataBindingSource.Count - 1))
         btnOrdnungFilterDelete.Enabled = txtOrdnungFilterbox.Text.Length > 0
     End Sub
 
     Private Sub OrdnungFilterDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungFilterDelete.Click
-        VertebrataBindingSource.RemoveFilter()
         txtOrdnungFilterbox.Text = String.Empty
-        btnOrdnungFilterDelete.Enabled = False
+        SetOrdnungFilter()
+    End Sub
+
+    Private Sub OrdnungNavigator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+        Handles BindingNavigatorMoveFirstItem1.Click, BindingNavigatorMovePreviousItem1.Click, BindingNavigatorMoveNextItem1.Click, BindingNavigatorMoveLastItem1.Click
+        If btnOrdnungAcceptChanges.Enabled Then OrdnungAcceptChanges_Click(sender, e)
     End Sub
 
     Private Sub OrdnungExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOrdnungExport.Click

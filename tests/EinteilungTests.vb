@@ -133,7 +133,25 @@ Public Class EinteilungTests
     End Sub
 
     <Fact>
-    Public Sub DeleteRemovesTheCurrentRecordAfterAsking()
+    Public Sub TheNavigatorAndBeendenAcceptAnOpenEdit()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = Geöffnet()
+                   Wähle(oMain, "Carnivora")
+                   Wähle(oMain, "Chiroptera")
+                   oMain.mnuOrdnungÄndern.PerformClick()
+                   oMain.txtDeutscherName.Text = "Fledertiere"
+                   oMain.BindingNavigatorMoveFirstItem1.PerformClick()
+                   Assert.Equal("Fledertiere", oMain.VertebrataOrdnung.Tables(0).Rows.Find("Chiroptera")("DEUTSCHERNAME"))
+                   oMain.mnuOrdnungSpeichern.PerformClick()
+                   oMain.mnuOrdnungÄndern.PerformClick()
+                   oMain.txtDeutscherName.Text = "Raubtiere"
+                   oMain.mnuSystemBeenden.PerformClick()
+                   Assert.Equal(GetRessoureString("szQuestionOrdnungSave"), UI.Meldungen.Single)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteRemovesTheCurrentRecordAfterAskingAndTheGroupShowsNone()
         UI.Run(Sub()
                    Dim oMain As MainForm = Geöffnet()
                    Wähle(oMain, "Carnivora")
@@ -143,23 +161,29 @@ Public Class EinteilungTests
                    Assert.Equal(GetRessoureString("szQuestionRecordDelete"), UI.Meldungen.Single)
                    Assert.Null(oMain.VertebrataOrdnung.Tables(0).Rows.Find("Chiroptera"))
                    Assert.Equal(1, oMain.VertebrataBindingSource.Count)
+                   Assert.Equal("", oMain.txtKlassifikation.Text)
+                   oMain.mnuOrdnungÄndern.PerformClick()
+                   Assert.Equal(GetRessoureString("szErrorKeinOrdnungDatensatz"), UI.Meldungen.Last)
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub FilterNarrowsTheRecordsAndARejectedExpressionRemovesIt()
+    Public Sub FilterNarrowsTheRecordsShowsOneOfThemAndARejectedExpressionRemovesIt()
         UI.Run(Sub()
                    Dim oMain As MainForm = Geöffnet()
                    Wähle(oMain, "Carnivora")
                    Wähle(oMain, "Chiroptera")
                    Filter(oMain, "Car*")
                    Assert.Equal(1, oMain.VertebrataBindingSource.Count)
+                   Assert.Equal("Carnivora", oMain.txtKlassifikation.Text)
+                   Assert.Equal("Carnivora", oMain.VertebrataBindingSource.Current("HIERARCHIE"))
                    Assert.True(oMain.btnOrdnungFilterDelete.Enabled)
                    oMain.btnOrdnungFilterDelete.PerformClick()
                    Assert.Equal(2, oMain.VertebrataBindingSource.Count)
                    Assert.Equal("", oMain.txtOrdnungFilterbox.Text)
                    Filter(oMain, "O'Brien")
                    Assert.Equal(0, oMain.VertebrataBindingSource.Count)
+                   Assert.Equal("", oMain.txtKlassifikation.Text)
                    Filter(oMain, "[")
                    Assert.Equal(2, oMain.VertebrataBindingSource.Count)
                End Sub)
