@@ -62,7 +62,7 @@ Partial Public Class MainForm
     ''' Das Feld sField des Einteilungs-Datensatzes sHierarchie; leer, wenn es keinen gibt.
     ''' </summary>
     Private Function GetOrdnungField(ByVal sHierarchie As String, ByVal sField As String) As String
-        Dim oRow As DataRow = VertebrataOrdnung.Tables(VertrebrataOrdnung.szTabelle).Rows.Find(sHierarchie)
+        Dim oRow As DataRow = GetOrdnungTable().Rows.Find(sHierarchie)
         If oRow Is Nothing Then Return String.Empty
         Return oRow(sField).ToString
     End Function

@@ -191,7 +191,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Function KnotenUmbenennen(ByVal oKnoten As TreeNode, ByVal sNeu As String, ByVal bGattung As Boolean) As Boolean
         Dim sAlt As String = oKnoten.Text
-        Dim oOrdnungTable As DataTable = VertebrataOrdnung.Tables(VertrebrataOrdnung.szTabelle)
+        Dim oOrdnungTable As DataTable = GetOrdnungTable()
         If bOrdnungDatenbankOpen AndAlso CheckDuplicateinOrdnungDataBase(oOrdnungTable, sNeu) Then
             VertebrataMessage(String.Format(GetRessoureString("szErrorNameInDatenbank"), sNeu))
             Return False

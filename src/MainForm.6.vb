@@ -68,7 +68,7 @@ Partial Public Class MainForm
 
     Private Sub Vertebrata_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles tvVertebrata.AfterSelect
         sCurrentKlassifikation = e.Node.Text
-        If bOrdnungDatenbankOpen AndAlso btnOrdnungAcceptChanges.Enabled Then OrdnungAcceptChanges_Click(sender, e)
+        OrdnungBearbeitungÜbernehmen()
         If bOrdnungDatenbankOpen Then ZeigeOrdnungDatensatz(e.Node.Text)
     End Sub
 
@@ -137,7 +137,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub OrdnungDatenbankClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungDatenbankClose.Click, mnuOrdnungSchliessen.Click
-        If btnOrdnungAcceptChanges.Enabled Then OrdnungAcceptChanges_Click(sender, e)
+        OrdnungBearbeitungÜbernehmen()
         If Not FrageSpeichern(bOrdnungDatenbankModified, "szQuestionOrdnungSave", AddressOf OrdnungDatenbankSpeichern) Then Exit Sub
         VertebrataBindingSource.CancelEdit()
         VertebrataBindingSource.RemoveFilter()
@@ -163,6 +163,13 @@ Partial Public Class MainForm
             bOrdnungRecordModified = True
         End If
         OrdnungFelderReadOnly(True)
+    End Sub
+
+    ''' <summary>
+    ''' Eine offene Bearbeitung wird übernommen, wie Übernehmen es tut, bevor die Einteilung sie verlässt.
+    ''' </summary>
+    Private Sub OrdnungBearbeitungÜbernehmen()
+        If btnOrdnungAcceptChanges.Enabled Then OrdnungAcceptChanges_Click(btnOrdnungAcceptChanges, EventArgs.Empty)
     End Sub
 
     Private Sub OrdnungRejectChanges_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungRejectChanges.Click, mnuOrdnungVerwerfen.Click
@@ -193,7 +200,7 @@ Partial Public Class MainForm
     ''' bleiben; ein abgelehnter Ausdruck hebt den Filter auf.
     ''' </summary>
     Private Sub SetOrdnungFilter()
-        If btnOrdnungAcceptChanges.Enabled Then OrdnungAcceptChanges_Click(txtOrdnungFilterbox, EventArgs.Empty)
+        OrdnungBearbeitungÜbernehmen()
         ' Mono leaves the position past a shorter list, the boxes and the navigator on the record before, and that record
         ' in edit while another takes its place: the edit is ended and the first record made current before, and shown after.
         VertebrataBindingSource.EndEdit()
@@ -218,7 +225,7 @@ Partial Public Class MainForm
 
     Private Sub OrdnungNavigator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles BindingNavigatorMoveFirstItem1.Click, BindingNavigatorMovePreviousItem1.Click, BindingNavigatorMoveNextItem1.Click, BindingNavigatorMoveLastItem1.Click
-        If btnOrdnungAcceptChanges.Enabled Then OrdnungAcceptChanges_Click(sender, e)
+        OrdnungBearbeitungÜbernehmen()
     End Sub
 
     Private Sub OrdnungExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOrdnungExport.Click

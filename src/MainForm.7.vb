@@ -111,7 +111,7 @@ Partial Public Class MainForm
     ''' Abbrechen lässt das Fenster offen.
     ''' </summary>
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        If btnOrdnungAcceptChanges.Enabled Then OrdnungAcceptChanges_Click(sender, e)
+        OrdnungBearbeitungÜbernehmen()
         e.Cancel = Not (FrageSpeichern(bKlassifikationModified, "szQuestionKlassifikationSave", AddressOf KlassifikationSpeichern) AndAlso
                         FrageSpeichern(bOrdnungDatenbankModified, "szQuestionOrdnungSave", AddressOf OrdnungDatenbankSpeichern) AndAlso
                         FrageSpeichern(bArtenDatenbankModified, "szQuestionArtenSave", AddressOf ArtenDatenbankSpeichern))
