@@ -13,19 +13,18 @@ Partial Public Class MainForm
     Dim oPrintNodes As New List(Of TreeNode)
 
 #Region "Klassifikation"
-    Private Sub KlassifikationLaden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKlassifikationLaden.Click
+    ''' <summary>
+    ''' Laden und Löschen: beide Dialoge laden eine Version, Löschen per Doppelklick.
+    ''' </summary>
+    Private Sub KlassifikationLaden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKlassifikationLaden.Click, mnuKlassifikationLöschen.Click
         If Not FrageSpeichern(bKlassifikationModified, "szQuestionKlassifikationSave", AddressOf KlassifikationSpeichern) Then Exit Sub
         Dim iID As Integer = oHierarchie.CurrentKlassifikationID
         Dim sName As String = oHierarchie.CurrentKlassifikationName
-        DialogLaden.KlassifikationLaden()
+        If sender Is mnuKlassifikationLöschen Then DialogLaden.KlassifikationLöschen() Else DialogLaden.KlassifikationLaden()
         If iID <> oHierarchie.CurrentKlassifikationID OrElse sName <> oHierarchie.CurrentKlassifikationName Then
             bKlassifikationModified = False
             oUndoNodes = Nothing
         End If
-    End Sub
-
-    Private Sub KlassifikationLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKlassifikationLöschen.Click
-        DialogLaden.KlassifikationLöschen()
     End Sub
 
     Private Function KlassifikationGeladen() As Boolean

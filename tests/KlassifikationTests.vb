@@ -133,6 +133,34 @@ Public Class KlassifikationTests
     End Sub
 
     <Fact>
+    Public Sub LöschenAsksFirstAndAVersionItLoadsByDoubleClickTakesNoUndoOfTheOtherClass()
+        UI.Run(Sub()
+                   Dim oMain As MainForm = UI.Start()
+                   UI.Lade(oMain)
+                   oMain.tvVertebrata.SelectedNode = oMain.tvVertebrata.Nodes(0)
+                   UI.Antworte(UI.Knotendialog("Carnivora", "Ordo"))
+                   oMain.mnuKnotenNew.PerformClick()
+                   UI.Antworte(UI.Mit(DialogResult.Cancel))
+                   oMain.mnuKlassifikationLöschen.PerformClick()
+                   Assert.Equal({GetRessoureString("szQuestionKlassifikationSave")}, UI.Meldungen)
+                   UI.Antworte(UI.Mit(DialogResult.No), Sub(oForm)
+                                                            Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
+                                                            oDialog.cbVerteBrata.SelectedItem = "Aves"
+                                                            oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(0).Cells(0)
+                                                            UI.Ereignis(oDialog, "KlassifikationLadenMouseDoubleClick", oDialog.dgvKlassifikation, New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0))
+                                                            oDialog.Close()
+                                                        End Sub)
+                   oMain.mnuKlassifikationLöschen.PerformClick()
+                   Assert.Equal("Aves", oMain.tvVertebrata.Nodes(0).Text)
+                   Assert.False(bKlassifikationModified)
+                   oMain.mnuKnotenUndo.PerformClick()
+                   oMain.mnuKlassifikationSpeichern.PerformClick()
+                   Assert.Equal(GetRessoureString("szErrorKeinUndo"), UI.Meldungen.Last)
+                   Assert.Equal("Aves", XElement.Load(Path.Combine(UI.sDatenbank, "Klassifikation", "Aves.xml")).Element("Klassifikation").Elements.Single.Name.LocalName)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AClassChosenInTheDialogKeepsItsFileAndTheLoadedTreeIsSavedIntoItsOwn()
         UI.Run(Sub()
                    Dim oMain As MainForm = UI.Start()
