@@ -142,6 +142,8 @@ Partial Public Class MainForm
         VertebrataBindingSource.CancelEdit()
         VertebrataBindingSource.RemoveFilter()
         VertebrataOrdnung.Clear()
+        ' Under Mono the bound boxes keep their text: they show no record, as for a group without one.
+        ZeigeOrdnungPosition(-1)
         bOrdnungDatenbankOpen = False
         bOrdnungDatenbankModified = False
         SwitchOrdnungbindingButtons(False)
