@@ -3,8 +3,8 @@ Imports System.Reflection
 
 Public Class KlassifikationTests
 
-    Private Shared Function Datei() As XElement
-        Return XElement.Load(Path.Combine(UI.sDatenbank, "Klassifikation", "Mammalia.xml"))
+    Private Shared Function Datei(Optional ByVal sKlasse As String = "Mammalia") As XElement
+        Return XElement.Load(Path.Combine(UI.sDatenbank, "Klassifikation", sKlasse & ".xml"))
     End Function
 
     <Fact>
@@ -68,13 +68,10 @@ Public Class KlassifikationTests
                    oMain.mnuKlassifikationSpeichernUnter.PerformClick()
                    UI.Lade(oMain)
                    Dim iZeilen As Integer = 0
-                   UI.Antworte(Sub(oForm)
-                                   Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
-                                   oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(1).Cells(0)
-                                   oDialog.btnExecute.PerformClick()
-                                   iZeilen = oDialog.dgvKlassifikation.Rows.Count
-                                   oDialog.Close()
-                               End Sub)
+                   UI.Antworte(UI.Versionsdialog(Nothing, 1, Sub(oDialog)
+                                                                  oDialog.btnExecute.PerformClick()
+                                                                  iZeilen = oDialog.dgvKlassifikation.Rows.Count
+                                                              End Sub))
                    oMain.mnuKlassifikationLöschen.PerformClick()
                    Assert.Equal(1, iZeilen)
                    Assert.Empty(UI.Meldungen)
@@ -88,16 +85,10 @@ Public Class KlassifikationTests
         UI.Run(Sub()
                    Dim oMain As MainForm = UI.Start()
                    UI.Lade(oMain)
-                   UI.Antworte(Sub(oForm)
-                                   Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
-                                   oDialog.cbVerteBrata.SelectedItem = "Aves"
-                                   oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(0).Cells(0)
-                                   oDialog.btnExecute.PerformClick()
-                                   oDialog.Close()
-                               End Sub)
+                   UI.Antworte(UI.Versionsdialog("Aves", 0, Sub(oDialog) oDialog.btnExecute.PerformClick()))
                    oMain.mnuKlassifikationLöschen.PerformClick()
                    Assert.Empty(UI.Meldungen)
-                   Assert.Empty(XElement.Load(Path.Combine(UI.sDatenbank, "Klassifikation", "Aves.xml")).Elements)
+                   Assert.Empty(Datei("Aves").Elements)
                End Sub)
     End Sub
 
@@ -143,20 +134,14 @@ Public Class KlassifikationTests
                    UI.Antworte(UI.Mit(DialogResult.Cancel))
                    oMain.mnuKlassifikationLöschen.PerformClick()
                    Assert.Equal({GetRessoureString("szQuestionKlassifikationSave")}, UI.Meldungen)
-                   UI.Antworte(UI.Mit(DialogResult.No), Sub(oForm)
-                                                            Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
-                                                            oDialog.cbVerteBrata.SelectedItem = "Aves"
-                                                            oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(0).Cells(0)
-                                                            UI.Ereignis(oDialog, "KlassifikationLadenMouseDoubleClick", oDialog.dgvKlassifikation, New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0))
-                                                            oDialog.Close()
-                                                        End Sub)
+                   UI.Antworte(UI.Mit(DialogResult.No), UI.Versionsdialog("Aves", 0, Sub(oDialog) UI.Ereignis(oDialog, "KlassifikationLadenMouseDoubleClick", oDialog.dgvKlassifikation, New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0))))
                    oMain.mnuKlassifikationLöschen.PerformClick()
                    Assert.Equal("Aves", oMain.tvVertebrata.Nodes(0).Text)
                    Assert.False(bKlassifikationModified)
                    oMain.mnuKnotenUndo.PerformClick()
                    oMain.mnuKlassifikationSpeichern.PerformClick()
                    Assert.Equal(GetRessoureString("szErrorKeinUndo"), UI.Meldungen.Last)
-                   Assert.Equal("Aves", XElement.Load(Path.Combine(UI.sDatenbank, "Klassifikation", "Aves.xml")).Element("Klassifikation").Elements.Single.Name.LocalName)
+                   Assert.Equal("Aves", Datei("Aves").Element("Klassifikation").Elements.Single.Name.LocalName)
                End Sub)
     End Sub
 
@@ -166,16 +151,10 @@ Public Class KlassifikationTests
                    Dim oMain As MainForm = UI.Start()
                    UI.Lade(oMain)
                    UI.Knoten(oMain.tvVertebrata.Nodes(0), "Carnivora", 21)
-                   UI.Antworte(Sub(oForm)
-                                   Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
-                                   oDialog.cbVerteBrata.SelectedItem = "Aves"
-                                   oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(0).Cells(0)
-                                   oDialog.mnuKlassifikationKommentarÄndern.PerformClick()
-                                   oDialog.Close()
-                               End Sub, UI.Eingabe("Vogelversion"))
+                   UI.Antworte(UI.Versionsdialog("Aves", 0, Sub(oDialog) oDialog.mnuKlassifikationKommentarÄndern.PerformClick()), UI.Eingabe("Vogelversion"))
                    oMain.mnuKlassifikationLöschen.PerformClick()
                    oMain.mnuKlassifikationSpeichern.PerformClick()
-                   Dim oAves As XElement = XElement.Load(Path.Combine(UI.sDatenbank, "Klassifikation", "Aves.xml")).Element("Klassifikation")
+                   Dim oAves As XElement = Datei("Aves").Element("Klassifikation")
                    Assert.Equal({"Vogelversion", "Aves"}, {oAves.@Comment, oAves.Elements.Single.Name.LocalName})
                    Assert.NotNull(Datei().Element("Klassifikation").Element("Mammalia").Element("Carnivora"))
                End Sub)

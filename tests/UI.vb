@@ -234,15 +234,20 @@ Friend Module UI
         Return VertebrataApp.My.MyProject.Forms.MainForm.oArtenDataTable.Rows.Add(sGattung, sArt, sDeutsch)
     End Function
 
+    ''' <summary>An answer for DialogLaden: the class (Nothing keeps it) and the row picked, the action, then Schließen.</summary>
+    Public Function Versionsdialog(ByVal sKlasse As String, ByVal iZeile As Integer, ByVal oAktion As Action(Of DialogLaden)) As Action(Of Form)
+        Return Sub(oForm)
+                   Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
+                   If sKlasse IsNot Nothing Then oDialog.cbVerteBrata.SelectedItem = sKlasse
+                   oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(iZeile).Cells(0)
+                   oAktion(oDialog)
+                   oDialog.Close()
+               End Sub
+    End Function
+
     ''' <summary>Loads a classification version through Klassifikation > Laden, as a user picks it in DialogLaden.</summary>
     Public Sub Lade(ByVal oMain As MainForm, Optional ByVal sKlasse As String = "Mammalia", Optional ByVal iZeile As Integer = 0)
-        Antworte(Sub(oForm)
-                     Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
-                     oDialog.cbVerteBrata.SelectedItem = sKlasse
-                     oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(iZeile).Cells(0)
-                     oDialog.btnExecute.PerformClick()
-                     oDialog.Close()
-                 End Sub)
+        Antworte(Versionsdialog(sKlasse, iZeile, Sub(oDialog) oDialog.btnExecute.PerformClick()))
         oMain.mnuKlassifikationLaden.PerformClick()
     End Sub
 
