@@ -26,7 +26,7 @@ Public Class DialogKlassifikationEdit
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        If txtWissenschaftlicherName.Text = "" Then
+        If txtWissenschaftlicherName.Text.Trim = "" Then
             Exit Sub
         End If
         Me.DialogResult = DialogResult.OK
@@ -38,9 +38,9 @@ Public Class DialogKlassifikationEdit
     Public Function KlassifikationÄndern(ByVal sClass As String, ByVal sLabel As String, ByRef sNewKlassifikation As String, ByRef iNewKlassifikation As Integer, ByVal oArray As ArrayList) As EModifiedHierarchie
         Me.Text = GetRessoureString("szDialogKlassifikationEditChange")
         cbKlassifizierung.DataSource = oArray
-        ' FindString picks the first item starting with sClass, ignoring case. No match gives -1,
-        ' which clears the selection.
-        cbKlassifizierung.SelectedIndex = cbKlassifizierung.FindString(sClass)
+        ' FindStringExact picks the item that is sClass, ignoring case, and not one that only starts with it
+        ' (Gattungsgruppe for Gattung). No match gives -1, which clears the selection.
+        cbKlassifizierung.SelectedIndex = cbKlassifizierung.FindStringExact(sClass)
         VorgaengerLabel.Text = sLabel
         ' These snapshots are what TextChanged and the OK branch compare against, so they are taken
         ' before the name is shown.
@@ -57,22 +57,23 @@ Public Class DialogKlassifikationEdit
         End If
         txtWissenschaftlicherName.SelectAll()
         If Me.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' lNewName is True when the text equals the old name, so Not lNewName means the name
-            ' was edited.
-            Dim lNewName As Boolean = CBool(txtWissenschaftlicherName.Text.Equals(sOldWissenschaftlicherName))
-            Dim lNewKlassifikation As Boolean = CBool((CStr(cbKlassifizierung.SelectedItem)).Equals(sOldKlassifikation))
+            ' lNewName is True when the trimmed text equals the old name, so Not lNewName means the name
+            ' was edited. With no rank selected the old rank stays.
+            Dim sKlassifikation As String = If(CStr(cbKlassifizierung.SelectedItem), sOldKlassifikation)
+            Dim lNewName As Boolean = CBool(txtWissenschaftlicherName.Text.Trim.Equals(sOldWissenschaftlicherName))
+            Dim lNewKlassifikation As Boolean = CBool(sKlassifikation.Equals(sOldKlassifikation))
             If Not lNewName Then
                 sNewKlassifikation = txtWissenschaftlicherName.Text.Trim
                 ' The rank number is returned with a name change even if the rank itself stayed
                 ' the same.
-                iNewKlassifikation = oOrdnungList.GetKlassifikationNumber(CStr(cbKlassifizierung.SelectedItem))
+                iNewKlassifikation = oOrdnungList.GetKlassifikationNumber(sKlassifikation)
                 If iNewKlassifikation = 41 Or iNewKlassifikation = 42 Then
                     Return EModifiedHierarchie.ModifiedNameundGattung
                 Else
                     Return EModifiedHierarchie.ModifiedName
                 End If
             ElseIf Not lNewKlassifikation Then
-                iNewKlassifikation = oOrdnungList.GetKlassifikationNumber(CStr(cbKlassifizierung.SelectedItem))
+                iNewKlassifikation = oOrdnungList.GetKlassifikationNumber(sKlassifikation)
                 Return EModifiedHierarchie.ModifiedKlassifikation
             Else
                 Return EModifiedHierarchie.ModifiedNothing
@@ -87,6 +88,8 @@ Public Class DialogKlassifikationEdit
         ' oArray must hold at least one item or this assignment throws.
         cbKlassifizierung.SelectedIndex = 0
         VorgaengerLabel.Text = sLabel
+        ' A new entry has no old name, so a name the last Ändern started from is refused as well.
+        sOldWissenschaftlicherName = String.Empty
         txtWissenschaftlicherName.Text = sNewKlassifikation
         If Me.ShowDialog = Windows.Forms.DialogResult.OK Then
             sNewKlassifikation = txtWissenschaftlicherName.Text.Trim
@@ -103,11 +106,12 @@ Public Class DialogKlassifikationEdit
 
     Private Sub WissenschaftlicherName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtWissenschaftlicherName.TextChanged
         Dim sNew As String = ""
-        txtWissenschaftlicherName.Text = txtWissenschaftlicherName.Text.Trim
+        ' The name is checked trimmed, as OK returns it; the text itself keeps what is being typed.
+        Dim sName As String = txtWissenschaftlicherName.Text.Trim
         ' The unchanged original name is allowed, so editing an entry does not flag itself as a
         ' duplicate.
-        If Not (txtWissenschaftlicherName.Text = sOldWissenschaftlicherName) Then
-            If MainForm.SearchDuplicateinTree(txtWissenschaftlicherName.Text, sNew) Then
+        If Not (sName = sOldWissenschaftlicherName) Then
+            If MainForm.SearchDuplicateinTree(sName, sNew) Then
                 OK_Button.Enabled = False
             Else
                 OK_Button.Enabled = True

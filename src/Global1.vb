@@ -103,16 +103,16 @@ Module Global1
 
     End Function
     ''' <summary>
-    ''' There is no Try here, so a missing or unreadable file throws to the caller.
+    ''' There is no Try here, so a missing or unreadable file throws to the caller. The file is read whole and
+    ''' closed; the image keeps the stream in memory, which GDI+ reads from as long as the image lives.
     ''' </summary>
     Public Function GetImageFromFile(ByVal sFileName As String) As Image
 
-        Dim oFileStream As System.IO.FileStream
+        Dim oStream As System.IO.MemoryStream
         Dim oImage As Image
 
-        oFileStream = New IO.FileStream(sFileName, IO.FileMode.Open, IO.FileAccess.Read)
-        oImage = Image.FromStream(oFileStream)
-        oFileStream.Close()
+        oStream = New IO.MemoryStream(IO.File.ReadAllBytes(sFileName))
+        oImage = Image.FromStream(oStream)
         GetImageFromFile = oImage
 
     End Function
@@ -213,16 +213,14 @@ Module Global1
     Public Function GetImageFile(ByVal oImage As Byte(), sPicture As String, ByRef sImageFile As String) As Boolean
 
         Dim sTempDir As String
-        Dim m As System.IO.MemoryStream
-        Dim bmpPicture As Bitmap
 
         sTempDir = System.IO.Path.GetTempPath()
         sImageFile = sTempDir & sPicture & szExtensionJPG
         Try
             If oImage.Length > 0 Then
-                m = New System.IO.MemoryStream(oImage.ToArray)
-                bmpPicture = New Bitmap(m)
-                bmpPicture.Save(sImageFile, System.Drawing.Imaging.ImageFormat.Jpeg)
+                Using m As New System.IO.MemoryStream(oImage.ToArray), bmpPicture As New Bitmap(m)
+                    bmpPicture.Save(sImageFile, System.Drawing.Imaging.ImageFormat.Jpeg)
+                End Using
             End If
         Catch ex As Exception
             VertebrataMessage("Fehler beim Speichern des Bildes" & vbCr & ex.Message)

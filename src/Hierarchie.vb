@@ -132,8 +132,11 @@ Public Class Hierarchie
             ' accepts exactly one root element, so the tree view must hold exactly one top-level
             ' node or the save fails with a message.
             Dim oKlassifikation As XElement = XElement.Parse(oXmlDoc.FirstChild.InnerXml)
-            ' Overwrites the version last selected through GetHierarchie or Add.
-            Replace(CurrentKlassifikationID, oKlassifikation)
+            ' Overwrites the version last selected through GetHierarchie or Add. Without it (the Id is -1 after a
+            ' failed load) nothing is saved and the failure is reported.
+            If Not Replace(CurrentKlassifikationID, oKlassifikation) Then
+                Throw New Exception(GetRessoureString("szErrorKeineKlassifikation"))
+            End If
 
             If Not Save(sError) Then
                 Throw New Exception(sError)

@@ -16,9 +16,11 @@ Public Class WaitDialog
     End Sub
 
     ''' <summary>
-    ''' Closing here ends the wait dialog when the work finishes.
+    ''' Closing here ends the wait dialog when the work finishes. Work that threw closes it with Abort, which
+    ''' ShowDialog returns to the caller.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If e.Error IsNot Nothing Then Me.DialogResult = DialogResult.Abort
         Me.Close()
     End Sub
 

@@ -30,6 +30,15 @@ Public Class KlassifikationTests
                    Assert.Equal("21", Datei().Element("Klassifikation").Element("Mammalia").Element("Carnivora").@tag)
                    Assert.False(bKlassifikationModified)
                    Assert.Equal(GetRessoureString("szKlassifikationStatuszeileSave"), oMain.lblGlobalStatus.Text)
+                   ' After a version that failed to load there is none to save into: Speichern says so.
+                   Dim oDatei As XElement = Datei()
+                   oDatei.Add(<Klassifikation Id="0002"><Mammalia tag="10"><Carnivora tag=""/></Mammalia></Klassifikation>)
+                   oDatei.Save(Path.Combine(UI.sDatenbank, "Klassifikation", "Mammalia.xml"))
+                   UI.Lade(oMain, "Mammalia", 1)
+                   bKlassifikationModified = True
+                   oMain.mnuKlassifikationSpeichern.PerformClick()
+                   Assert.True(bKlassifikationModified)
+                   Assert.Contains(GetRessoureString("szErrorKeineKlassifikation"), UI.Meldungen.Last)
                End Sub)
     End Sub
 

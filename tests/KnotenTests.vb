@@ -27,6 +27,18 @@ Public Class KnotenTests
                    Assert.Equal({"Felis", "Felis", "Felidae"}, {oNeu.Text, oNeu.Name, oNeu.Parent.Text})
                    Assert.Equal({41, 4, 8}, {CInt(oNeu.Tag), oNeu.ImageIndex, oNeu.SelectedImageIndex})
                    Assert.True(bKlassifikationModified)
+                   ' The name that a cancelled Ändern started from is refused like any other in the tree.
+                   oMain.tvVertebrata.SelectedNode = Finde(oMain, "Canidae")
+                   oMain.mnuKnotenEdit.PerformClick()
+                   oMain.tvVertebrata.SelectedNode = Finde(oMain, "Felidae")
+                   Dim bOK As Boolean = True
+                   UI.Antworte(Sub(oForm)
+                                   CType(oForm, DialogKlassifikationEdit).txtWissenschaftlicherName.Text = "Canidae"
+                                   bOK = CType(oForm, DialogKlassifikationEdit).OK_Button.Enabled
+                                   oForm.DialogResult = DialogResult.Cancel
+                               End Sub)
+                   oMain.mnuKnotenNew.PerformClick()
+                   Assert.False(bOK)
                End Sub)
     End Sub
 
@@ -52,6 +64,36 @@ Public Class KnotenTests
                    UI.Antworte(UI.Knotendialog("Canidae", "Superfamilia"))
                    oMain.mnuKnotenEdit.PerformClick()
                    Assert.Equal({30, 3, 7}, {CInt(oKnoten.Tag), oKnoten.ImageIndex, oKnoten.SelectedImageIndex})
+                   ' OK alone keeps the rank: in German Gattung is not taken for Gattungsgruppe, and a family below a
+                   ' superorder, where no family may stand, keeps its own rank.
+                   oMain.tvVertebrata.SelectedNode = Finde(oMain, "Felidae")
+                   UI.Antworte(UI.Knotendialog("Felis", "Genus"))
+                   oMain.mnuKnotenNew.PerformClick()
+                   nlsKlassifikation = TStatus.Deutsch
+                   UI.Antworte(UI.Knotendialog("Felis", Nothing))
+                   oMain.mnuKnotenEdit.PerformClick()
+                   nlsKlassifikation = TStatus.Latein
+                   Assert.Equal(41, CInt(Finde(oMain, "Felis").Tag))
+                   oMain.tvVertebrata.SelectedNode = Finde(oMain, "Carnivora")
+                   UI.Antworte(UI.Knotendialog("Carnivora", "Superordo"))
+                   oMain.mnuKnotenEdit.PerformClick()
+                   oMain.tvVertebrata.SelectedNode = Finde(oMain, "Felidae")
+                   UI.Antworte(UI.Knotendialog("Felidae", Nothing))
+                   oMain.mnuKnotenEdit.PerformClick()
+                   Assert.Equal(31, CInt(Finde(oMain, "Felidae").Tag))
+                   ' A space typed after the name stays in the box, the caret after it, and OK takes the name trimmed.
+                   Dim sGetippt As String = Nothing
+                   UI.Antworte(Sub(oForm)
+                                   Dim oBox As TextBox = CType(oForm, DialogKlassifikationEdit).txtWissenschaftlicherName
+                                   oBox.Text = "Felidae"
+                                   oBox.SelectionStart = oBox.TextLength
+                                   oBox.SelectedText = " "
+                                   sGetippt = oBox.Text & "|" & oBox.SelectionStart
+                                   CType(oForm, DialogKlassifikationEdit).OK_Button.PerformClick()
+                               End Sub)
+                   oMain.mnuKnotenEdit.PerformClick()
+                   Assert.Equal("Felidae |8", sGetippt)
+                   Assert.Empty(UI.Meldungen)
                End Sub)
     End Sub
 
