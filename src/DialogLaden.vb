@@ -97,7 +97,7 @@ Public Class DialogLaden
             ' Cells(0) is the Id column.
             oID = oSelectedRows(0).Cells(0).Value
             ' The version that is currently loaded cannot be deleted.
-            If oHierarchie.CurrentKlassifikationID = oID AndAlso oHierarchie.CurrentKlassifikationName = cbVerteBrata.Text Then
+            If VersionGeladen(oID) Then
                 VertebrataMessage(GetRessoureString("szDialogLadenDeleteNotAllowed"))
             Else
 
@@ -164,14 +164,20 @@ Public Class DialogLaden
         End If
         Dim id As Integer = dgvKlassifikation.CurrentRow.Cells(0).Value
 
-        ' A version counts as loaded only when both its ID and its class name match, so the same
-        ' ID under another class stays executable.
-        If oHierarchie.CurrentKlassifikationID = id AndAlso oHierarchie.CurrentKlassifikationName = cbVerteBrata.Text Then
+        If VersionGeladen(id) Then
             btnExecute.Enabled = False
         Else
             btnExecute.Enabled = True
         End If
     End Sub
+
+    ''' <summary>
+    ''' A version counts as loaded only when both its ID and its class name match, so the same
+    ''' ID under another class stays executable.
+    ''' </summary>
+    Private Function VersionGeladen(ByVal iID As Integer) As Boolean
+        Return oHierarchie.CurrentKlassifikationID = iID AndAlso oHierarchie.CurrentKlassifikationName = cbVerteBrata.Text
+    End Function
 
     ''' <summary>
     ''' Double-click always loads, even when the dialog was opened for deleting.

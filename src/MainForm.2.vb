@@ -173,30 +173,31 @@ Partial Public Class MainForm
             sCurrentArtenFilter = aArtenFilterlist(cbArtenFilter.SelectedIndex)
             If txtArtenFilter.Text <> String.Empty Then
                 bsArten.RemoveFilter()
-                ' Doubling single quotes keeps the search text inside the string literal; LIKE
-                ' wildcards typed by the user pass through unchanged.
-                Try
-                    bsArten.Filter = sCurrentArtenFilter & " like '" & txtArtenFilter.Text.Replace("'", "''") & "'"
-                Catch ex As Exception
-                    bsArten.RemoveFilter()
-                End Try
+                SetArtenFilter()
             End If
         End If
 
     End Sub
-    Private Sub ArtenFilter_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtArtenFilter.KeyDown
-        If e.KeyData = Keys.Enter Then
-            ' An invalid filter expression throws on assignment; the catch clears the filter
-            ' instead of leaving a broken one.
-            Try
+    ''' <summary>
+    ''' Filters the species by the search text in the chosen field. Doubling single quotes keeps the search text inside
+    ''' the string literal; LIKE wildcards typed by the user pass through unchanged.
+    ''' </summary>
+    Private Sub SetArtenFilter()
+        ' An invalid filter expression throws on assignment; the catch clears the filter
+        ' instead of leaving a broken one.
+        Try
             If txtArtenFilter.Text = String.Empty Then
                 bsArten.RemoveFilter()
             Else
                 bsArten.Filter = sCurrentArtenFilter & " like '" & txtArtenFilter.Text.Replace("'", "''") & "'"
             End If
-            Catch ex As Exception
-                bsArten.RemoveFilter()
-            End Try
+        Catch ex As Exception
+            bsArten.RemoveFilter()
+        End Try
+    End Sub
+    Private Sub ArtenFilter_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtArtenFilter.KeyDown
+        If e.KeyData = Keys.Enter Then
+            SetArtenFilter()
             ' The delete button follows the text, not the outcome, so it is enabled even if the
             ' filter was just rejected.
             If txtArtenFilter.Text.Length > 0 Then

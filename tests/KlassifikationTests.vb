@@ -53,14 +53,11 @@ Public Class KlassifikationTests
                    Assert.Equal({"0001", "0002"}, Datei().Elements("Klassifikation").Select(Function(x) x.@Id))
                    ' The loaded version (0002) cannot be deleted; version 0001 can, and stays deleted once saved.
                    Dim bLöschbar As Boolean = True
-                   UI.Antworte(Sub(oForm)
-                                   Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
-                                   oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(1).Cells(0)
-                                   bLöschbar = oDialog.btnExecute.Enabled
-                                   oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(0).Cells(0)
-                                   oDialog.btnExecute.PerformClick()
-                                   oDialog.Close()
-                               End Sub)
+                   UI.Antworte(UI.Versionsdialog(Nothing, 1, Sub(oDialog)
+                                                                  bLöschbar = oDialog.btnExecute.Enabled
+                                                                  oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(0).Cells(0)
+                                                                  oDialog.btnExecute.PerformClick()
+                                                              End Sub))
                    oMain.mnuKlassifikationLöschen.PerformClick()
                    Assert.False(bLöschbar)
                    oMain.mnuKlassifikationSpeichern.PerformClick()
