@@ -53,7 +53,7 @@ Partial Class DialogArt
         Me.mnuProperty = New System.Windows.Forms.ToolStripMenuItem()
         Me.CopyrightAbbildung_GroupBox = New System.Windows.Forms.GroupBox()
         Me.rbArtenCopyrightBild = New System.Windows.Forms.RichTextBox()
-        Me.munRichTextBox = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.mnuRichTextBox = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuRTFUndo = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuRTFRedo = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator26 = New System.Windows.Forms.ToolStripSeparator()
@@ -132,7 +132,7 @@ Partial Class DialogArt
         CType(Me.picAbbildung, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.mnuPicture.SuspendLayout()
         Me.CopyrightAbbildung_GroupBox.SuspendLayout()
-        Me.munRichTextBox.SuspendLayout()
+        Me.mnuRichTextBox.SuspendLayout()
         Me.tabVerbreitung.SuspendLayout()
         Me.Verbreitung_GroupBox.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
@@ -444,15 +444,15 @@ Partial Class DialogArt
         '
         resources.ApplyResources(Me.rbArtenCopyrightBild, "rbArtenCopyrightBild")
         Me.rbArtenCopyrightBild.BackColor = My.MySettings.Default.BackgroundColor
-        Me.rbArtenCopyrightBild.ContextMenuStrip = Me.munRichTextBox
+        Me.rbArtenCopyrightBild.ContextMenuStrip = Me.mnuRichTextBox
         Me.rbArtenCopyrightBild.DataBindings.Add(New System.Windows.Forms.Binding("BackColor", My.MySettings.Default, "BackgroundColor", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.rbArtenCopyrightBild.Name = "rbArtenCopyrightBild"
         '
-        'munRichTextBox
+        'mnuRichTextBox
         '
-        resources.ApplyResources(Me.munRichTextBox, "munRichTextBox")
-        Me.munRichTextBox.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuRTFUndo, Me.mnuRTFRedo, Me.ToolStripSeparator26, Me.mnuRTFCut, Me.mnuRTFCopy, Me.mnuRTFPaste, Me.mnuRTFLöschen, Me.ToolStripSeparator30, Me.mnuSelectAll})
-        Me.munRichTextBox.Name = "ContextMenuStrip1"
+        resources.ApplyResources(Me.mnuRichTextBox, "mnuRichTextBox")
+        Me.mnuRichTextBox.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuRTFUndo, Me.mnuRTFRedo, Me.ToolStripSeparator26, Me.mnuRTFCut, Me.mnuRTFCopy, Me.mnuRTFPaste, Me.mnuRTFLöschen, Me.ToolStripSeparator30, Me.mnuSelectAll})
+        Me.mnuRichTextBox.Name = "ContextMenuStrip1"
         '
         'mnuRTFUndo
         '
@@ -547,7 +547,7 @@ Partial Class DialogArt
         '
         resources.ApplyResources(Me.rbArtenCopyrightKarte, "rbArtenCopyrightKarte")
         Me.rbArtenCopyrightKarte.BackColor = My.MySettings.Default.BackgroundColor
-        Me.rbArtenCopyrightKarte.ContextMenuStrip = Me.munRichTextBox
+        Me.rbArtenCopyrightKarte.ContextMenuStrip = Me.mnuRichTextBox
         Me.rbArtenCopyrightKarte.DataBindings.Add(New System.Windows.Forms.Binding("BackColor", My.MySettings.Default, "BackgroundColor", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.rbArtenCopyrightKarte.Name = "rbArtenCopyrightKarte"
         '
@@ -653,7 +653,7 @@ Partial Class DialogArt
         '
         resources.ApplyResources(Me.rbArtenReferenzen, "rbArtenReferenzen")
         Me.rbArtenReferenzen.BackColor = My.MySettings.Default.BackgroundColor
-        Me.rbArtenReferenzen.ContextMenuStrip = Me.munRichTextBox
+        Me.rbArtenReferenzen.ContextMenuStrip = Me.mnuRichTextBox
         Me.rbArtenReferenzen.DataBindings.Add(New System.Windows.Forms.Binding("BackColor", My.MySettings.Default, "BackgroundColor", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.rbArtenReferenzen.Name = "rbArtenReferenzen"
         '
@@ -973,7 +973,7 @@ Partial Class DialogArt
         CType(Me.picAbbildung, System.ComponentModel.ISupportInitialize).EndInit()
         Me.mnuPicture.ResumeLayout(False)
         Me.CopyrightAbbildung_GroupBox.ResumeLayout(False)
-        Me.munRichTextBox.ResumeLayout(False)
+        Me.mnuRichTextBox.ResumeLayout(False)
         Me.tabVerbreitung.ResumeLayout(False)
         Me.Verbreitung_GroupBox.ResumeLayout(False)
         Me.Verbreitung_GroupBox.PerformLayout()
@@ -1105,7 +1105,7 @@ Partial Class DialogArt
     Friend WithEvents rbArtenCopyrightBild As System.Windows.Forms.RichTextBox
     Friend WithEvents rbArtenCopyrightKarte As System.Windows.Forms.RichTextBox
     Friend WithEvents rbArtenReferenzen As System.Windows.Forms.RichTextBox
-    Friend WithEvents munRichTextBox As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuRichTextBox As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents mnuRTFUndo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuRTFRedo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator

@@ -1,7 +1,5 @@
 Imports System.Xml
 Imports VB = Microsoft.VisualBasic
-Imports VertebrataApp.modGeneral
-Imports VertebrataApp.patTools
 
 Partial Public Class DialogArt
 

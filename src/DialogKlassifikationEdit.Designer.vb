@@ -26,7 +26,7 @@ Partial Class DialogKlassifikationEdit
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.VorgaengerLabel = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.btnChangeChararcter = New System.Windows.Forms.Button()
+        Me.btnChangeCharacter = New System.Windows.Forms.Button()
         Me.txtWissenschaftlicherName = New System.Windows.Forms.TextBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.cbKlassifizierung = New System.Windows.Forms.ComboBox()
@@ -54,19 +54,19 @@ Partial Class DialogKlassifikationEdit
         'Panel1
         '
         resources.ApplyResources(Me.Panel1, "Panel1")
-        Me.Panel1.Controls.Add(Me.btnChangeChararcter)
+        Me.Panel1.Controls.Add(Me.btnChangeCharacter)
         Me.Panel1.Controls.Add(Me.txtWissenschaftlicherName)
         Me.Panel1.Controls.Add(Me.Label2)
         Me.Panel1.Controls.Add(Me.cbKlassifizierung)
         Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Name = "Panel1"
         '
-        'btnChangeChararcter
+        'btnChangeCharacter
         '
-        resources.ApplyResources(Me.btnChangeChararcter, "btnChangeChararcter")
-        Me.btnChangeChararcter.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.btnChangeChararcter.Name = "btnChangeChararcter"
-        Me.btnChangeChararcter.UseVisualStyleBackColor = False
+        resources.ApplyResources(Me.btnChangeCharacter, "btnChangeCharacter")
+        Me.btnChangeCharacter.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.btnChangeCharacter.Name = "btnChangeCharacter"
+        Me.btnChangeCharacter.UseVisualStyleBackColor = False
         '
         'txtWissenschaftlicherName
         '
@@ -139,6 +139,6 @@ Partial Class DialogKlassifikationEdit
     Friend WithEvents VorgaengerLabel As System.Windows.Forms.Label
     Friend WithEvents OK_Button As System.Windows.Forms.Button
     Friend WithEvents Cancel_Button As System.Windows.Forms.Button
-    Friend WithEvents btnChangeChararcter As System.Windows.Forms.Button
+    Friend WithEvents btnChangeCharacter As System.Windows.Forms.Button
 
 End Class

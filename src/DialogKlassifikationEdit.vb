@@ -50,19 +50,18 @@ Public Class DialogKlassifikationEdit
         ' An empty name has no lowercase letters, so it also opens in upper-case mode.
         If CheckUpper(txtWissenschaftlicherName.Text) Then
             txtWissenschaftlicherName.CharacterCasing = CharacterCasing.Upper
-            btnChangeChararcter.Text = "AA"
+            btnChangeCharacter.Text = "AA"
         Else
             txtWissenschaftlicherName.CharacterCasing = CharacterCasing.Normal
-            btnChangeChararcter.Text = "Aa"
+            btnChangeCharacter.Text = "Aa"
         End If
         txtWissenschaftlicherName.SelectAll()
         If Me.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' lNewName is True when the trimmed text equals the old name, so Not lNewName means the name
-            ' was edited. With no rank selected the old rank stays.
+            ' With no rank selected the old rank stays.
             Dim sKlassifikation As String = If(CStr(cbKlassifizierung.SelectedItem), sOldKlassifikation)
-            Dim lNewName As Boolean = CBool(txtWissenschaftlicherName.Text.Trim.Equals(sOldWissenschaftlicherName))
-            Dim lNewKlassifikation As Boolean = CBool(sKlassifikation.Equals(sOldKlassifikation))
-            If Not lNewName Then
+            Dim bNameUnverändert As Boolean = txtWissenschaftlicherName.Text.Trim.Equals(sOldWissenschaftlicherName)
+            Dim bKlassifikationUnverändert As Boolean = sKlassifikation.Equals(sOldKlassifikation)
+            If Not bNameUnverändert Then
                 sNewKlassifikation = txtWissenschaftlicherName.Text.Trim
                 ' The rank number is returned with a name change even if the rank itself stayed
                 ' the same.
@@ -72,7 +71,7 @@ Public Class DialogKlassifikationEdit
                 Else
                     Return EModifiedHierarchie.ModifiedName
                 End If
-            ElseIf Not lNewKlassifikation Then
+            ElseIf Not bKlassifikationUnverändert Then
                 iNewKlassifikation = oOrdnungList.GetKlassifikationNumber(sKlassifikation)
                 Return EModifiedHierarchie.ModifiedKlassifikation
             Else
@@ -140,14 +139,14 @@ Public Class DialogKlassifikationEdit
         End If
     End Sub
 
-    Private Sub ChangeChararcter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeChararcter.Click
+    Private Sub ChangeCharacter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeCharacter.Click
         Select Case txtWissenschaftlicherName.CharacterCasing
             Case CharacterCasing.Normal
-                btnChangeChararcter.Text = "AA"
+                btnChangeCharacter.Text = "AA"
                 txtWissenschaftlicherName.CharacterCasing = CharacterCasing.Upper
                 txtWissenschaftlicherName.Text = txtWissenschaftlicherName.Text.ToUpper
             Case CharacterCasing.Upper
-                btnChangeChararcter.Text = "Aa"
+                btnChangeCharacter.Text = "Aa"
                 txtWissenschaftlicherName.CharacterCasing = CharacterCasing.Normal
                 ' A single character stays upper case when switching back to normal.
                 If txtWissenschaftlicherName.Text.Length > 1 Then

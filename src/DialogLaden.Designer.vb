@@ -31,7 +31,7 @@ Partial Class DialogLaden
         Dim DataGridViewCellStyle11 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.btnClose = New System.Windows.Forms.Button()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.cbVerteBrata = New System.Windows.Forms.ComboBox()
+        Me.cbVertebrata = New System.Windows.Forms.ComboBox()
         Me.btnLöschen = New System.Windows.Forms.Button()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.dgvKlassifikation = New System.Windows.Forms.DataGridView()
@@ -56,16 +56,16 @@ Partial Class DialogLaden
         'GroupBox2
         '
         resources.ApplyResources(Me.GroupBox2, "GroupBox2")
-        Me.GroupBox2.Controls.Add(Me.cbVerteBrata)
+        Me.GroupBox2.Controls.Add(Me.cbVertebrata)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.TabStop = False
         '
-        'cbVerteBrata
+        'cbVertebrata
         '
-        Me.cbVerteBrata.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cbVerteBrata.FormattingEnabled = True
-        resources.ApplyResources(Me.cbVerteBrata, "cbVerteBrata")
-        Me.cbVerteBrata.Name = "cbVerteBrata"
+        Me.cbVertebrata.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbVertebrata.FormattingEnabled = True
+        resources.ApplyResources(Me.cbVertebrata, "cbVertebrata")
+        Me.cbVertebrata.Name = "cbVertebrata"
         '
         'btnLöschen
         '
@@ -181,7 +181,7 @@ Partial Class DialogLaden
     End Sub
     Friend WithEvents btnClose As System.Windows.Forms.Button
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents cbVerteBrata As System.Windows.Forms.ComboBox
+    Friend WithEvents cbVertebrata As System.Windows.Forms.ComboBox
     Friend WithEvents btnLöschen As System.Windows.Forms.Button
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents dgvKlassifikation As System.Windows.Forms.DataGridView

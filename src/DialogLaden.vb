@@ -19,7 +19,7 @@ Public Class DialogLaden
         Löschen
     End Enum
 
-    Private aKlassifiaktion() As String = {"Mammalia", "Reptilia", "Aves", "Amphibia"}
+    Private aKlassifikation() As String = {"Mammalia", "Reptilia", "Aves", "Amphibia"}
     Private iLastKlassifikation As Integer = 0
     Private oDialog As EDialog
 
@@ -46,7 +46,7 @@ Public Class DialogLaden
     ''' Datei der geladenen Klassifikation, in die Speichern und Speichern unter schreiben.
     ''' </summary>
     Private Sub ZeigeDialog()
-        VerteBrataComboBox_SelectedIndexChanged(cbVerteBrata, EventArgs.Empty)
+        VertebrataComboBox_SelectedIndexChanged(cbVertebrata, EventArgs.Empty)
         Me.ShowDialog()
         If oHierarchie.CurrentKlassifikationName <> String.Empty AndAlso oHierarchie.CurrentKlassifikationName <> oHierarchie.HierarchieShortName Then
             oHierarchie.Load(GetKlassifikationPath & oHierarchie.CurrentKlassifikationName & szExtensionXML)
@@ -57,14 +57,14 @@ Public Class DialogLaden
         Me.Close()
     End Sub
 
-    Private Sub VerteBrataComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbVerteBrata.SelectedIndexChanged
-        Dim szFilePath As String = GetKlassifikationPath & cbVerteBrata.Text & ".xml"
+    Private Sub VertebrataComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbVertebrata.SelectedIndexChanged
+        Dim szFilePath As String = GetKlassifikationPath & cbVertebrata.Text & ".xml"
 
-        If cbVerteBrata.SelectedIndex >= 0 Then
+        If cbVertebrata.SelectedIndex >= 0 Then
             If My.Computer.FileSystem.FileExists(szFilePath) = False Then
                 ' Assigning the index raises this handler again and reloads the last class whose
                 ' file was found. No event fires when the index is already that value.
-                cbVerteBrata.SelectedIndex = iLastKlassifikation
+                cbVertebrata.SelectedIndex = iLastKlassifikation
                 VertebrataMessage(String.Format(GetRessoureString("szErrorKlassifikationFileNotFound"), vbCr, szFilePath))
             Else
                 oHierarchie.Load(szFilePath)
@@ -76,34 +76,34 @@ Public Class DialogLaden
                 dgvKlassifikation.DataSource = oHierarchie.ContentList
                 ' Updated only after a successful load, so it always names a class whose file
                 ' existed.
-                iLastKlassifikation = cbVerteBrata.SelectedIndex
+                iLastKlassifikation = cbVertebrata.SelectedIndex
             End If
         End If
     End Sub
 
     Private Sub DialogLaden_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        If cbVerteBrata.SelectedIndex = -1 Then
+        If cbVertebrata.SelectedIndex = -1 Then
             ' Activated fires on every reactivation, so this check keeps the user's choice.
-            cbVerteBrata.SelectedIndex = 0
+            cbVertebrata.SelectedIndex = 0
         End If
     End Sub
 
     Private Sub KlassifikationItemLöschen()
         Dim oSelectedRows As System.Windows.Forms.DataGridViewSelectedRowCollection = dgvKlassifikation.SelectedRows
-        Dim oID As Integer
+        Dim iID As Integer
         Dim sError As String = String.Empty
 
         If oSelectedRows.Count = 1 Then
             ' Cells(0) is the Id column.
-            oID = oSelectedRows(0).Cells(0).Value
+            iID = oSelectedRows(0).Cells(0).Value
             ' The version that is currently loaded cannot be deleted.
-            If VersionGeladen(oID) Then
+            If VersionGeladen(iID) Then
                 VertebrataMessage(GetRessoureString("szDialogLadenDeleteNotAllowed"))
             Else
 
                 ' The deletion is written into the class's file at once: the loaded classification's file is loaded
                 ' again when the dialog closes.
-                If oHierarchie.Delete(oID) = False OrElse oHierarchie.Save(sError) = False Then
+                If oHierarchie.Delete(iID) = False OrElse oHierarchie.Save(sError) = False Then
                     VertebrataMessage(GetRessoureString("szDialogLadenDeleteNotSuccessfull"))
                 End If
                 ' The list is the same object: its binding is told of the shorter list, or Mono's grid moves its
@@ -115,17 +115,17 @@ Public Class DialogLaden
         End If
     End Sub
 
-    Private Sub KlassifikationLaden(sender As Object, e As EventArgs) Handles btnExecute.Click
-        Dim oID As Integer
+    Private Sub Execute_Click(sender As Object, e As EventArgs) Handles btnExecute.Click
+        Dim iID As Integer
 
         Select Case oDialog
             Case EDialog.Laden
                 If dgvKlassifikation.CurrentRow Is Nothing Then
                     Return
                 End If
-                oID = dgvKlassifikation.CurrentRow.Cells(0).Value
+                iID = dgvKlassifikation.CurrentRow.Cells(0).Value
 
-                If oHierarchie.LoadKlassifikation(oID, MainForm.tvVertebrata, MainForm.lblComment.Text) = False Then
+                If oHierarchie.LoadKlassifikation(iID, MainForm.tvVertebrata, MainForm.lblComment.Text) = False Then
                     VertebrataMessage(GetRessoureString("szDialogLadenLoadNotSuccessfull"))
                 End If
             Case EDialog.Löschen
@@ -135,13 +135,13 @@ Public Class DialogLaden
 
     Private Sub KlassifikationKommentarÄndern(sender As Object, e As EventArgs) Handles mnuKlassifikationKommentarÄndern.Click
         Dim oSelectedRows As System.Windows.Forms.DataGridViewSelectedRowCollection = dgvKlassifikation.SelectedRows
-        Dim oID As Integer
+        Dim iID As Integer
         Dim szStr As String
         Dim szStrAfter As String
         Dim sError As String = String.Empty
 
         If oSelectedRows.Count = 1 Then
-            oID = oSelectedRows(0).Cells(0).Value
+            iID = oSelectedRows(0).Cells(0).Value
             ' Cells(3) is the Kommentar column.
             szStr = oSelectedRows(0).Cells(3).Value.ToString
             szStrAfter = InputBox(GetRessoureString("szDialogLadenInputComment"), , szStr)
@@ -150,7 +150,7 @@ Public Class DialogLaden
             If szStrAfter.Length = 0 Or szStrAfter = szStr Then
                 Return
             End If
-            If oHierarchie.ModifyComment(oID, szStrAfter) = False OrElse oHierarchie.Save(sError) = False Then
+            If oHierarchie.ModifyComment(iID, szStrAfter) = False OrElse oHierarchie.Save(sError) = False Then
                 VertebrataMessage(GetRessoureString("szDialogLadenModifyNotSuccessfull"))
             End If
             dgvKlassifikation.DataSource = Nothing
@@ -176,7 +176,7 @@ Public Class DialogLaden
     ''' ID under another class stays executable.
     ''' </summary>
     Private Function VersionGeladen(ByVal iID As Integer) As Boolean
-        Return oHierarchie.CurrentKlassifikationID = iID AndAlso oHierarchie.CurrentKlassifikationName = cbVerteBrata.Text
+        Return oHierarchie.CurrentKlassifikationID = iID AndAlso oHierarchie.CurrentKlassifikationName = cbVertebrata.Text
     End Function
 
     ''' <summary>
@@ -184,18 +184,18 @@ Public Class DialogLaden
     ''' </summary>
     Private Sub KlassifikationLadenMouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvKlassifikation.MouseDoubleClick
         Dim oSelectedRows As System.Windows.Forms.DataGridViewSelectedRowCollection = dgvKlassifikation.SelectedRows
-        Dim oID As Integer
+        Dim iID As Integer
 
         If oSelectedRows.Count = 1 Then
-            oID = oSelectedRows(0).Cells(0).Value
+            iID = oSelectedRows(0).Cells(0).Value
 
-            If oHierarchie.LoadKlassifikation(oID, MainForm.tvVertebrata, MainForm.lblComment.Text) = False Then
+            If oHierarchie.LoadKlassifikation(iID, MainForm.tvVertebrata, MainForm.lblComment.Text) = False Then
                 VertebrataMessage(GetRessoureString("szDialogLadenLoadNotSuccessfull"))
             End If
         End If
     End Sub
 
     Private Sub DialogLaden_Load(sender As Object, e As EventArgs) Handles Me.Load
-        cbVerteBrata.DataSource = aKlassifiaktion
+        cbVertebrata.DataSource = aKlassifikation
     End Sub
 End Class

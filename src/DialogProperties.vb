@@ -13,7 +13,7 @@ Public Class DialogProperties
         Close()
     End Sub
 
-    Public Sub XML_Propeties(ByRef aNodes As TreeNodeCollection)
+    Public Sub XML_Properties(ByRef aNodes As TreeNodeCollection)
 
 
 

@@ -512,19 +512,19 @@ Module Global1
         End If
 
     End Function
-    Public Function CheckDuplicateinArtenDataBase(ByVal oArtenTable As DataTable, ByVal sNewKlassifiaktion As String) As Boolean
+    Public Function CheckDuplicateinArtenDataBase(ByVal oArtenTable As DataTable, ByVal sNewKlassifikation As String) As Boolean
 
         Dim oRows() As DataRow
 
-        oRows = oArtenTable.Select("LATEINNAMEGATTUNG like '" & Replace(sNewKlassifiaktion, "'", "''") & "'")
+        oRows = oArtenTable.Select("LATEINNAMEGATTUNG like '" & Replace(sNewKlassifikation, "'", "''") & "'")
         CheckDuplicateinArtenDataBase = oRows.Length > 0
 
     End Function
-    Public Function CheckDuplicateinOrdnungDataBase(ByVal oOrdnungTable As DataTable, ByVal sNewKlassifiaktion As String) As Boolean
+    Public Function CheckDuplicateinOrdnungDataBase(ByVal oOrdnungTable As DataTable, ByVal sNewKlassifikation As String) As Boolean
 
         Dim oRows() As DataRow
 
-        oRows = oOrdnungTable.Select("HIERARCHIE like '" & Replace(sNewKlassifiaktion, "'", "''") & "'")
+        oRows = oOrdnungTable.Select("HIERARCHIE like '" & Replace(sNewKlassifikation, "'", "''") & "'")
         CheckDuplicateinOrdnungDataBase = oRows.Length > 0
 
     End Function

@@ -106,7 +106,7 @@ Partial Class MainForm
         Me.mnuPictureDelete = New System.Windows.Forms.ToolStripMenuItem()
         Me.GroupBox13 = New System.Windows.Forms.GroupBox()
         Me.rbCopyrightPicture = New System.Windows.Forms.RichTextBox()
-        Me.munRichTextBox = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.mnuRichTextBox = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuRTFUndo = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuRTFRedo = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator26 = New System.Windows.Forms.ToolStripSeparator()
@@ -253,7 +253,7 @@ Partial Class MainForm
         Me.mnuArtenDatensatzExportieren = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuHelp = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuHelpContent = New System.Windows.Forms.ToolStripMenuItem()
-        Me.jjsjs = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator49 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuAbout = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
         Me.DateiToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
@@ -334,7 +334,7 @@ Partial Class MainForm
         CType(Me.picAbbildung, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.mnuPicture.SuspendLayout()
         Me.GroupBox13.SuspendLayout()
-        Me.munRichTextBox.SuspendLayout()
+        Me.mnuRichTextBox.SuspendLayout()
         Me.tabVerbreitung.SuspendLayout()
         Me.GroupBox10.SuspendLayout()
         Me.GroupBox6.SuspendLayout()
@@ -1006,16 +1006,16 @@ Partial Class MainForm
         '
         resources.ApplyResources(Me.rbCopyrightPicture, "rbCopyrightPicture")
         Me.rbCopyrightPicture.BackColor = Global.VertebrataApp.My.MySettings.Default.BackgroundColor
-        Me.rbCopyrightPicture.ContextMenuStrip = Me.munRichTextBox
+        Me.rbCopyrightPicture.ContextMenuStrip = Me.mnuRichTextBox
         Me.rbCopyrightPicture.DataBindings.Add(New System.Windows.Forms.Binding("BackColor", Global.VertebrataApp.My.MySettings.Default, "BackgroundColor", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.rbCopyrightPicture.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.VertebrataBindingSource, "COPYRIGHT_BILD", True))
         Me.rbCopyrightPicture.Name = "rbCopyrightPicture"
         '
-        'munRichTextBox
+        'mnuRichTextBox
         '
-        Me.munRichTextBox.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuRTFUndo, Me.mnuRTFRedo, Me.ToolStripSeparator26, Me.mnuRTFCut, Me.mnuRTFCopy, Me.mnuRTFPaste, Me.mnuRTFLöschen, Me.ToolStripSeparator30, Me.mnuSelectAll})
-        Me.munRichTextBox.Name = "ContextMenuStrip1"
-        resources.ApplyResources(Me.munRichTextBox, "munRichTextBox")
+        Me.mnuRichTextBox.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuRTFUndo, Me.mnuRTFRedo, Me.ToolStripSeparator26, Me.mnuRTFCut, Me.mnuRTFCopy, Me.mnuRTFPaste, Me.mnuRTFLöschen, Me.ToolStripSeparator30, Me.mnuSelectAll})
+        Me.mnuRichTextBox.Name = "ContextMenuStrip1"
+        resources.ApplyResources(Me.mnuRichTextBox, "mnuRichTextBox")
         '
         'mnuRTFUndo
         '
@@ -1082,7 +1082,7 @@ Partial Class MainForm
         '
         resources.ApplyResources(Me.rbCopyrightKarte, "rbCopyrightKarte")
         Me.rbCopyrightKarte.BackColor = Global.VertebrataApp.My.MySettings.Default.BackgroundColor
-        Me.rbCopyrightKarte.ContextMenuStrip = Me.munRichTextBox
+        Me.rbCopyrightKarte.ContextMenuStrip = Me.mnuRichTextBox
         Me.rbCopyrightKarte.DataBindings.Add(New System.Windows.Forms.Binding("BackColor", Global.VertebrataApp.My.MySettings.Default, "BackgroundColor", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.rbCopyrightKarte.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.VertebrataBindingSource, "COPYRIGHT_KARTE", True))
         Me.rbCopyrightKarte.Name = "rbCopyrightKarte"
@@ -1133,7 +1133,7 @@ Partial Class MainForm
         'rbReferenzen
         '
         Me.rbReferenzen.BackColor = Global.VertebrataApp.My.MySettings.Default.BackgroundColor
-        Me.rbReferenzen.ContextMenuStrip = Me.munRichTextBox
+        Me.rbReferenzen.ContextMenuStrip = Me.mnuRichTextBox
         Me.rbReferenzen.DataBindings.Add(New System.Windows.Forms.Binding("BackColor", Global.VertebrataApp.My.MySettings.Default, "BackgroundColor", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.rbReferenzen.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.VertebrataBindingSource, "REFERENZ", True))
         resources.ApplyResources(Me.rbReferenzen, "rbReferenzen")
@@ -1875,7 +1875,7 @@ Partial Class MainForm
         '
         'mnuHelp
         '
-        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHelpContent, Me.jjsjs, Me.mnuAbout})
+        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHelpContent, Me.ToolStripSeparator49, Me.mnuAbout})
         Me.mnuHelp.Name = "mnuHelp"
         resources.ApplyResources(Me.mnuHelp, "mnuHelp")
         '
@@ -1884,10 +1884,10 @@ Partial Class MainForm
         resources.ApplyResources(Me.mnuHelpContent, "mnuHelpContent")
         Me.mnuHelpContent.Name = "mnuHelpContent"
         '
-        'jjsjs
+        'ToolStripSeparator49
         '
-        Me.jjsjs.Name = "jjsjs"
-        resources.ApplyResources(Me.jjsjs, "jjsjs")
+        Me.ToolStripSeparator49.Name = "ToolStripSeparator49"
+        resources.ApplyResources(Me.ToolStripSeparator49, "ToolStripSeparator49")
         '
         'mnuAbout
         '
@@ -2222,7 +2222,7 @@ Partial Class MainForm
         CType(Me.picAbbildung, System.ComponentModel.ISupportInitialize).EndInit()
         Me.mnuPicture.ResumeLayout(False)
         Me.GroupBox13.ResumeLayout(False)
-        Me.munRichTextBox.ResumeLayout(False)
+        Me.mnuRichTextBox.ResumeLayout(False)
         Me.tabVerbreitung.ResumeLayout(False)
         Me.GroupBox10.ResumeLayout(False)
         Me.GroupBox6.ResumeLayout(False)
@@ -2494,13 +2494,13 @@ Partial Class MainForm
     Friend WithEvents cbOrdnungFilter As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents mnuArtenDatensatzAdd As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuArtenDatensatzLöschen As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents jjsjs As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator49 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VertebrataOrdnung As VertrebrataOrdnung
     Friend WithEvents VertebrataBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents mnuFlickr As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuPictureDelete As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents munRichTextBox As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuRichTextBox As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents mnuRTFUndo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuRTFRedo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator

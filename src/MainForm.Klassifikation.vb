@@ -75,7 +75,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub KnotenEigenschaften_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKnotenEigenschaften.Click
-        If KlassifikationGeladen() Then DialogProperties.XML_Propeties(tvVertebrata.Nodes)
+        If KlassifikationGeladen() Then DialogProperties.XML_Properties(tvVertebrata.Nodes)
     End Sub
 
     Private Sub SammleDruckKnoten(ByVal CurrentNodes As TreeNodeCollection)

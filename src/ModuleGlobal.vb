@@ -84,7 +84,7 @@ Module ModuleGlobal
     End Sub
 
     ''' <summary>
-    ''' Die Befehle des Menüs munRichTextBox, auf dem Textfeld, das das Menü geöffnet hat; auf einem schreibgeschützten
+    ''' Die Befehle des Menüs mnuRichTextBox, auf dem Textfeld, das das Menü geöffnet hat; auf einem schreibgeschützten
     ''' nur Kopieren und Alles markieren.
     ''' </summary>
     Public Sub RichTextBefehl(ByVal sender As Object)

@@ -168,8 +168,8 @@ Public Class ArteneditorTests
                    Editor(oMain, Sub(oEditor)
                                      oEditor.TabControl1.SelectedTab = oEditor.tabReferenzen
                                      oEditor.rbArtenReferenzen.Text = "Quelle"
-                                     UI.Menü(oEditor.munRichTextBox, oEditor.rbArtenReferenzen, oEditor.mnuSelectAll)
-                                     UI.Menü(oEditor.munRichTextBox, oEditor.rbArtenReferenzen, oEditor.mnuRTFCut)
+                                     UI.Menü(oEditor.mnuRichTextBox, oEditor.rbArtenReferenzen, oEditor.mnuSelectAll)
+                                     UI.Menü(oEditor.mnuRichTextBox, oEditor.rbArtenReferenzen, oEditor.mnuRTFCut)
                                      sText = oEditor.rbArtenReferenzen.Text
                                      UI.Ereignis(oEditor, "RichText_LinkClicked", oEditor.rbArtenReferenzen, New LinkClickedEventArgs("https://example.org/art"))
                                  End Sub, False)
@@ -190,7 +190,7 @@ Public Class ArteneditorTests
                    Editor(oMain, Sub(oEditor)
                                      oEditor.rbArtenCopyrightKarte.SelectionStart = oEditor.rbArtenCopyrightKarte.TextLength
                                      oEditor.rbArtenCopyrightKarte.SelectedText = " X"
-                                     UI.Menü(oEditor.munRichTextBox, oEditor.rbArtenCopyrightKarte, oEditor.mnuRTFUndo)
+                                     UI.Menü(oEditor.mnuRichTextBox, oEditor.rbArtenCopyrightKarte, oEditor.mnuRTFUndo)
                                      sText = oEditor.rbArtenCopyrightKarte.Text
                                  End Sub, False)
                    Assert.Equal("Karte Ben", sText)

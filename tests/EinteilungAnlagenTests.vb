@@ -143,8 +143,8 @@ Public Class EinteilungAnlagenTests
                    oMain.btnOrdnungDatenbankEditieren.PerformClick()
                    oMain.rbCopyrightPicture.Text = "Foto: Muster"
                    oMain.btnOrdnungAcceptChanges.PerformClick()
-                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuSelectAll)
-                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuRTFLöschen)
+                   UI.Menü(oMain.mnuRichTextBox, oMain.rbCopyrightPicture, oMain.mnuSelectAll)
+                   UI.Menü(oMain.mnuRichTextBox, oMain.rbCopyrightPicture, oMain.mnuRTFLöschen)
                    Assert.StartsWith("Foto: Muster", oMain.rbCopyrightPicture.Text)
                End Sub)
     End Sub
@@ -156,12 +156,12 @@ Public Class EinteilungAnlagenTests
                    oMain.btnOrdnungDatenbankEditieren.PerformClick()
                    oMain.tabControlGlobal.SelectedTab = oMain.tabAbbildung
                    oMain.rbCopyrightPicture.Text = "Foto: Muster"
-                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuSelectAll)
+                   UI.Menü(oMain.mnuRichTextBox, oMain.rbCopyrightPicture, oMain.mnuSelectAll)
                    Assert.StartsWith("Foto: Muster", oMain.rbCopyrightPicture.SelectedText)
-                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuRTFCopy)
-                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightPicture, oMain.mnuRTFLöschen)
+                   UI.Menü(oMain.mnuRichTextBox, oMain.rbCopyrightPicture, oMain.mnuRTFCopy)
+                   UI.Menü(oMain.mnuRichTextBox, oMain.rbCopyrightPicture, oMain.mnuRTFLöschen)
                    Assert.Equal("", oMain.rbCopyrightPicture.Text)
-                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightKarte, oMain.mnuRTFPaste)
+                   UI.Menü(oMain.mnuRichTextBox, oMain.rbCopyrightKarte, oMain.mnuRTFPaste)
                    Assert.StartsWith("Foto: Muster", oMain.rbCopyrightKarte.Text)
                    UI.Ereignis(oMain, "RichText_LinkClicked", oMain.rbReferenzen, New LinkClickedEventArgs("https://example.org/quelle"))
                    Assert.Equal("https://example.org/quelle", oMain.lblGlobalStatus.Text)

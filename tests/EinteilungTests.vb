@@ -149,9 +149,9 @@ Public Class EinteilungTests
                    oMain.mnuOrdnungÜbernehmen.PerformClick()
                    oMain.mnuOrdnungÄndern.PerformClick()
                    oMain.rbCopyrightKarte.SelectedText = " X"
-                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightKarte, oMain.mnuRTFUndo)
+                   UI.Menü(oMain.mnuRichTextBox, oMain.rbCopyrightKarte, oMain.mnuRTFUndo)
                    Assert.Equal("Karte Ben", oMain.rbCopyrightKarte.Text)
-                   UI.Menü(oMain.munRichTextBox, oMain.rbCopyrightKarte, oMain.mnuRTFRedo)
+                   UI.Menü(oMain.mnuRichTextBox, oMain.rbCopyrightKarte, oMain.mnuRTFRedo)
                    Assert.Equal("Karte Ben X", oMain.rbCopyrightKarte.Text)
                End Sub)
     End Sub

@@ -238,7 +238,7 @@ Friend Module UI
     Public Function Versionsdialog(ByVal sKlasse As String, ByVal iZeile As Integer, ByVal oAktion As Action(Of DialogLaden)) As Action(Of Form)
         Return Sub(oForm)
                    Dim oDialog As DialogLaden = CType(oForm, DialogLaden)
-                   If sKlasse IsNot Nothing Then oDialog.cbVerteBrata.SelectedItem = sKlasse
+                   If sKlasse IsNot Nothing Then oDialog.cbVertebrata.SelectedItem = sKlasse
                    oDialog.dgvKlassifikation.CurrentCell = oDialog.dgvKlassifikation.Rows(iZeile).Cells(0)
                    oAktion(oDialog)
                    oDialog.Close()
