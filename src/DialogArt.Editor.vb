@@ -222,14 +222,14 @@ Partial Public Class DialogArt
             oFeld.Key.Text = drvArten(oFeld.Value).ToString
             CType(oFeld.Key, TextBoxBase).ClearUndo()
         Next
-        GetNewPictureName = Nothing
-        GetNewVerbreitungskarteName = Nothing
-        GetNewAnhangName = GetArtenAnhangPath & GetGattungArt() & szExtensionZIP
+        sNewPictureName = Nothing
+        sNewVerbreitungskarteName = Nothing
+        sNewAnhangName = sArtenAnhangPath & GetGattungArt() & szExtensionZIP
         picAbbildung.Image = Nothing
-        If System.IO.File.Exists(GetArtenAnhangPath & GetGattungArt() & szExtensionJPG) Then picAbbildung.Image = GetImageFromFile(GetArtenAnhangPath & GetGattungArt() & szExtensionJPG)
+        If System.IO.File.Exists(sArtenAnhangPath & GetGattungArt() & szExtensionJPG) Then picAbbildung.Image = GetImageFromFile(sArtenAnhangPath & GetGattungArt() & szExtensionJPG)
         picVerbreitung.Image = GetBildAusBytes(drvArten(VertrebrataOrdnung.szVerbreitungskarte))
         dgvArtenAnhangView.DataSource = Nothing
-        If System.IO.File.Exists(GetNewAnhangName) Then dgvArtenAnhangView.DataSource = GetZipList(GetNewAnhangName)
+        If System.IO.File.Exists(sNewAnhangName) Then dgvArtenAnhangView.DataSource = GetZipList(sNewAnhangName)
         SetAbmessung(drvArten(szAbmessung).ToString)
         If Me.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         drvArten.BeginEdit()
@@ -237,15 +237,15 @@ Partial Public Class DialogArt
             drvArten(oFeld.Value) = oFeld.Key.Text
         Next
         drvArten(szAbmessung) = GetAbmessung()
-        If GetNewVerbreitungskarteName = String.Empty AndAlso GetNewVerbreitungskarteName IsNot Nothing Then
+        If sNewVerbreitungskarteName = String.Empty AndAlso sNewVerbreitungskarteName IsNot Nothing Then
             drvArten(VertrebrataOrdnung.szVerbreitungskarte) = DBNull.Value
-        ElseIf GetNewVerbreitungskarteName IsNot Nothing Then
-            drvArten(VertrebrataOrdnung.szVerbreitungskarte) = System.IO.File.ReadAllBytes(GetNewVerbreitungskarteName)
+        ElseIf sNewVerbreitungskarteName IsNot Nothing Then
+            drvArten(VertrebrataOrdnung.szVerbreitungskarte) = System.IO.File.ReadAllBytes(sNewVerbreitungskarteName)
         End If
-        If GetNewPictureName = String.Empty AndAlso GetNewPictureName IsNot Nothing Then
-            System.IO.File.Delete(GetArtenAnhangPath & GetGattungArt() & szExtensionJPG)
-        ElseIf GetNewPictureName IsNot Nothing Then
-            System.IO.File.Copy(GetNewPictureName, GetArtenAnhangPath & GetGattungArt() & szExtensionJPG, True)
+        If sNewPictureName = String.Empty AndAlso sNewPictureName IsNot Nothing Then
+            System.IO.File.Delete(sArtenAnhangPath & GetGattungArt() & szExtensionJPG)
+        ElseIf sNewPictureName IsNot Nothing Then
+            System.IO.File.Copy(sNewPictureName, sArtenAnhangPath & GetGattungArt() & szExtensionJPG, True)
         End If
         drvArten(szLastEdit) = SystemTime()
         drvArten.EndEdit()
@@ -294,10 +294,10 @@ Partial Public Class DialogArt
             System.IO.File.WriteAllBytes(sVorgemerkt, GetJPGBytes(oImage))
         End If
         If mnuPicture.SourceControl Is picVerbreitung Then
-            GetNewVerbreitungskarteName = sVorgemerkt
+            sNewVerbreitungskarteName = sVorgemerkt
             picVerbreitung.Image = oImage
         Else
-            GetNewPictureName = sVorgemerkt
+            sNewPictureName = sVorgemerkt
             picAbbildung.Image = oImage
         End If
     End Sub
@@ -364,23 +364,23 @@ Partial Public Class DialogArt
 
 #Region "Anlagen"
     Private Sub AnhangAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnlageInsert.Click, mnuAnhangAdd.Click
-        AnhangEinfügen(GetNewAnhangName, dgvArtenAnhangView)
+        AnhangEinfügen(sNewAnhangName, dgvArtenAnhangView)
     End Sub
 
     Private Sub AnhangDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnlageLöschen.Click, mnuAnhangDelete.Click
-        AnhangLöschen(GetNewAnhangName, dgvArtenAnhangView)
+        AnhangLöschen(sNewAnhangName, dgvArtenAnhangView)
     End Sub
 
     Private Sub AnhangPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnlagePreview.Click, mnuAnhangPreview.Click
-        AnhangPreview(GetNewAnhangName, dgvArtenAnhangView)
+        AnhangPreview(sNewAnhangName, dgvArtenAnhangView)
     End Sub
 
     Private Sub AnhangExtract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnlageAuschecken.Click, mnuAnhangExtract.Click
-        AnhangAuschecken(GetNewAnhangName, dgvArtenAnhangView)
+        AnhangAuschecken(sNewAnhangName, dgvArtenAnhangView)
     End Sub
 
     Private Sub AnlageZipFileLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnlageZipFileLöschen.Click
-        AnhangZipLöschen(GetNewAnhangName, dgvArtenAnhangView)
+        AnhangZipLöschen(sNewAnhangName, dgvArtenAnhangView)
     End Sub
 #End Region
 
@@ -413,9 +413,9 @@ Partial Public Class DialogArt
                                                      If oFelder.ContainsValue(sFeld) Then Return oFelder.First(Function(oFeld) oFeld.Value = sFeld).Key.Text
                                                      Return drvArten(sFeld).ToString
                                                  End Function
-        Dim sBild As String = If(GetNewPictureName, GetArtenAnhangPath & GetGattungArt() & szExtensionJPG)
+        Dim sBild As String = If(sNewPictureName, sArtenAnhangPath & GetGattungArt() & szExtensionJPG)
         Dim oKarte As Object = drvArten(VertrebrataOrdnung.szVerbreitungskarte)
-        If GetNewVerbreitungskarteName IsNot Nothing Then oKarte = GetJPGBytes(picVerbreitung.Image)
+        If sNewVerbreitungskarteName IsNot Nothing Then oKarte = GetJPGBytes(picVerbreitung.Image)
         ArtenSeiteAnzeigen(GetFeld, sBild, oKarte)
     End Sub
 

@@ -5,11 +5,11 @@ Partial Public Class DialogArt
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 
-    Private GetNewPictureName As String
+    Private sNewPictureName As String
 
-    Private GetNewAnhangName As String
+    Private sNewAnhangName As String
 
-    Private GetNewVerbreitungskarteName As String
+    Private sNewVerbreitungskarteName As String
 
     ''' <summary>
     ''' Four spaces, not an empty string. Any test against this placeholder must compare the exact

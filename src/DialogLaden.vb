@@ -49,7 +49,7 @@ Public Class DialogLaden
         VertebrataComboBox_SelectedIndexChanged(cbVertebrata, EventArgs.Empty)
         Me.ShowDialog()
         If oHierarchie.CurrentKlassifikationName <> String.Empty AndAlso oHierarchie.CurrentKlassifikationName <> oHierarchie.HierarchieShortName Then
-            oHierarchie.Load(GetKlassifikationPath & oHierarchie.CurrentKlassifikationName & szExtensionXML)
+            oHierarchie.Load(sKlassifikationPath & oHierarchie.CurrentKlassifikationName & szExtensionXML)
         End If
     End Sub
 
@@ -58,7 +58,7 @@ Public Class DialogLaden
     End Sub
 
     Private Sub VertebrataComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbVertebrata.SelectedIndexChanged
-        Dim szFilePath As String = GetKlassifikationPath & cbVertebrata.Text & ".xml"
+        Dim szFilePath As String = sKlassifikationPath & cbVertebrata.Text & ".xml"
 
         If cbVertebrata.SelectedIndex >= 0 Then
             If My.Computer.FileSystem.FileExists(szFilePath) = False Then

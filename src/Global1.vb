@@ -19,12 +19,12 @@ Module Global1
     ''' </summary>
     Public nlsKlassifikation As TStatus
     Public LocRM As System.Resources.ResourceManager
-    Public GetKlassifikationPath As String = ""
-    Public GetArtenAnhangPath As String = ""
-    Public GetOrdnungAnhangPath As String = ""
-    Public GetArtenPath As String = ""
-    Public GetOrdnungPath As String = ""
-    Public GetExportImportPath As String = ""
+    Public sKlassifikationPath As String = ""
+    Public sArtenAnhangPath As String = ""
+    Public sOrdnungAnhangPath As String = ""
+    Public sArtenPath As String = ""
+    Public sOrdnungPath As String = ""
+    Public sExportImportPath As String = ""
     ''' <summary>
     ''' Pairs a data column name with its localized caption.
     ''' </summary>
@@ -454,13 +454,13 @@ Module Global1
     ''' </summary>
     Public Function ChangeOrdnungDatabase(ByVal sOldKlassifikation As String, ByVal sNewKlassifikation As String) As Boolean
 
-        If Not RenameAnhangOrPicture(GetOrdnungAnhangPath, sOldKlassifikation, sNewKlassifikation, szExtensionZIP) Then
+        If Not RenameAnhangOrPicture(sOrdnungAnhangPath, sOldKlassifikation, sNewKlassifikation, szExtensionZIP) Then
             VertebrataMessage(GetRessoureString("szErrorZIPRenameNotPossible"))
             Return False
         End If
 
-        If Not RenameAnhangOrPicture(GetOrdnungAnhangPath, sOldKlassifikation, sNewKlassifikation, szExtensionJPG) Then
-            RenameAnhangOrPicture(GetOrdnungAnhangPath, sNewKlassifikation, sOldKlassifikation, szExtensionZIP)
+        If Not RenameAnhangOrPicture(sOrdnungAnhangPath, sOldKlassifikation, sNewKlassifikation, szExtensionJPG) Then
+            RenameAnhangOrPicture(sOrdnungAnhangPath, sNewKlassifikation, sOldKlassifikation, szExtensionZIP)
             VertebrataMessage(GetRessoureString("szErrorJPGRenameNotPossible"))
             Return False
         End If
@@ -620,12 +620,12 @@ Module Global1
 
         sBaseDirectory = System.IO.Path.GetFullPath(sBaseDirectory)
 
-        GetKlassifikationPath = sBaseDirectory & "\Klassifikation\"
-        GetArtenAnhangPath = sBaseDirectory & "\Arten\Anhang\"
-        GetOrdnungAnhangPath = sBaseDirectory & "\Ordnung\Anhang\"
-        GetArtenPath = sBaseDirectory & "\Arten\"
-        GetOrdnungPath = sBaseDirectory & "\Ordnung\"
-        GetExportImportPath = sBaseDirectory & "\Austausch\"
+        sKlassifikationPath = sBaseDirectory & "\Klassifikation\"
+        sArtenAnhangPath = sBaseDirectory & "\Arten\Anhang\"
+        sOrdnungAnhangPath = sBaseDirectory & "\Ordnung\Anhang\"
+        sArtenPath = sBaseDirectory & "\Arten\"
+        sOrdnungPath = sBaseDirectory & "\Ordnung\"
+        sExportImportPath = sBaseDirectory & "\Austausch\"
 
     End Sub
     ''' <summary>

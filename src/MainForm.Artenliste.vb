@@ -35,9 +35,9 @@ Partial Public Class MainForm
 
         ' The picture is used only when a name is set and the file exists; otherwise the img
         ' element is still emitted, but with width 0 and an empty src.
-        If GetNewPictureName <> String.Empty AndAlso _
-            My.Computer.FileSystem.FileExists(GetNewPictureName) Then
-            sVerbreitungskarte = GetNewPictureName
+        If sNewPictureName <> String.Empty AndAlso _
+            My.Computer.FileSystem.FileExists(sNewPictureName) Then
+            sVerbreitungskarte = sNewPictureName
             sCopyright = "Copyright:   " & GetOrdnungField(txtKlassifikation.Text, _
                                                            "COPYRIGHT_BILD")
             sBildbreite = "450"
@@ -116,8 +116,8 @@ Partial Public Class MainForm
         Dim VerbreitungskarteTitle As String
         ' The map gets a contents entry only if its file exists; an empty title is passed on to
         ' GetPictureHTMLTable when it is missing.
-        If GetNewVerbreitungskarteName <> "" AndAlso _
-            My.Computer.FileSystem.FileExists(GetNewVerbreitungskarteName) Then
+        If sNewVerbreitungskarteName <> "" AndAlso _
+            My.Computer.FileSystem.FileExists(sNewVerbreitungskarteName) Then
             VerbreitungskarteTitle = GetRessoureString("szPrintFieldVerbreitungskarte")
             ModuleGlobal.AddContentsEntry(ndTblContents, VerbreitungskarteTitle)
         Else
@@ -129,8 +129,8 @@ Partial Public Class MainForm
         Dim AnhangTitle As String
         ' Same rule as the map: the appendix is listed only if its file exists, otherwise
         ' AnhangTitle stays empty.
-        If GetNewAnhangName <> "" AndAlso _
-            My.Computer.FileSystem.FileExists(GetNewAnhangName) Then
+        If sNewAnhangName <> "" AndAlso _
+            My.Computer.FileSystem.FileExists(sNewAnhangName) Then
             AnhangTitle = GetRessoureString("szPrintFieldAnhang")
             ModuleGlobal.AddContentsEntry(ndTblContents, AnhangTitle)
         Else
@@ -151,10 +151,10 @@ Partial Public Class MainForm
         sHtml = sHtml.Replace( _
                  "%Inhalt%", ndTblInhalte.ToString)
         sHtml = sHtml.Replace( _
-                  "%Verbreitung%", ModuleGlobal.GetPictureHTMLTable(GetNewVerbreitungskarteName, GetOrdnungField(txtKlassifikation.Text, _
+                  "%Verbreitung%", ModuleGlobal.GetPictureHTMLTable(sNewVerbreitungskarteName, GetOrdnungField(txtKlassifikation.Text, _
                                                                     "COPYRIGHT_KARTE"), VerbreitungskarteTitle))
         sHtml = sHtml.Replace( _
-                  "%Anhang%", ModuleGlobal.GetAnhangHTMLTable(GetNewAnhangName, AnhangTitle))
+                  "%Anhang%", ModuleGlobal.GetAnhangHTMLTable(sNewAnhangName, AnhangTitle))
         Return True
     End Function
     Private Sub ArtenFilterDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
@@ -329,7 +329,7 @@ Partial Public Class MainForm
     Private Function ImportDatenbank(ByVal oTable As DataTable, ByVal sTitle As String) As Boolean
         Dim FileDialog As New System.Windows.Forms.OpenFileDialog
         Dim oImportDatenbankDialog As New DialogImportDatabase
-        FileDialog.InitialDirectory = GetExportImportPath
+        FileDialog.InitialDirectory = sExportImportPath
         FileDialog.FileName = ".xml"
         FileDialog.Filter = "XML File|*.xml"
         FileDialog.Title = sTitle

@@ -3,7 +3,7 @@ Partial Public Class MainForm
 
 #Region "Artensystematik"
     Private Sub ArtenDatenbankLaden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArtenDatenbankLaden.Click, mnuArtenDatenbankLaden.Click
-        Dim sFile As String = GetArtenPath & szArtenFileName & szExtensionXML
+        Dim sFile As String = sArtenPath & szArtenFileName & szExtensionXML
         Dim oFehler As Exception = Nothing
         oArtenDataSet = New DataSet
         Dim oWaitDialog As New WaitDialog(Sub(oSender As Object, oArgs As System.ComponentModel.DoWorkEventArgs)
@@ -75,7 +75,7 @@ Partial Public Class MainForm
             Exit Sub
         End If
         Dim oRow As DataRow = DataGridViewRowToDataRow(dgvArten.CurrentRow)
-        ArtenSeiteAnzeigen(Function(sFeld) oRow(sFeld).ToString, GetArtenAnhangPath & oRow(0) & "_" & oRow(1) & szExtensionJPG, oRow(VertrebrataOrdnung.szVerbreitungskarte))
+        ArtenSeiteAnzeigen(Function(sFeld) oRow(sFeld).ToString, sArtenAnhangPath & oRow(0) & "_" & oRow(1) & szExtensionJPG, oRow(VertrebrataOrdnung.szVerbreitungskarte))
     End Sub
 
     Private Sub ArtenWebaufruf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _

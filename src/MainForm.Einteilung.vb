@@ -48,7 +48,7 @@ Partial Public Class MainForm
     End Function
 
     Private Sub OrdnungDatenbankLaden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungDatenbankLaden.Click, mnuOrdnungLaden.Click
-        Dim sFile As String = GetOrdnungPath & szOrdnungFileName & szExtensionXML
+        Dim sFile As String = sOrdnungPath & szOrdnungFileName & szExtensionXML
         Try
             VertebrataOrdnung.Clear()
             VertebrataOrdnung.ReadXml(sFile)
@@ -243,7 +243,7 @@ Partial Public Class MainForm
     ''' Schreibt die Tabelle mit ihrem Schema in eine Datei, die der Import wieder liest.
     ''' </summary>
     Private Sub ExportTabelle(ByVal oTable As DataTable, ByVal sTitle As String)
-        Dim oDialog As New SaveFileDialog With {.InitialDirectory = GetExportImportPath, .Filter = szFilterXML, .Title = sTitle}
+        Dim oDialog As New SaveFileDialog With {.InitialDirectory = sExportImportPath, .Filter = szFilterXML, .Title = sTitle}
         If oDialog.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         Try
             oTable.WriteXml(oDialog.FileName, XmlWriteMode.WriteSchema)
@@ -266,22 +266,22 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub OrdnungDatensatz_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VertebrataBindingSource.CurrentChanged
         Dim oRecord As DataRowView = If(VertebrataBindingSource.IsBindingSuspended, Nothing, TryCast(VertebrataBindingSource.Current, DataRowView))
-        GetNewPictureName = String.Empty
-        GetNewAnhangName = String.Empty
-        GetNewVerbreitungskarteName = String.Empty
+        sNewPictureName = String.Empty
+        sNewAnhangName = String.Empty
+        sNewVerbreitungskarteName = String.Empty
         picAbbildung.Image = Nothing
         picVerbreitungskarte.Image = Nothing
         oOrdnungAnhangViewGrid.DataSource = Nothing
         If oRecord Is Nothing OrElse IsDBNull(oRecord(szHierarchie)) Then Exit Sub
-        GetNewPictureName = GetOrdnungAnhangPath & oRecord(szHierarchie) & szExtensionJPG
-        GetNewAnhangName = GetOrdnungAnhangPath & oRecord(szHierarchie) & szExtensionZIP
+        sNewPictureName = sOrdnungAnhangPath & oRecord(szHierarchie) & szExtensionJPG
+        sNewAnhangName = sOrdnungAnhangPath & oRecord(szHierarchie) & szExtensionZIP
         Try
-            If System.IO.File.Exists(GetNewPictureName) Then picAbbildung.Image = GetImageFromFile(GetNewPictureName)
+            If System.IO.File.Exists(sNewPictureName) Then picAbbildung.Image = GetImageFromFile(sNewPictureName)
         Catch ex As Exception
             VertebrataMessage(ex.Message)
         End Try
         picVerbreitungskarte.Image = GetBildAusBytes(oRecord(VertrebrataOrdnung.szVerbreitungskarte))
-        If System.IO.File.Exists(GetNewAnhangName) Then oOrdnungAnhangViewGrid.DataSource = GetZipList(GetNewAnhangName)
+        If System.IO.File.Exists(sNewAnhangName) Then oOrdnungAnhangViewGrid.DataSource = GetZipList(sNewAnhangName)
     End Sub
 
     Private Sub LoadFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadFile.Click
@@ -311,9 +311,9 @@ Partial Public Class MainForm
         If mnuPicture.SourceControl Is picAbbildung Then
             picAbbildung.Image = Nothing
             If oImage Is Nothing Then
-                System.IO.File.Delete(GetNewPictureName)
+                System.IO.File.Delete(sNewPictureName)
             Else
-                System.IO.File.WriteAllBytes(GetNewPictureName, GetJPGBytes(oImage))
+                System.IO.File.WriteAllBytes(sNewPictureName, GetJPGBytes(oImage))
             End If
             picAbbildung.Image = oImage
         Else
@@ -329,23 +329,23 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub OrdnungAnhangEinfügen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungAnlageInsert.Click, mnuOrdnungAnhangEinfügen.Click
-        If OrdnungDatensatzVorhanden() Then AnhangEinfügen(GetNewAnhangName, oOrdnungAnhangViewGrid)
+        If OrdnungDatensatzVorhanden() Then AnhangEinfügen(sNewAnhangName, oOrdnungAnhangViewGrid)
     End Sub
 
     Private Sub OrdnungAnhangLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungAnlageLöschen.Click, mnuOrdnungAnhangLöschen.Click
-        If OrdnungDatensatzVorhanden() Then AnhangLöschen(GetNewAnhangName, oOrdnungAnhangViewGrid)
+        If OrdnungDatensatzVorhanden() Then AnhangLöschen(sNewAnhangName, oOrdnungAnhangViewGrid)
     End Sub
 
     Private Sub OrdnungAnhangPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungAnlagePreview.Click, mnuOrdnungAnhangPreview.Click
-        If OrdnungDatensatzVorhanden() Then AnhangPreview(GetNewAnhangName, oOrdnungAnhangViewGrid)
+        If OrdnungDatensatzVorhanden() Then AnhangPreview(sNewAnhangName, oOrdnungAnhangViewGrid)
     End Sub
 
     Private Sub OrdnungAnhangAuschecken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungAnlageAuschecken.Click, mnuOrdnungAnhangAuschecken.Click
-        If OrdnungDatensatzVorhanden() Then AnhangAuschecken(GetNewAnhangName, oOrdnungAnhangViewGrid)
+        If OrdnungDatensatzVorhanden() Then AnhangAuschecken(sNewAnhangName, oOrdnungAnhangViewGrid)
     End Sub
 
     Private Sub OrdnungAnhangZipLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungAnhangZipLöschen.Click
-        If OrdnungDatensatzVorhanden() Then AnhangZipLöschen(GetNewAnhangName, oOrdnungAnhangViewGrid)
+        If OrdnungDatensatzVorhanden() Then AnhangZipLöschen(sNewAnhangName, oOrdnungAnhangViewGrid)
     End Sub
 
     Private Sub OrdnungPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdnungPreview.Click, mnuOrdnungPreview.Click
@@ -353,8 +353,8 @@ Partial Public Class MainForm
         Dim oRecord As DataRowView = CType(VertebrataBindingSource.Current, DataRowView)
         Dim sHierarchie As String = oRecord(szHierarchie).ToString
         Dim sHtml As String = String.Empty
-        GetNewVerbreitungskarteName = String.Empty
-        If Not IsDBNull(oRecord(VertrebrataOrdnung.szVerbreitungskarte)) Then GetImageFile(oRecord(VertrebrataOrdnung.szVerbreitungskarte), sHierarchie & "_Karte", GetNewVerbreitungskarteName)
+        sNewVerbreitungskarteName = String.Empty
+        If Not IsDBNull(oRecord(VertrebrataOrdnung.szVerbreitungskarte)) Then GetImageFile(oRecord(VertrebrataOrdnung.szVerbreitungskarte), sHierarchie & "_Karte", sNewVerbreitungskarteName)
         If BuildOrdnungHTMLPage(sHierarchie, sHtml) Then SeiteAnzeigen(sHtml, sHierarchie)
     End Sub
 

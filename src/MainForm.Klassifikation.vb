@@ -213,8 +213,8 @@ Partial Public Class MainForm
             Dim oList As New LTNameString
             ChangeArtenDatabase(oArtenDataTable, sAlt, sNeu, oList)
             For Each oName As TNameString In oList
-                RenameAnhangOrPicture(GetArtenAnhangPath, oName.OldName, oName.NewName, szExtensionJPG)
-                RenameAnhangOrPicture(GetArtenAnhangPath, oName.OldName, oName.NewName, szExtensionZIP)
+                RenameAnhangOrPicture(sArtenAnhangPath, oName.OldName, oName.NewName, szExtensionJPG)
+                RenameAnhangOrPicture(sArtenAnhangPath, oName.OldName, oName.NewName, szExtensionZIP)
             Next
             bArtenDatenbankModified = True
         End If

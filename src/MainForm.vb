@@ -56,9 +56,9 @@ Partial Public Class MainForm
 	''' Public fields, so other forms can write these values and this form reads them back. Each one
 	''' stays Nothing until something assigns it.
 	''' </summary>
-	Public GetNewPictureName As String
-	Public GetNewAnhangName As String
-	Public GetNewVerbreitungskarteName As String
+	Public sNewPictureName As String
+	Public sNewAnhangName As String
+	Public sNewVerbreitungskarteName As String
 
 	Dim sOrdnungFilename As String							' Dateiname der Ordnungsdatei
 	Dim sArtenFilename As String

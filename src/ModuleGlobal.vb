@@ -278,7 +278,7 @@ Module ModuleGlobal
     ''' </summary>
     Public Sub ArtenSeiteAnzeigen(ByVal GetFeld As Func(Of String, String), ByVal sBild As String, ByVal oKarte As Object)
         Dim sGattungArt As String = GetFeld(szLateinNameGattung) & "_" & GetFeld(szLateinNameArt)
-        Dim sAnhang As String = GetArtenAnhangPath & sGattungArt & szExtensionZIP
+        Dim sAnhang As String = sArtenAnhangPath & sGattungArt & szExtensionZIP
         Dim sKarte As String = String.Empty
         If Not IsDBNull(oKarte) AndAlso oKarte IsNot Nothing Then GetImageFile(oKarte, sGattungArt & "_Karte", sKarte)
 

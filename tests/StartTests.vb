@@ -11,7 +11,7 @@ Public Class StartTests
                    Assert.False(oMain.btnArtenDatenbankSpeichern.Enabled)
                    Assert.True(oMain.btnArtenDatenbankLaden.Enabled)
                    Assert.Equal("Datei", GetRessoureString("szPrintAnhangDatei"))
-                   Assert.EndsWith("\Klassifikation\", GetKlassifikationPath)
+                   Assert.EndsWith("\Klassifikation\", sKlassifikationPath)
                    UI.Lade(oMain)
                    Assert.Equal("Mammalia", oMain.tvVertebrata.Nodes(0).Text)
                End Sub)
@@ -50,7 +50,7 @@ Public Class StartTests
                    UI.Neustart()
                    Assert.Equal({"Load", "Ordnung"}, {GetRessoureString("szDialogLadenLoad"), oOrdnungList.GetKlassifikationName(21)})
                    Assert.True(bOrdnungDatenbankOpen AndAlso bArtenDatenbankOpen)
-                   Assert.StartsWith(UI.sDatenbank, GetKlassifikationPath)
+                   Assert.StartsWith(UI.sDatenbank, sKlassifikationPath)
                End Sub)
     End Sub
 
