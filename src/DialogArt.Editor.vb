@@ -151,7 +151,7 @@ Partial Public Class DialogArt
 
         ' All tabs share this one provider and help file. The keywords below are topic IDs in that
         ' file.
-        Dim myHelpProvider As CustomHelpProvider = New CustomHelpProvider With {.HelpNamespace = "Enzyclopady.chm"}
+        Dim myHelpProvider As CustomHelpProvider = New CustomHelpProvider With {.HelpNamespace = szHelpEnzyclopady}
 
         ' With HelpNavigator.TopicId the keyword is read as a numeric topic ID, which is why each
         ' number is passed through CStr. The IDs run 5500 to 5506 in the order the tabs are

@@ -20,7 +20,7 @@ Public Class DialogKlassifikationEdit
         InitializeComponent()
 
         Dim ohp As New CustomHelpProvider
-        ohp.HelpNamespace = "Enzyclopady.chm"
+        ohp.HelpNamespace = szHelpEnzyclopady
         ohp.SetHelpNavigator(Me, HelpNavigator.TopicId)
         ohp.SetHelpKeyword(Me, CStr(3341))
     End Sub

@@ -7,7 +7,7 @@ Public Class DialogLaden
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
         'Online Hilfe
         Dim oHelpProvider As New CustomHelpProvider
-        oHelpProvider.HelpNamespace = "Enzyclopady.chm"
+        oHelpProvider.HelpNamespace = szHelpEnzyclopady
         oHelpProvider.SetHelpNavigator(btnExecute, HelpNavigator.TopicId)
         oHelpProvider.SetHelpKeyword(btnExecute, CStr(2100))
         oHelpProvider.SetHelpNavigator(btnLöschen, HelpNavigator.TopicId)
@@ -58,7 +58,7 @@ Public Class DialogLaden
     End Sub
 
     Private Sub VertebrataComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbVertebrata.SelectedIndexChanged
-        Dim szFilePath As String = sKlassifikationPath & cbVertebrata.Text & ".xml"
+        Dim szFilePath As String = sKlassifikationPath & cbVertebrata.Text & szExtensionXML
 
         If cbVertebrata.SelectedIndex >= 0 Then
             If My.Computer.FileSystem.FileExists(szFilePath) = False Then

@@ -30,7 +30,7 @@ Public Class DialogOption
         lblDirectory.Text = My.Settings.sDatabasePath
 
         ' setting up the context-sensitive help for this form
-        Dim help As New CustomHelpProvider With {.HelpNamespace = "Enzyclopady.chm"}
+        Dim help As New CustomHelpProvider With {.HelpNamespace = szHelpEnzyclopady}
 
         help.SetHelpNavigator(Me, Windows.Forms.HelpNavigator.TopicId)
         help.SetHelpKeyword(Me, 1200)

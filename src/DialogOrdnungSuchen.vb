@@ -10,7 +10,7 @@ Public Class DialogOrdnungSuchen
         InitializeComponent()
         'Help-Provider erzeugen
         Dim hp As CustomHelpProvider = New CustomHelpProvider
-        hp.HelpNamespace = "Enzyclopady.chm"
+        hp.HelpNamespace = szHelpEnzyclopady
         'HelpKeyword und HelpNavigator anbinden
         hp.SetHelpNavigator(Me, HelpNavigator.TopicId)
         hp.SetHelpKeyword(Me, 3334)

@@ -3,7 +3,7 @@ Public Class DialogProperties
     Sub New()
         Me.InitializeComponent()
         Dim helpProvider = New VertebrataApp.CustomHelpProvider()
-        helpProvider.HelpNamespace = "Enzyclopady.chm"
+        helpProvider.HelpNamespace = szHelpEnzyclopady
         helpProvider.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.TopicId)
         ' The keyword is the topic ID as text, matching the TopicId navigator.
         helpProvider.SetHelpKeyword(Me, CStr(3346))

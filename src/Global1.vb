@@ -473,7 +473,7 @@ Module Global1
         ' Doubling single quotes keeps the name inside the DataTable string literal. With no
         ' wildcards LIKE compares the whole value, and DataTable comparisons ignore case by
         ' default, so "canis" also matches "Canis".
-        Dim oeArtenFilter As String = "LATEINNAMEGATTUNG like '" & Replace(sNew, "'", "''") & "'"
+        Dim oeArtenFilter As String = szLateinNameGattung & " like '" & Replace(sNew, "'", "''") & "'"
         Dim oRows() As DataRow
 
         oRows = oArtenDataTable.Select(oeArtenFilter)
@@ -491,7 +491,7 @@ Module Global1
     ''' </summary>
     Public Function ChangeArtenDatabase(ByVal oArtenDataTable As DataTable, ByVal sOldKlassifikation As String, ByVal sNewKlassifikation As String, ByRef oList As LTNameString) As Boolean
 
-        Dim oeArtenFilter As String = "LATEINNAMEGATTUNG like '" & Replace(sOldKlassifikation, "'", "''") & "'"
+        Dim oeArtenFilter As String = szLateinNameGattung & " like '" & Replace(sOldKlassifikation, "'", "''") & "'"
         Dim oRows() As DataRow
         Dim oNameString As TNameString
 
@@ -516,7 +516,7 @@ Module Global1
 
         Dim oRows() As DataRow
 
-        oRows = oArtenTable.Select("LATEINNAMEGATTUNG like '" & Replace(sNewKlassifikation, "'", "''") & "'")
+        oRows = oArtenTable.Select(szLateinNameGattung & " like '" & Replace(sNewKlassifikation, "'", "''") & "'")
         CheckDuplicateinArtenDataBase = oRows.Length > 0
 
     End Function
@@ -524,7 +524,7 @@ Module Global1
 
         Dim oRows() As DataRow
 
-        oRows = oOrdnungTable.Select("HIERARCHIE like '" & Replace(sNewKlassifikation, "'", "''") & "'")
+        oRows = oOrdnungTable.Select(szHierarchie & " like '" & Replace(sNewKlassifikation, "'", "''") & "'")
         CheckDuplicateinOrdnungDataBase = oRows.Length > 0
 
     End Function

@@ -39,7 +39,7 @@ Partial Public Class MainForm
             My.Computer.FileSystem.FileExists(sNewPictureName) Then
             sVerbreitungskarte = sNewPictureName
             sCopyright = "Copyright:   " & GetOrdnungField(txtKlassifikation.Text, _
-                                                           "COPYRIGHT_BILD")
+                                                           szCopyrightBild)
             sBildbreite = "450"
         Else
             sBildbreite = "0"
@@ -47,11 +47,11 @@ Partial Public Class MainForm
 
         Dim GetFeld As Func(Of String, String) = Function(sFeld) GetOrdnungField(sHierarchie, sFeld)
         Dim ltOverview As New LtPrintTable
-        ltOverview.Add(New TPrintTable("HIERARCHIE", GetRessoureString("szPrintFieldHierarchie")))
-        ltOverview.Add(New TPrintTable("ENGLISCHERNAME", GetRessoureString("szPrintFieldEnglischerName")))
-        ltOverview.Add(New TPrintTable("DEUTSCHERNAME", GetRessoureString("szPrintFieldDeutscherName")))
-        ltOverview.Add(New TPrintTable("BESCHREIBER", GetRessoureString("szPrintFieldBeschreiber")))
-        ltOverview.Add(New TPrintTable("LASTEDIT", GetRessoureString("szPrintFieldDatum")))
+        ltOverview.Add(New TPrintTable(szHierarchie, GetRessoureString("szPrintFieldHierarchie")))
+        ltOverview.Add(New TPrintTable(szEnglischerName, GetRessoureString("szPrintFieldEnglischerName")))
+        ltOverview.Add(New TPrintTable(szDeutscherName, GetRessoureString("szPrintFieldDeutscherName")))
+        ltOverview.Add(New TPrintTable(szBeschreiber, GetRessoureString("szPrintFieldBeschreiber")))
+        ltOverview.Add(New TPrintTable(szLastEdit, GetRessoureString("szPrintFieldDatum")))
         Dim ndTblOverview As XElement = ModuleGlobal.GetOverviewHTMLTable(ltOverview, GetFeld)
 
         Dim sHeaderTitle As String = GetRessoureString("szGlobalDatenbankNameKlassifikation") & _
@@ -100,15 +100,15 @@ Partial Public Class MainForm
         Dim ndTblInhalte As XElement = Nothing
         Dim ltInhaltsverzeichnis As New LtPrintTable
 
-        ltInhaltsverzeichnis.Add(New TPrintTable("KOMMENTAR", GetRessoureString("szPrintFieldKommentar")))
-        ltInhaltsverzeichnis.Add(New TPrintTable("SYNONYME", GetRessoureString("szPrintFieldSynonyme")))
-        ltInhaltsverzeichnis.Add(New TPrintTable("MERKMALE", GetRessoureString("szPrintFieldMerkmale")))
-        ltInhaltsverzeichnis.Add(New TPrintTable("KOERPERBAU", GetRessoureString("szPrintFieldKörperbau")))
-        ltInhaltsverzeichnis.Add(New TPrintTable("FORTPFLANZUNG", GetRessoureString("szPrintFieldFortpflanzung")))
-        ltInhaltsverzeichnis.Add(New TPrintTable("LEBENSWEISE", GetRessoureString("szPrintFieldLebensweise")))
-        ltInhaltsverzeichnis.Add(New TPrintTable("NAHRUNG", GetRessoureString("szPrintFieldNahrung")))
-        ltInhaltsverzeichnis.Add(New TPrintTable("REFERENZ", GetRessoureString("szPrintFieldReferenzen")))
-        ltInhaltsverzeichnis.Add(New TPrintTable("VERBREITUNG", GetRessoureString("szPrintFieldVerbreitung")))
+        ltInhaltsverzeichnis.Add(New TPrintTable(szKommentar, GetRessoureString("szPrintFieldKommentar")))
+        ltInhaltsverzeichnis.Add(New TPrintTable(szSynonyme, GetRessoureString("szPrintFieldSynonyme")))
+        ltInhaltsverzeichnis.Add(New TPrintTable(szMerkmale, GetRessoureString("szPrintFieldMerkmale")))
+        ltInhaltsverzeichnis.Add(New TPrintTable(szKörperbau, GetRessoureString("szPrintFieldKörperbau")))
+        ltInhaltsverzeichnis.Add(New TPrintTable(szFortpflanzung, GetRessoureString("szPrintFieldFortpflanzung")))
+        ltInhaltsverzeichnis.Add(New TPrintTable(szLebensweise, GetRessoureString("szPrintFieldLebensweise")))
+        ltInhaltsverzeichnis.Add(New TPrintTable(szNahrung, GetRessoureString("szPrintFieldNahrung")))
+        ltInhaltsverzeichnis.Add(New TPrintTable(szReferenz, GetRessoureString("szPrintFieldReferenzen")))
+        ltInhaltsverzeichnis.Add(New TPrintTable(szVerbreitung, GetRessoureString("szPrintFieldVerbreitung")))
         ModuleGlobal.BuildInhaltHTML(ltInhaltsverzeichnis, GetFeld, ndTblContents, ndTblInhalte)
 
         ' Verbreitungskarte
@@ -152,7 +152,7 @@ Partial Public Class MainForm
                  "%Inhalt%", ndTblInhalte.ToString)
         sHtml = sHtml.Replace( _
                   "%Verbreitung%", ModuleGlobal.GetPictureHTMLTable(sNewVerbreitungskarteName, GetOrdnungField(txtKlassifikation.Text, _
-                                                                    "COPYRIGHT_KARTE"), VerbreitungskarteTitle))
+                                                                    szCopyrightKarte), VerbreitungskarteTitle))
         sHtml = sHtml.Replace( _
                   "%Anhang%", ModuleGlobal.GetAnhangHTMLTable(sNewAnhangName, AnhangTitle))
         Return True
@@ -247,11 +247,11 @@ Partial Public Class MainForm
             drvArten = dvArten.AddNew
 
             drvArten.BeginEdit()
-            drvArten("LATEINNAMEGATTUNG") = sGattung
-            drvArten("LATEINNAMEART") = sLatein
-            drvArten("DEUTSCHERNAME") = sDeutsch
-            drvArten("ENGLISCHERNAME") = sEnglisch
-            drvArten("LASTEDIT") = SystemTime
+            drvArten(szLateinNameGattung) = sGattung
+            drvArten(szLateinNameArt) = sLatein
+            drvArten(szDeutscherName) = sDeutsch
+            drvArten(szEnglischerName) = sEnglisch
+            drvArten(szLastEdit) = SystemTime
 
             Try
                 ' EndEdit can throw, for example on a constraint violation; CancelEdit then
@@ -330,8 +330,8 @@ Partial Public Class MainForm
         Dim FileDialog As New System.Windows.Forms.OpenFileDialog
         Dim oImportDatenbankDialog As New DialogImportDatabase
         FileDialog.InitialDirectory = sExportImportPath
-        FileDialog.FileName = ".xml"
-        FileDialog.Filter = "XML File|*.xml"
+        FileDialog.FileName = szExtensionXML
+        FileDialog.Filter = szFilterXML
         FileDialog.Title = sTitle
 
         ' A cancelled dialog or an empty file name leaves before any file is opened.
