@@ -151,33 +151,32 @@ Partial Public Class DialogArt
 
         ' All tabs share this one provider and help file. The keywords below are topic IDs in that
         ' file.
-        Dim myHelpProvider As CustomHelpProvider = New CustomHelpProvider With {.HelpNamespace = szHelpEnzyclopady}
+        Dim myHelpProvider As New CustomHelpProvider With {.HelpNamespace = szHelpEnzyclopady}
 
-        ' With HelpNavigator.TopicId the keyword is read as a numeric topic ID, which is why each
-        ' number is passed through CStr. The IDs run 5500 to 5506 in the order the tabs are
-        ' registered here.
+        ' With HelpNavigator.TopicId the keyword is read as a numeric topic ID. The IDs run 5500 to
+        ' 5506 in the order the tabs are registered here.
         myHelpProvider.SetHelpNavigator(tabDaten, HelpNavigator.TopicId)
-        myHelpProvider.SetHelpKeyword(tabDaten, CStr(5500))
+        myHelpProvider.SetHelpKeyword(tabDaten, "5500")
 
         myHelpProvider.SetHelpNavigator(tabAbbildung, HelpNavigator.TopicId)
-        myHelpProvider.SetHelpKeyword(tabAbbildung, CStr(5501))
+        myHelpProvider.SetHelpKeyword(tabAbbildung, "5501")
 
         myHelpProvider.SetHelpNavigator(tabVerbreitung, HelpNavigator.TopicId)
-        myHelpProvider.SetHelpKeyword(tabVerbreitung, CStr(5502))
+        myHelpProvider.SetHelpKeyword(tabVerbreitung, "5502")
 
         myHelpProvider.SetHelpNavigator(tabLebensweise, HelpNavigator.TopicId)
-        myHelpProvider.SetHelpKeyword(tabLebensweise, CStr(5503))
+        myHelpProvider.SetHelpKeyword(tabLebensweise, "5503")
 
         myHelpProvider.SetHelpNavigator(tabReferenzen, HelpNavigator.TopicId)
-        myHelpProvider.SetHelpKeyword(tabReferenzen, CStr(5504))
+        myHelpProvider.SetHelpKeyword(tabReferenzen, "5504")
 
         ' tabKörpermasse holds the measurements chosen through comAbmessung and gets its own
         ' topic, 5505.
         myHelpProvider.SetHelpNavigator(tabKörpermasse, HelpNavigator.TopicId)
-        myHelpProvider.SetHelpKeyword(tabKörpermasse, CStr(5505))
+        myHelpProvider.SetHelpKeyword(tabKörpermasse, "5505")
 
         myHelpProvider.SetHelpNavigator(tabAnlagen, HelpNavigator.TopicId)
-        myHelpProvider.SetHelpKeyword(tabAnlagen, CStr(5506))
+        myHelpProvider.SetHelpKeyword(tabAnlagen, "5506")
 
     End Sub
 

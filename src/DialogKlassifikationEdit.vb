@@ -22,7 +22,7 @@ Public Class DialogKlassifikationEdit
         Dim ohp As New CustomHelpProvider
         ohp.HelpNamespace = szHelpEnzyclopady
         ohp.SetHelpNavigator(Me, HelpNavigator.TopicId)
-        ohp.SetHelpKeyword(Me, CStr(3341))
+        ohp.SetHelpKeyword(Me, "3341")
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click

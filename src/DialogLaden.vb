@@ -9,9 +9,9 @@ Public Class DialogLaden
         Dim oHelpProvider As New CustomHelpProvider
         oHelpProvider.HelpNamespace = szHelpEnzyclopady
         oHelpProvider.SetHelpNavigator(btnExecute, HelpNavigator.TopicId)
-        oHelpProvider.SetHelpKeyword(btnExecute, CStr(2100))
+        oHelpProvider.SetHelpKeyword(btnExecute, "2100")
         oHelpProvider.SetHelpNavigator(btnLöschen, HelpNavigator.TopicId)
-        oHelpProvider.SetHelpKeyword(btnLöschen, CStr(2103))
+        oHelpProvider.SetHelpKeyword(btnLöschen, "2103")
     End Sub
 
     Private Enum EDialog

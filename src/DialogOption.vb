@@ -39,9 +39,9 @@ Public Class DialogOption
     Private Sub WriteRegistry()
         nlsKlassifikation = CInt(cbKlassifikationLanguage.SelectedValue)
         ' Stored as the number string, which Load parses back.
-        My.Settings.nlsKlassifikation = (nlsKlassifikation.ToString)
+        My.Settings.nlsKlassifikation = nlsKlassifikation.ToString
         nlsLanguage = CInt(cbCulture.SelectedValue)
-        My.Settings.nlsLanguage = (nlsLanguage.ToString)
+        My.Settings.nlsLanguage = nlsLanguage.ToString
         My.Settings.sDatabasePath = lblDirectory.Text
     End Sub
 

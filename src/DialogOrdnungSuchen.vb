@@ -21,7 +21,7 @@ Public Class DialogOrdnungSuchen
         For Each tItem As Object In cbSearchstring.Items
             ' Saved terms are joined with ";", so a term containing ";" comes back as two terms on
             ' reload.
-            sSearch = sSearch + (tItem + ";")
+            sSearch = sSearch + tItem + ";"
         Next tItem
         If Strings.Right(sSearch, 1) = ";" Then sSearch = Strings.Left(sSearch, Len(sSearch) - 1)
 
@@ -33,14 +33,9 @@ Public Class DialogOrdnungSuchen
     End Sub
 
     Public Sub SuchstringDialog()
-        Dim TextArray() As String
-        Dim TextArraystring As String
-
         cbSearchstring.Items.Clear()
-        TextArraystring = My.Settings.sSearch
         ' An empty setting gives one empty entry in the history.
-        TextArray = Split(TextArraystring, ";")
-        cbSearchstring.Items.AddRange(TextArray)
+        cbSearchstring.Items.AddRange(Split(My.Settings.sSearch, ";"))
         Me.Show()
     End Sub
     Private Sub SuchenButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuchen.Click

@@ -2,11 +2,11 @@ Public Class DialogProperties
 
     Sub New()
         Me.InitializeComponent()
-        Dim helpProvider = New VertebrataApp.CustomHelpProvider()
+        Dim helpProvider As New CustomHelpProvider
         helpProvider.HelpNamespace = szHelpEnzyclopady
         helpProvider.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.TopicId)
         ' The keyword is the topic ID as text, matching the TopicId navigator.
-        helpProvider.SetHelpKeyword(Me, CStr(3346))
+        helpProvider.SetHelpKeyword(Me, "3346")
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click

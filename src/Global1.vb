@@ -108,12 +108,7 @@ Module Global1
     ''' </summary>
     Public Function GetImageFromFile(ByVal sFileName As String) As Image
 
-        Dim oStream As System.IO.MemoryStream
-        Dim oImage As Image
-
-        oStream = New IO.MemoryStream(IO.File.ReadAllBytes(sFileName))
-        oImage = Image.FromStream(oStream)
-        GetImageFromFile = oImage
+        Return Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(sFileName)))
 
     End Function
     Public Function GetImageFromClipBoard(ByRef oImage As Image) As Boolean
@@ -212,13 +207,10 @@ Module Global1
     ''' </summary>
     Public Function GetImageFile(ByVal oImage As Byte(), sPicture As String, ByRef sImageFile As String) As Boolean
 
-        Dim sTempDir As String
-
-        sTempDir = System.IO.Path.GetTempPath()
-        sImageFile = sTempDir & sPicture & szExtensionJPG
+        sImageFile = System.IO.Path.GetTempPath() & sPicture & szExtensionJPG
         Try
             If oImage.Length > 0 Then
-                Using m As New System.IO.MemoryStream(oImage.ToArray), bmpPicture As New Bitmap(m)
+                Using m As New System.IO.MemoryStream(oImage), bmpPicture As New Bitmap(m)
                     bmpPicture.Save(sImageFile, System.Drawing.Imaging.ImageFormat.Jpeg)
                 End Using
             End If
@@ -265,7 +257,7 @@ Module Global1
     ''' </summary>
     Public Function SystemTime() As String
 
-        Return (Now.ToShortDateString.ToString & " " & Now.ToShortTimeString.ToString)
+        Return Now.ToShortDateString & " " & Now.ToShortTimeString
 
     End Function
     ''' <summary>
@@ -573,21 +565,15 @@ Module Global1
     ''' </summary>
     Public Function GetGattungUndArtFromRow(ByVal Value As DataGridViewRow) As String
 
-        Dim oRow As DataRow
-        Dim sGattung As String
-        Dim sArt As String
+        Dim oRow As DataRow = DataGridViewRowToDataRow(Value)
 
-        oRow = DataGridViewRowToDataRow(Value)
-        sGattung = oRow.Item(0).ToString
-        sArt = oRow.Item(1).ToString
-
-        Return sGattung & " " & sArt
+        Return oRow.Item(0).ToString & " " & oRow.Item(1).ToString
 
     End Function
 
     Public Function GetCurrentDateAndTime() As String
 
-        Return Now.ToShortDateString.ToString & " " & Now.ToShortTimeString.ToString
+        Return Now.ToShortDateString & " " & Now.ToShortTimeString
 
     End Function
     ''' <summary>

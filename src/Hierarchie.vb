@@ -112,7 +112,7 @@ Public Class Hierarchie
             _CurrentKlassifikationName = HierarchieShortName
             sComment = CurrentKlassifikationComment
         Catch ex As Exception
-            _CurrentKlassifikationID = (-1)
+            _CurrentKlassifikationID = -1
             Return False
         End Try
 
@@ -312,18 +312,16 @@ Public Class Hierarchie
     End Sub
 
     Private Sub FillTreeView(ByVal CurrentNodes As TreeNodeCollection, ByVal oNode As XElement)
-        For Each xn In oNode.Nodes
+        For Each xn As XElement In oNode.Nodes
             ' The first attribute holds the rank number, written as "tag" by SaveNodesNew. Its
             ' tens digit picks the image and that plus 4 the selected image. For example, tag 31
             ' gives image 3 and selected image 7.
-            Dim i = CInt(CType(xn, XElement).FirstAttribute.Value)
-            Dim k = i \ 10
-            Dim m = k + 4
+            Dim i = CInt(xn.FirstAttribute.Value)
             ' The element name serves as both key and display text.
-            Dim NewNode As TreeNode = CurrentNodes.Add(CType(xn, XElement).Name.ToString, _
-                                                       CType(xn, XElement).Name.ToString, k, m)
+            Dim NewNode As TreeNode = CurrentNodes.Add(xn.Name.ToString, _
+                                                       xn.Name.ToString, i \ 10, i \ 10 + 4)
             NewNode.Tag = i
-            FillTreeView(NewNode.Nodes, CType(xn, XElement))
+            FillTreeView(NewNode.Nodes, xn)
         Next
 
     End Sub

@@ -339,7 +339,7 @@ Partial Public Class MainForm
         ' Clone copies the schema without rows, so the imported XML is read into the same columns
         ' and table name as the table.
         Dim DBTabletoImport As DataTable = oTable.Clone
-        Dim oImportFile As FileStream = CType(FileDialog.OpenFile(), FileStream)
+        Dim oImportFile As Stream = FileDialog.OpenFile()
         Try
             DBTabletoImport.ReadXml(oImportFile)
         Catch ex As Exception
