@@ -28,7 +28,7 @@ Partial Class DialogAboutBox
         Me.lblProductName = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.lblVersion = New System.Windows.Forms.Label()
-        Me.Name2333 = New System.Windows.Forms.Label()
+        Me.lblHerstellerText = New System.Windows.Forms.Label()
         Me.lblHersteller = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.lblCopyright = New System.Windows.Forms.Label()
@@ -69,10 +69,10 @@ Partial Class DialogAboutBox
         resources.ApplyResources(Me.lblVersion, "lblVersion")
         Me.lblVersion.Name = "lblVersion"
         '
-        'Name2333
+        'lblHerstellerText
         '
-        resources.ApplyResources(Me.Name2333, "Name2333")
-        Me.Name2333.Name = "Name2333"
+        resources.ApplyResources(Me.lblHerstellerText, "lblHerstellerText")
+        Me.lblHerstellerText.Name = "lblHerstellerText"
         '
         'lblHersteller
         '
@@ -128,7 +128,7 @@ Partial Class DialogAboutBox
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.lblHersteller)
-        Me.Controls.Add(Me.Name2333)
+        Me.Controls.Add(Me.lblHerstellerText)
         Me.Controls.Add(Me.lblVersion)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.lblProductName)
@@ -149,7 +149,7 @@ Partial Class DialogAboutBox
     Friend WithEvents lblProductName As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents lblVersion As System.Windows.Forms.Label
-    Friend WithEvents Name2333 As System.Windows.Forms.Label
+    Friend WithEvents lblHerstellerText As System.Windows.Forms.Label
     Friend WithEvents lblHersteller As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents lblCopyright As System.Windows.Forms.Label

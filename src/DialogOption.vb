@@ -1,7 +1,7 @@
 Public Class DialogOption
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        WriteRegistry()
+        WriteSettings()
         ModifyDirectoryStructure(lblDirectory.Text)
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
@@ -36,7 +36,7 @@ Public Class DialogOption
         help.SetHelpKeyword(Me, 1200)
     End Sub
 
-    Private Sub WriteRegistry()
+    Private Sub WriteSettings()
         nlsKlassifikation = CInt(cbKlassifikationLanguage.SelectedValue)
         ' Stored as the number string, which Load parses back.
         My.Settings.nlsKlassifikation = nlsKlassifikation.ToString

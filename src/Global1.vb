@@ -244,11 +244,11 @@ Module Global1
         End While
 
     End Sub
-    Public Function GetTagCounts(ByVal iTag As Integer, TheTreeView As TreeNodeCollection) As String
+    Public Function GetTagCounts(ByVal iTag As Integer, CurrentNodes As TreeNodeCollection) As String
 
         iGlobalCount = 0
         iGlobalTag = iTag
-        GetTagCount(TheTreeView)
+        GetTagCount(CurrentNodes)
         Return CStr(iGlobalCount)
 
     End Function
@@ -465,10 +465,10 @@ Module Global1
         ' Doubling single quotes keeps the name inside the DataTable string literal. With no
         ' wildcards LIKE compares the whole value, and DataTable comparisons ignore case by
         ' default, so "canis" also matches "Canis".
-        Dim oeArtenFilter As String = szLateinNameGattung & " like '" & Replace(sNew, "'", "''") & "'"
+        Dim sArtenFilter As String = szLateinNameGattung & " like '" & Replace(sNew, "'", "''") & "'"
         Dim oRows() As DataRow
 
-        oRows = oArtenDataTable.Select(oeArtenFilter)
+        oRows = oArtenDataTable.Select(sArtenFilter)
         If oRows.Length > 0 Then
             Return True
         Else
@@ -483,11 +483,11 @@ Module Global1
     ''' </summary>
     Public Function ChangeArtenDatabase(ByVal oArtenDataTable As DataTable, ByVal sOldKlassifikation As String, ByVal sNewKlassifikation As String, ByRef oList As LTNameString) As Boolean
 
-        Dim oeArtenFilter As String = szLateinNameGattung & " like '" & Replace(sOldKlassifikation, "'", "''") & "'"
+        Dim sArtenFilter As String = szLateinNameGattung & " like '" & Replace(sOldKlassifikation, "'", "''") & "'"
         Dim oRows() As DataRow
         Dim oNameString As TNameString
 
-        oRows = oArtenDataTable.Select(oeArtenFilter)
+        oRows = oArtenDataTable.Select(sArtenFilter)
         If oRows.Length > 0 Then
             For Each oRow As DataRow In oRows
                 ' OldName is read before the row changes below, so it still holds the old genus.

@@ -327,19 +327,19 @@ Partial Public Class MainForm
     ''' und führt sie nach Ja in oTable zusammen. True, wenn zusammengeführt wurde.
     ''' </summary>
     Private Function ImportDatenbank(ByVal oTable As DataTable, ByVal sTitle As String) As Boolean
-        Dim FileDialog As New System.Windows.Forms.OpenFileDialog
+        Dim oFileDialog As New System.Windows.Forms.OpenFileDialog
         Dim oImportDatenbankDialog As New DialogImportDatabase
-        FileDialog.InitialDirectory = sExportImportPath
-        FileDialog.FileName = szExtensionXML
-        FileDialog.Filter = szFilterXML
-        FileDialog.Title = sTitle
+        oFileDialog.InitialDirectory = sExportImportPath
+        oFileDialog.FileName = szExtensionXML
+        oFileDialog.Filter = szFilterXML
+        oFileDialog.Title = sTitle
 
         ' A cancelled dialog or an empty file name leaves before any file is opened.
-        If FileDialog.ShowDialog <> Windows.Forms.DialogResult.OK OrElse FileDialog.FileName = "" Then Return False
+        If oFileDialog.ShowDialog <> Windows.Forms.DialogResult.OK OrElse oFileDialog.FileName = "" Then Return False
         ' Clone copies the schema without rows, so the imported XML is read into the same columns
         ' and table name as the table.
         Dim DBTabletoImport As DataTable = oTable.Clone
-        Dim oImportFile As Stream = FileDialog.OpenFile()
+        Dim oImportFile As Stream = oFileDialog.OpenFile()
         Try
             DBTabletoImport.ReadXml(oImportFile)
         Catch ex As Exception
