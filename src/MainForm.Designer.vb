@@ -2256,6 +2256,7 @@ Partial Class MainForm
 
     End Sub
 
+    Public WithEvents tvVertebrata As System.Windows.Forms.TreeView
     Friend WithEvents Mainmenu As System.Windows.Forms.MenuStrip
     Friend WithEvents DateiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AnmeldenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

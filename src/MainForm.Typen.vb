@@ -17,8 +17,6 @@ Partial Public Class MainForm
         Public b As String
     End Structure
 
-    Public WithEvents tvVertebrata As System.Windows.Forms.TreeView
-
 #Region "Treeview Drag-Drop"
 
     ''' <summary>
